@@ -1,0 +1,15 @@
+namespace Pelrenor.GeoMedia.PView {
+    using System.Runtime.InteropServices;
+    
+    
+    /// <summary>
+    /// Delegate for after-remove; collection and index describe where the entry was before removal.
+    /// </summary>
+    [System.Runtime.InteropServices.ComVisibleAttribute(false)]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
+    public delegate void _ILegendEvents_AfterLegendEntryRemoveEventHandler(
+                [System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pobjLegendEntry, 
+                [System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntries pobjLegendEntries, 
+                [System.Runtime.InteropServices.In()] int lIndex, 
+                [System.Runtime.InteropServices.In()] bool vbCancel);
+}

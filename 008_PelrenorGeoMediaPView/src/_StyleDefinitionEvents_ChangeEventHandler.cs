@@ -1,0 +1,12 @@
+namespace Pelrenor.GeoMedia.PView {
+    using System.Runtime.InteropServices;
+    
+    
+    /// <summary>
+    /// Parameterless delegate for the style definition Change event; handlers must re-read any
+    /// state they need.
+    /// </summary>
+    [System.Runtime.InteropServices.ComVisibleAttribute(false)]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
+    public delegate void _StyleDefinitionEvents_ChangeEventHandler();
+}

@@ -1,0 +1,13 @@
+namespace Pelrenor.GeoMedia.GeoMedia
+{
+  using System.Runtime.CompilerServices;
+  using System.Runtime.InteropServices;
+  
+  
+  /// <summary>
+  /// Runs after a document closes. The flag is read only and tells whether the close went ahead.
+  /// </summary>
+  [TypeLibType(((short)(16)))]
+  [ComVisible(false)]
+  public delegate void IGMApplicationEvents_AfterDocumentCloseEventHandler([In()] bool vbCancel);
+}

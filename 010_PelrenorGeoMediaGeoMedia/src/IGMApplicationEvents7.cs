@@ -1,0 +1,13 @@
+namespace Pelrenor.GeoMedia.GeoMedia
+{
+  using System.Runtime.CompilerServices;
+  using System.Runtime.InteropServices;
+  
+  
+  /// <summary>
+  /// Runs after a save attempt. Read the flag; setting it has no effect.
+  /// </summary>
+  [TypeLibType(((short)(16)))]
+  [ComVisible(false)]
+  public delegate void IGMApplicationEvents_AfterDocumentSaveEventHandler([In()] bool vbCancel);
+}

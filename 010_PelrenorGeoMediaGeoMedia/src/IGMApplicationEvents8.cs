@@ -1,0 +1,13 @@
+namespace Pelrenor.GeoMedia.GeoMedia
+{
+  using System.Runtime.CompilerServices;
+  using System.Runtime.InteropServices;
+  
+  
+  /// <summary>
+  /// Takes no arguments. It is raised when some handler vetoed the exit request.
+  /// </summary>
+  [TypeLibType(((short)(16)))]
+  [ComVisible(false)]
+  public delegate void IGMApplicationEvents_ApplicationExitCanceledEventHandler();
+}
