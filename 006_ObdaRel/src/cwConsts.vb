@@ -497,4 +497,14 @@ Module cwConsts
     Public Const MSG_DEFAULTBMP As Short = 197
     Public Const MSG_EXISTINGBMP As Short = 198
 
+    ' Other names of the values above, used by the pages and managers.
+    Public Const CREATINGPROJECT As Short = mwCreateProject, EDITCOMMAND As Short = mwEditCommandSet, DELETECOMMAND As Short = mwDeleteCommand, ADDCOMMAND As Short = mwAddCommand
+    Public Const VB_PROJECT As Short = mwVBProject, PROJECT_VB As Short = mwVBProject, SLN_PROJECT As Short = mwVCProject, RES_CUSTOM As Short = mwCustom, COMMAND_TYPE_UNDEFINED As Short = mwCommandNoType
+    Public Enum ProjectType : VBProject = mwVBProject : VCProject = mwVCProject : End Enum
+    Public Enum BitmapResourceTypeConstants : wizStandardCommandButtonBitmap = mwNone : wizCustomCommandButtonBitmap = mwCustom : End Enum
+    Public Const FORMPOS_SCREEN_CENTER As Short = mwFormNotShown, FORMPOS_WINDOW_CENTER As Short = mwFormCmdControlled, FORMPOS_MANUAL_DEFINED As Short = mwFormCmdControlled
+    Public Const ERR_FORMMGR_LOG_FORMPOS_OUT_OF_RANGE As Integer = MW_E_INVALIDFORMPOSITION, ERR_FORMMGR_WIZ_OBJ_MISSING As Integer = MW_E_COMMANDWIZARDNOTINITIALIZED, ERR_FORMMGR_GEN_MGR_MISSING As Integer = MW_E_GENMGRNOTINITIALIZED, ERR_FORMMGR_CLASS_MGR_MISSING As Integer = MW_E_CLASSMGRNOTINITIALIZED
+    Public Const LANG_UI_GENMGR_MISSING As Short = MSG_E_GENMGRNOTINITIALIZED, LANG_UI_CLASSMGR_MISSING As Short = MSG_E_CLASSMGRNOTINITIALIZED, LANG_UI_WIZOBJ_MISSING As Short = MSG_E_COMMANDWIZARDNOTINITIALIZED, LANG_UI_FORMPOS_OUT_OF_RANGE As Short = MSG_FORMPOS0TO3
+    Public Const LANG_UI_BEGIN_FILE_WRITE As Short = MSG_CANNOTOPENFORMWRITE, LANG_UI_END_FILE_WRITE As Short = MSG_CANNOTCLOSEFORM, LANG_UI_BEGIN_FILE_READ As Short = MSG_CANNOTOPENFORMREAD, LANG_UI_END_FILE_READ As Short = MSG_END1
+
 End Module

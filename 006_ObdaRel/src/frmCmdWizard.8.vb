@@ -461,7 +461,7 @@ ErrHandler:
 			If iDotPos Then
 				' Only the last four characters are compared, case-insensitively, so "icon.bmp"
 				' and "x.y.BMP" pass and "icon.bm" fails.
-				sExtension = Right(txtLCCustomBMPName.Text, 4)
+				sExtension = VB.Right(txtLCCustomBMPName.Text, 4)
 				If UCase(sExtension) <> ".BMP" Then
 					MsgBox(VB6.LoadResString(43), MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "GeoMedia Command Wizard")
 					mobjBitmapMgr.LCBMPFilename = ""
@@ -506,7 +506,7 @@ ErrHandler:
 			iDotPos = InStr(1, txtLMCustomBMPName.Text, ".")
 			
 			If iDotPos Then
-				sExtension = Right(txtLMCustomBMPName.Text, 4)
+				sExtension = VB.Right(txtLMCustomBMPName.Text, 4)
 				If UCase(sExtension) <> ".BMP" Then
 					MsgBox(VB6.LoadResString(43), MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "GeoMedia Command Wizard")
 					mobjBitmapMgr.LMBMPFilename = ""
@@ -547,7 +547,7 @@ ErrHandler:
 			iDotPos = InStr(1, txtSCCustomBMPName.Text, ".")
 			
 			If iDotPos Then
-				sExtension = Right(txtSCCustomBMPName.Text, 4)
+				sExtension = VB.Right(txtSCCustomBMPName.Text, 4)
 				If UCase(sExtension) <> ".BMP" Then
 					MsgBox(VB6.LoadResString(43), MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "GeoMedia Command Wizard")
 					mobjBitmapMgr.SCBMPFilename = ""
@@ -587,7 +587,7 @@ ErrHandler:
 			iDotPos = InStr(1, txtSMCustomBMPName.Text, ".")
 			
 			If iDotPos Then
-				sExtension = Right(txtSMCustomBMPName.Text, 4)
+				sExtension = VB.Right(txtSMCustomBMPName.Text, 4)
 				If UCase(sExtension) <> ".BMP" Then
 					MsgBox(VB6.LoadResString(43), MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "GeoMedia Command Wizard")
 					mobjBitmapMgr.SMBMPFilename = ""
