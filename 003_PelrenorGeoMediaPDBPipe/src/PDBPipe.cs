@@ -43,14 +43,14 @@ namespace Pelrenor.GeoMedia.PDBPipe
 	/// SourceInterface names the event interface whose events instances of this pipe raise, as it
 	/// does for PDOConnection below.
 	/// </summary>
-	[SourceInterface(typeof(_IndexCachePipeEvents))]
+	// [SourceInterface(typeof(_IndexCachePipeEvents))] -- no such attribute in .NET (CS0246)
 	[CoClass(typeof(IndexCachePipeClass))]
 	[Guid("2ADD3620-D8AB-11d4-9B43-00C04F7A85EF")]
 	public interface IndexCachePipe : DGMIndexCachePipe
 	{
 	}
 
-	[SourceInterface(typeof(ExtendedPropertySetEvents))]
+	// [SourceInterface(typeof(ExtendedPropertySetEvents))] -- no such attribute in .NET (CS0246)
 	[CoClass(typeof(PDOConnectionClass))]
 	[Guid("E5148CB0-9C99-11D2-A36F-00600893501A")]
 	public interface PDOConnection : DGMPDOConnection

@@ -101,6 +101,7 @@ namespace Pelrenor.GeoMedia.PDBPipe
 		public virtual extern void OnLoad([In][MarshalAs(UnmanagedType.IDispatch)] object pCustomPipe);
 	}
 
+#if false // IndexCachePipeClass stands twice: the built copy is PDBPipe_tlb.5.cs's, which has the members
 	[Guid("2ADD3621-D8AB-11d4-9B43-00C04F7A85EF")]
 	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[ClassInterface(ClassInterfaceType.None)]
@@ -109,6 +110,7 @@ namespace Pelrenor.GeoMedia.PDBPipe
 	public class IndexCachePipeClass : DGMIndexCachePipe, IndexCachePipe
 	{
 	}
+#endif
 
 	[Guid("52393AE3-FDDC-11D0-8CB5-080036ADCA02")]
 	[TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FHidden)]
@@ -317,7 +319,7 @@ namespace Pelrenor.GeoMedia.PDBPipe
 		/// </summary>
 		public void Dispose()
 		{
-			Finalize();
+			// Finalize(); -- C# forbids calling it directly (CS0245); no finalizer is declared here
 			GC.SuppressFinalize(this);
 		}
 	}
@@ -442,7 +444,7 @@ namespace Pelrenor.GeoMedia.PDBPipe
 
 		public void Dispose()
 		{
-			Finalize();
+			// Finalize(); -- C# forbids calling it directly (CS0245); no finalizer is declared here
 			GC.SuppressFinalize(this);
 		}
 	}
@@ -798,7 +800,7 @@ namespace Pelrenor.GeoMedia.PDBPipe
 
 		public void Dispose()
 		{
-			Finalize();
+			// Finalize(); -- C# forbids calling it directly (CS0245); no finalizer is declared here
 			GC.SuppressFinalize(this);
 		}
 	}

@@ -9,7 +9,6 @@ namespace Pelrenor.GeoMedia.PClient {
     /// <param name="ErrorMessage">If non-empty, this is an error message from an error that occured in creation. </param>
     /// <param name="vbCancelRemainingRecords">Set to true in order to terminate the current copy/paste operation</param>
     [ComVisibleAttribute(false)]
-    [TypeLibTypeAttribute(TypeLibTypeFlags.FHidden)]
     public delegate void DGMClipboardEvents_RecordProcessedEventHandler([In] int lProcessedRecords, 
         [In] [MarshalAs(UnmanagedType.BStr)] string ErrorMessage, out bool vbCancelRemainingRecords);
 

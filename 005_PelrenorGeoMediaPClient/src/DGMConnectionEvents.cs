@@ -7,14 +7,12 @@ namespace Pelrenor.GeoMedia.PClient {
     /// </summary>
     /// <param name="cancel">Connect cancels if cancel is set to true  </param>	
     [ComVisibleAttribute(false)]
-    [TypeLibTypeAttribute(TypeLibTypeFlags.FHidden)]
     public delegate void DGMConnectionEvents_BeforeConnectEventHandler(out bool cancel);
     
     /// <summary>
     /// Delegate for the AfterConnect event.
     /// </summary>
     /// <param name="canceled">If true, the canceled operation let the user knows the operation was canceled </param>
-    [TypeLibTypeAttribute(TypeLibTypeFlags.FHidden)]
     [ComVisibleAttribute(false)]
     public delegate void DGMConnectionEvents_AfterConnectEventHandler([In] bool canceled);
     
@@ -22,7 +20,6 @@ namespace Pelrenor.GeoMedia.PClient {
     /// Delegate for the BeforeDisconnect event.
     /// </summary>
     /// <param name="cancel">Disconnect cancels if cancel is set to true  </param>	
-    [TypeLibTypeAttribute(TypeLibTypeFlags.FHidden)]
     [ComVisibleAttribute(false)]
     public delegate void DGMConnectionEvents_BeforeDisconnectEventHandler(out bool cancel);
     
@@ -30,7 +27,6 @@ namespace Pelrenor.GeoMedia.PClient {
     /// Delegate for the AfterDisconnect event.
     /// </summary>
     /// <param name="canceled">If true, the canceled operation let the user knows the operation was canceled </param>
-    [TypeLibTypeAttribute(TypeLibTypeFlags.FHidden)]
     [ComVisibleAttribute(false)]
     public delegate void DGMConnectionEvents_AfterDisconnectEventHandler([In] bool canceled);
     
@@ -50,7 +46,7 @@ namespace Pelrenor.GeoMedia.PClient {
         /// Before connect.
         /// </summary>
         /// <param name="cancel">Connect cancels if cancel is set to true  </param>
-        void BeforeConnect(out bool cancel);
+        void BeforeConnect(ref bool cancel);
         
         /// <summary>
         /// After connect.
@@ -62,7 +58,7 @@ namespace Pelrenor.GeoMedia.PClient {
         /// Before disconnect.
         /// </summary>
         /// <param name="cancel">Disconnect cancels if cancel is set to true  </param>
-        void BeforeDisconnect(out bool cancel);
+        void BeforeDisconnect(ref bool cancel);
         
         /// <summary>
         /// After disconnect.

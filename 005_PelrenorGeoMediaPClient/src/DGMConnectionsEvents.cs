@@ -8,7 +8,6 @@ namespace Pelrenor.GeoMedia.PClient {
     /// <param name="pConnection">Connection that you created to match the name from BeforeAdd </param>
     /// <param name="canceled">If true, the canceled  operation let the user knows the operation was canceled </param>
     [ComVisibleAttribute(false)]
-    [TypeLibTypeAttribute(TypeLibTypeFlags.FHidden)]
     public delegate void DGMConnectionsEvents_AfterAddEventHandler([In] [MarshalAs(UnmanagedType.IDispatch)] object pConnection, 
         [In] bool canceled);
 
@@ -34,7 +33,7 @@ namespace Pelrenor.GeoMedia.PClient {
         /// <param name="ConnectionName">Name of the connection that you want to add </param>
         /// <param name="cancel">Add cancels if cancel is set to true  </param>
         [TypeLibFuncAttribute(TypeLibFuncFlags.FHidden)]
-        void BeforeAdd([In] [MarshalAs(UnmanagedType.BStr)] string ConnectionName, out bool cancel);
+        void BeforeAdd([In] [MarshalAs(UnmanagedType.BStr)] string ConnectionName, ref bool cancel);
         
         /// <summary>
         /// After add.
@@ -50,7 +49,7 @@ namespace Pelrenor.GeoMedia.PClient {
         /// <param name="pConnection">The connection you want to delete</param>
         /// <param name="cancel">Delete cancels if cancel is set to true  </param>
         [TypeLibFuncAttribute(TypeLibFuncFlags.FHidden)]
-        void BeforeDelete([In] [MarshalAs(UnmanagedType.IDispatch)] object pConnection, out bool cancel);
+        void BeforeDelete([In] [MarshalAs(UnmanagedType.IDispatch)] object pConnection, ref bool cancel);
         
         /// <summary>
         /// After delete.
@@ -65,7 +64,7 @@ namespace Pelrenor.GeoMedia.PClient {
         /// </summary>
         /// <param name="pConnection">The connection to connect</param>
         /// <param name="cancel">Connect cancels if cancel is set to true  </param>
-        void BeforeConnect([In] [MarshalAs(UnmanagedType.IDispatch)] object pConnection, out bool cancel);
+        void BeforeConnect([In] [MarshalAs(UnmanagedType.IDispatch)] object pConnection, ref bool cancel);
         
         /// <summary>
         /// After connect.
@@ -79,7 +78,7 @@ namespace Pelrenor.GeoMedia.PClient {
         /// </summary>
         /// <param name="pConnection">The connection to disconnect</param>
         /// <param name="cancel">Disconnect cancels if cancel is set to true  </param>
-        void BeforeDisconnect([In] [MarshalAs(UnmanagedType.IDispatch)] object pConnection, out bool cancel);
+        void BeforeDisconnect([In] [MarshalAs(UnmanagedType.IDispatch)] object pConnection, ref bool cancel);
         
         /// <summary>
         /// After disconnect.
@@ -93,7 +92,7 @@ namespace Pelrenor.GeoMedia.PClient {
         /// </summary>
         /// <param name="pConnection">The connection you want to append</param>
         /// <param name="cancel">Append cancels if cancel is set to true  </param>
-        void BeforeAppend([In] [MarshalAs(UnmanagedType.IDispatch)] object pConnection, out bool cancel);
+        void BeforeAppend([In] [MarshalAs(UnmanagedType.IDispatch)] object pConnection, ref bool cancel);
         
         /// <summary>
         /// After append.
@@ -107,7 +106,7 @@ namespace Pelrenor.GeoMedia.PClient {
         /// </summary>
         /// <param name="pConnection">The connection you want to remove</param>
         /// <param name="cancel">Remove cancels if cancel is set to true  </param>
-        void BeforeRemove([In] [MarshalAs(UnmanagedType.IDispatch)] object pConnection, out bool cancel);
+        void BeforeRemove([In] [MarshalAs(UnmanagedType.IDispatch)] object pConnection, ref bool cancel);
         
         /// <summary>
         /// After remove.

@@ -235,6 +235,7 @@ namespace Pelrenor.GeoMedia.PClient
     }
     #endregion
 
+#if false // GDO copy: the built copy is 003 PDBPipe's (Pelrenor.GeoMedia.PDBPipe), which this library references
     #region GTableDef
     /// <summary>
     /// DefaultMember and DispId 0 make GFields the default property, so indexing the table
@@ -392,6 +393,7 @@ namespace Pelrenor.GeoMedia.PClient
         }
     }
     #endregion
+#endif
 
     #region GeometryEditConstants
     /// <summary>

@@ -228,7 +228,7 @@ namespace Pelrenor.GeoMedia.PClient
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(15)]
-        void AddRecordsetObject([In()] [MarshalAs(UnmanagedType.Interface)] Pelrenor.GeoMedia.PClient.GRecordset pRecordset);
+        void AddRecordsetObject([In()] [MarshalAs(UnmanagedType.Interface)] Pelrenor.GeoMedia.PDBPipe.GRecordset pRecordset);
     }
 
     /// <summary>
@@ -263,15 +263,12 @@ namespace Pelrenor.GeoMedia.PClient
     /// the events.
     /// </summary>
     [ComVisible(false)]
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public delegate void _DDocSelectedObjectsEvents_AddObjectEventHandler([In()] [MarshalAs(UnmanagedType.IDispatch)] object pGMObject);
 
     [ComVisible(false)]
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public delegate void _DDocSelectedObjectsEvents_ClearObjectsEventHandler();
 
     [ComVisible(false)]
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public delegate void _DDocSelectedObjectsEvents_RemoveObjectEventHandler([In()] [MarshalAs(UnmanagedType.IDispatch)] object pGMObject);
 
     [ComImport()]

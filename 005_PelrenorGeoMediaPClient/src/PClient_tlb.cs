@@ -200,6 +200,7 @@ namespace Pelrenor.GeoMedia.PClient
 		void Clear();
 	}
 
+#if false // DGMGeometryStorageService stands twice: the built copy is PClient_TLB.3.cs's, beside GeometryStorageService and its class
 	/// <summary>
 	/// Ids start at 0x60020000 and run in declaration order; the same rule on slot order applies
 	/// here.
@@ -231,6 +232,7 @@ namespace Pelrenor.GeoMedia.PClient
 		[DispId(0x60020003)]
 		void GeometryToStorage([In, MarshalAs(UnmanagedType.IDispatch)] object Geometry, [MarshalAs(UnmanagedType.Struct)] out object chunk);
 	}
+#endif
 
 	#endregion Geometry
     
@@ -242,27 +244,22 @@ namespace Pelrenor.GeoMedia.PClient
 	/// flag.
 	/// </summary>
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
 	public delegate void DGMConnectionsEvents_AfterAppendEventHandler([System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pConnection,
 					   [System.Runtime.InteropServices.In] bool canceled);
 
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
 	public delegate void DGMConnectionsEvents_AfterConnectEventHandler([System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pConnection,
 					    [System.Runtime.InteropServices.In] bool canceled);
 
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
 	public delegate void DGMConnectionsEvents_AfterDeleteEventHandler([System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pConnection,
 					   [System.Runtime.InteropServices.In] bool canceled);
 
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
 	public delegate void DGMConnectionsEvents_AfterDisconnectEventHandler([System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pConnection,
 						   [System.Runtime.InteropServices.In] bool canceled);
 
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
 	public delegate void DGMConnectionsEvents_AfterRemoveEventHandler([System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pConnection,
 					   [System.Runtime.InteropServices.In] bool canceled);
 
@@ -271,7 +268,6 @@ namespace Pelrenor.GeoMedia.PClient
 	/// object.
 	/// </summary>
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
 	public delegate void DGMConnectionsEvents_BeforeAddEventHandler([System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] string ConnectionName,
 					     out bool cancel);
 
@@ -280,27 +276,22 @@ namespace Pelrenor.GeoMedia.PClient
 	/// parameter to be set.
 	/// </summary>
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
 	public delegate void DGMConnectionsEvents_BeforeAppendEventHandler([System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pConnection,
 					     out bool cancel);
 
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
 	public delegate void DGMConnectionsEvents_BeforeConnectEventHandler([System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pConnection,
 						out bool cancel);
 
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
 	public delegate void DGMConnectionsEvents_BeforeDeleteEventHandler([System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pConnection,
 						out bool cancel);
 
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
 	public delegate void DGMConnectionsEvents_BeforeDisconnectEventHandler([System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pConnection,
 						   out bool cancel);
 
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
 	public delegate void DGMConnectionsEvents_BeforeRemoveEventHandler([System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)] object pConnection,
 						out bool cancel);
 

@@ -5,6 +5,7 @@ namespace Pelrenor.GeoMedia.PClient {
     using System.Runtime.InteropServices;
     using System.Runtime.CompilerServices;
 
+#if false // GDO copy: the built copy is 003 PDBPipe's (Pelrenor.GeoMedia.PDBPipe), which this library references
     /// <summary>
     /// DefaultMember maps DispId 0 to GFields, so late-bound callers that index the index object
     /// directly reach its field collection.
@@ -76,6 +77,7 @@ namespace Pelrenor.GeoMedia.PClient {
         [DispId(0)]
         GIndex this[[MarshalAs(UnmanagedType.Struct), In] object index] { [MethodImpl(MethodImplOptions.InternalCall)][return: MarshalAs(UnmanagedType.Interface)] get; }
     }
+#endif
 
     [Guid("0971342B-9D72-11D5-9283-0000E22B9EF0"), TypeLibType(TypeLibTypeFlags.FCanCreate), ClassInterface(ClassInterfaceType.None)]
     [ComImport]
@@ -191,6 +193,7 @@ namespace Pelrenor.GeoMedia.PClient {
         public virtual extern IEnumerator GetEnumerator();
     }
 
+#if false // GDO copy: the built copy is 003 PDBPipe's (Pelrenor.GeoMedia.PDBPipe), which this library references
     /// <summary>
     /// As with GIndex, DispId 0 makes GFields the default member, so a late-bound recordset["name"]
     /// resolves through the field collection of the current record.
@@ -315,4 +318,5 @@ namespace Pelrenor.GeoMedia.PClient {
         [DispId(0)]
         GRecordset this[[MarshalAs(UnmanagedType.Struct), In] object index] { [MethodImpl(MethodImplOptions.InternalCall)][return: MarshalAs(UnmanagedType.Interface)] get; }
     }
+#endif
 }

@@ -19,7 +19,7 @@ namespace Pelrenor.GeoMedia.PView
       {
         // Runs the finalizer's cleanup now. SuppressFinalize keeps the collector from repeating
         // it.
-        Finalize();
+        // Finalize(); -- C# forbids calling it directly (CS0245); no finalizer is declared here
         GC.SuppressFinalize(this);
       }
 

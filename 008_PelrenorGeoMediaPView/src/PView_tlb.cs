@@ -232,7 +232,7 @@ namespace Pelrenor.GeoMedia.PView {
         /// must be the one the server expects.
         /// </summary>
         [System.Runtime.InteropServices.DispIdAttribute(1610809344)]
-        Pelrenor.GeoMedia.GDO.GRecordset Recordset {
+        Pelrenor.GeoMedia.PDBPipe.GRecordset Recordset {
             [System.Runtime.InteropServices.DispIdAttribute(1610809344)]
             [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall, MethodCodeType=System.Runtime.CompilerServices.MethodCodeType.Runtime)]
@@ -278,7 +278,7 @@ namespace Pelrenor.GeoMedia.PView {
         [System.Runtime.InteropServices.DispIdAttribute(1610809349)]
         [System.Runtime.InteropServices.TypeLibFuncAttribute((System.Int16)(1))]
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall, MethodCodeType=System.Runtime.CompilerServices.MethodCodeType.Runtime)]
-        void _SetDatabaseInformation([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] Pelrenor.GeoMedia.GDO.GRecordset pGRecordset, [System.Runtime.InteropServices.InAttribute()] ref System.Array Bookmark, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] string GeometryFieldName);
+        void _SetDatabaseInformation([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] Pelrenor.GeoMedia.PDBPipe.GRecordset pGRecordset, [System.Runtime.InteropServices.InAttribute()] ref System.Array Bookmark, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] string GeometryFieldName);
         
         /// <summary>
         /// This mirrors _SetDatabaseInformation. It returns the same three items, in the same
@@ -287,7 +287,7 @@ namespace Pelrenor.GeoMedia.PView {
         [System.Runtime.InteropServices.DispIdAttribute(1610809350)]
         [System.Runtime.InteropServices.TypeLibFuncAttribute((System.Int16)(1))]
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall, MethodCodeType=System.Runtime.CompilerServices.MethodCodeType.Runtime)]
-        void _GetDatabaseInformation([System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] out Pelrenor.GeoMedia.GDO.GRecordset ppGRecordset, out System.Array Bookmark, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] out string pGeometryFieldName);
+        void _GetDatabaseInformation([System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] out Pelrenor.GeoMedia.PDBPipe.GRecordset ppGRecordset, out System.Array Bookmark, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] out string pGeometryFieldName);
         
         /// <summary>
         /// The type is returned as a BSTR string, not an enum. Compare it as text.
@@ -512,38 +512,30 @@ namespace Pelrenor.GeoMedia.PView {
     /// ComVisible(false) keeps these delegates out of the exported type library.
     /// </summary>
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute((System.Int16)(16))]
     public delegate void IGMLegendEntryEvents_AfterAppendEventHandler([System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pDGMLegendEntry, bool vbCancel);
     
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute((System.Int16)(16))]
     public delegate void IGMLegendEntryEvents_AfterChangeEventHandler([System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pDGMLegendEntry, short shChangeType, bool vbCancel);
     
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute((System.Int16)(16))]
     public delegate void IGMLegendEntryEvents_AfterMoveEventHandler([System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pDGMLegendEntry, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntries pDGMLegendEntries, int lIndex, bool vbCancel);
     
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute((System.Int16)(16))]
     public delegate void IGMLegendEntryEvents_AfterRemoveEventHandler([System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pDGMLegendEntry, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntries pDGMLegendEntries, int lIndex, bool vbCancel);
 
     /// <summary>
     /// The Before handlers take the cancel flag by ref, matching IGMLegendEntryEvents. A handler
     /// can set it, and the value flows back to the source.
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute((System.Int16)(16))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IGMLegendEntryEvents_BeforeAppendEventHandler([System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pDGMLegendEntry, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntries pDGMLegendEntries, int lIndex, ref bool pvbCancel);
     
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute((System.Int16)(16))]
     public delegate void IGMLegendEntryEvents_BeforeChangeEventHandler([System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pDGMLegendEntry, short shChangeType, ref bool pvbCancel);
     
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute((System.Int16)(16))]
     public delegate void IGMLegendEntryEvents_BeforeMoveEventHandler([System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pDGMLegendEntry, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntries pDGMLegendEntries, int lIndex, ref bool pvbCancel);
     
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute((System.Int16)(16))]
     public delegate void IGMLegendEntryEvents_BeforeRemoveEventHandler([System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pDGMLegendEntry, ref bool pvbCancel);
 }

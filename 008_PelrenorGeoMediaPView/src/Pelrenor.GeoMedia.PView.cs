@@ -18,7 +18,7 @@ namespace Pelrenor.GeoMedia.PView
         /// The getter and setter share one DispId, as a COM property must.
         /// </summary>
         [DispId(0x60030000)]
-        Pelrenor.GeoMedia.GDO.GRecordset Recordset { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x60030000)] [return: MarshalAs(UnmanagedType.Interface)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x60030000)] [param: In, MarshalAs(UnmanagedType.Interface)] set; }
+        Pelrenor.GeoMedia.PDBPipe.GRecordset Recordset { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x60030000)] [return: MarshalAs(UnmanagedType.Interface)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x60030000)] [param: In, MarshalAs(UnmanagedType.Interface)] set; }
 
         [DispId(0x60030002)]
         string GeometryFieldName { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.BStr)] [DispId(0x60030002)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x60030002)] [param: In, MarshalAs(UnmanagedType.BStr)] set; }

@@ -16,7 +16,7 @@ namespace Pelrenor.GeoMedia.PView {
         /// reports whether it was cancelled.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        void BeforeLegendEntryAppend([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pobjLegendEntry, [System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntries pobjLegendEntries, [System.Runtime.InteropServices.In()] int lIndex, out bool pvbCancel);
+        void BeforeLegendEntryAppend([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pobjLegendEntry, [System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntries pobjLegendEntries, [System.Runtime.InteropServices.In()] int lIndex, ref bool pvbCancel);
         
         /// <summary>
         /// vbCancelled tells the handler whether the append actually happened.
@@ -29,7 +29,7 @@ namespace Pelrenor.GeoMedia.PView {
         /// move.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        void BeforeLegendEntryMove([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pobjLegendEntry, [System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntries pobjLegendEntries, [System.Runtime.InteropServices.In()] int lIndex, out bool pvbCancel);
+        void BeforeLegendEntryMove([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pobjLegendEntry, [System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntries pobjLegendEntries, [System.Runtime.InteropServices.In()] int lIndex, ref bool pvbCancel);
 
         /// <summary>
         /// Fired after the move attempt; vbCancel reflects the Before handler's decision.
@@ -42,7 +42,7 @@ namespace Pelrenor.GeoMedia.PView {
         /// event.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        void BeforeLegendEntryRemove([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pobjLegendEntry, out bool pvbCancel);
+        void BeforeLegendEntryRemove([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pobjLegendEntry, ref bool pvbCancel);
         
         /// <summary>
         /// Carries the former collection and index so handlers can locate where the entry was.
@@ -55,7 +55,7 @@ namespace Pelrenor.GeoMedia.PView {
         /// change.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        void BeforeLegendEntryChange([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pobjLegendEntry, [System.Runtime.InteropServices.In()] short shChangeType, out bool pvbCancel);
+        void BeforeLegendEntryChange([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pobjLegendEntry, [System.Runtime.InteropServices.In()] short shChangeType, ref bool pvbCancel);
 
         /// <summary>
         /// Pairs with the Before change event; vbCancel shows whether the change was applied.
@@ -67,7 +67,7 @@ namespace Pelrenor.GeoMedia.PView {
         /// Legend-wide change, with no entry argument; pvbCancel vetoes it.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        void BeforeLegendChange([System.Runtime.InteropServices.In()] short shChangeType, out bool pvbCancel);
+        void BeforeLegendChange([System.Runtime.InteropServices.In()] short shChangeType, ref bool pvbCancel);
         
         /// <summary>
         /// Follows the legend-wide Before event with the same change-type code.

@@ -4,7 +4,6 @@ namespace Pelrenor.GeoMedia.PView {
     /// the .NET side.
     /// </summary>
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public delegate void _ILegendEvents_AfterLegendChangeEventHandler(
                 [System.Runtime.InteropServices.In()] short shChangeType, 
                 [System.Runtime.InteropServices.In()] bool vbCancel);

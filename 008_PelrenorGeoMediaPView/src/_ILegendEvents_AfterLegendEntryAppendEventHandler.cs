@@ -6,7 +6,6 @@ namespace Pelrenor.GeoMedia.PView {
     /// Delegate for after-append; the flag reports whether the append was cancelled.
     /// </summary>
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public delegate void _ILegendEvents_AfterLegendEntryAppendEventHandler(
                 [System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pobjLegendEntry, 
                 [System.Runtime.InteropServices.In()] bool vbCancelled);

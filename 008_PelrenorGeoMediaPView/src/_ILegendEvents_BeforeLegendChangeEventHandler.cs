@@ -6,7 +6,6 @@ namespace Pelrenor.GeoMedia.PView {
     /// Before delegates use an out flag, so every handler must assign pvbCancel before returning.
     /// </summary>
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public delegate void _ILegendEvents_BeforeLegendChangeEventHandler(
                 [System.Runtime.InteropServices.In()] short shChangeType, 
                 [System.Runtime.InteropServices.Out()] out bool pvbCancel);

@@ -6,7 +6,6 @@ namespace Pelrenor.GeoMedia.PView {
     /// Handler must assign pvbCancel; the change code says what would change.
     /// </summary>
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public delegate void _ILegendEvents_BeforeLegendEntryChangeEventHandler(
                 [System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] LegendEntry pobjLegendEntry, 
                 [System.Runtime.InteropServices.In()] short shChangeType, 

@@ -7,6 +7,5 @@ namespace Pelrenor.GeoMedia.PView {
     /// state they need.
     /// </summary>
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public delegate void _StyleDefinitionEvents_ChangeEventHandler();
 }

@@ -18,7 +18,7 @@ namespace Pelrenor.GeoMedia.PView
       {
         // Runs the finalizer's cleanup now. SuppressFinalize then keeps the collector from running
         // it a second time.
-        Finalize();
+        // Finalize(); -- C# forbids calling it directly (CS0245); no finalizer is declared here
         GC.SuppressFinalize(this);
       }
 

@@ -92,7 +92,7 @@ namespace Pelrenor.GeoMedia.PCSS
 
         public void Dispose()
         {
-            Finalize();
+            // Finalize(); -- C# forbids calling it directly (CS0245); no finalizer is declared here
             global::System.GC.SuppressFinalize(this);
         }
     }

@@ -1,4 +1,4 @@
-namespace Pelrenor.PelvoLio.PCSS {
+namespace Pelrenor.GeoMedia.PCSS {
     using System.Runtime.InteropServices;
     using System;
     using System.Reflection;
@@ -43,7 +43,7 @@ namespace Pelrenor.PelvoLio.PCSS {
         /// Get for PropertyGeodeticDatumVal.
         /// </summary>
         [DispId(1)]
-        Pelrenor.PelvoLio.PCSS.CSGeodeticDatumConstants GeodeticDatumVal {
+        Pelrenor.GeoMedia.PCSS.CSGeodeticDatumConstants GeodeticDatumVal {
             // The value comes back as a CSGeodeticDatumConstants enum. A number the server returns
             // that has no named member still arrives as that raw number, so a switch on this value
             // needs a default branch.
@@ -84,7 +84,7 @@ namespace Pelrenor.PelvoLio.PCSS {
         /// Get for PropertyEllipsoidVal.
         /// </summary>
         [DispId(3)]
-        Pelrenor.PelvoLio.PCSS.CSEllipsoidConstants EllipsoidVal {
+        Pelrenor.GeoMedia.PCSS.CSEllipsoidConstants EllipsoidVal {
             // DispId 3 has to stay paired with the setter below. Changing only one of the two
             // would split the property across two dispatch numbers.
             [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -292,7 +292,7 @@ namespace Pelrenor.PelvoLio.PCSS {
         /// Get for PropertyGeodeticDatumStrings.
         /// </summary>
         [DispId(14)]
-        Pelrenor.PelvoLio.PCSS.GeodeticDatumStrings GeodeticDatumStrings {
+        Pelrenor.GeoMedia.PCSS.GeodeticDatumStrings GeodeticDatumStrings {
             // This property is read only, so the collection cannot be replaced through it. The
             // Interface marshaling hands back a COM object wrapper, which can be null if the
             // server returns no object.
@@ -307,7 +307,7 @@ namespace Pelrenor.PelvoLio.PCSS {
         /// Get for PropertyEllipsoidStrings.
         /// </summary>
         [DispId(15)]
-        Pelrenor.PelvoLio.PCSS.EllipsoidStrings EllipsoidStrings {
+        Pelrenor.GeoMedia.PCSS.EllipsoidStrings EllipsoidStrings {
             // This property is read only and returns a COM interface wrapper.
             [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
             [DispId(15)]
@@ -339,7 +339,7 @@ namespace Pelrenor.PelvoLio.PCSS {
         /// Get for PropertyVerticalDatumVal.
         /// </summary>
         [DispId(17)]
-        Pelrenor.PelvoLio.PCSS.CSVerticalDatumConstants VerticalDatumVal {
+        Pelrenor.GeoMedia.PCSS.CSVerticalDatumConstants VerticalDatumVal {
             // The value is returned as a CSVerticalDatumConstants enum. Numbers that have no named
             // member still arrive unchanged.
             [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -357,7 +357,7 @@ namespace Pelrenor.PelvoLio.PCSS {
         /// Get for PropertyVerticalDatumStrings.
         /// </summary>
         [DispId(18)]
-        Pelrenor.PelvoLio.PCSS.DGMStringCollection VerticalDatumStrings {
+        Pelrenor.GeoMedia.PCSS.DGMStringCollection VerticalDatumStrings {
             // This property is read only. The collection is typed as DGMStringCollection, unlike
             // the two string collections above.
             [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -382,7 +382,7 @@ namespace Pelrenor.PelvoLio.PCSS {
         /// Get for PropertyLinks.
         /// </summary>
         [DispId(4)]
-        Pelrenor.PelvoLio.PCSS.Links Links {
+        Pelrenor.GeoMedia.PCSS.Links Links {
             // This accessor has no PreserveSig, so a failure HRESULT is raised as an exception.
             // The DispIds on this interface do not follow declaration order (Links is 4 and
             // TransLinks is 3). Reordering the members in source is harmless, but changing the
@@ -397,7 +397,7 @@ namespace Pelrenor.PelvoLio.PCSS {
         /// Get for PropertyTransLinks.
         /// </summary>
         [DispId(3)]
-        Pelrenor.PelvoLio.PCSS.TransLinks TransLinks {
+        Pelrenor.GeoMedia.PCSS.TransLinks TransLinks {
             // DispId 3 is lower than Links's DispId even though this property is declared after
             // it. A failure HRESULT is raised as an exception.
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -428,21 +428,21 @@ namespace Pelrenor.PelvoLio.PCSS {
         /// Method signature IsTransformationValid for interface Pelrenor.PelvoLio.PCSS.IGMAltCoordSystemPath
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-        void IsTransformationValid([In()] Pelrenor.PelvoLio.PCSS.CSPointConstants InputPointType, [In()] int InputSpaceID, [In()] Pelrenor.PelvoLio.PCSS.CSPointConstants OutputPointType, [In()] int OutputSpaceID, out bool IsValid);
+        void IsTransformationValid([In()] Pelrenor.GeoMedia.PCSS.CSPointConstants InputPointType, [In()] int InputSpaceID, [In()] Pelrenor.GeoMedia.PCSS.CSPointConstants OutputPointType, [In()] int OutputSpaceID, out bool IsValid);
         #endregion
         #region Method TransformPoints
         /// <summary>
         /// Method signature TransformPoints for interface Pelrenor.PelvoLio.PCSS.IGMAltCoordSystemPath
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-        void TransformPoints([In()] Pelrenor.PelvoLio.PCSS.CSPointConstants InputPointType, [In()] int InputSpaceID, [In()] Pelrenor.PelvoLio.PCSS.CSPointConstants OutputPointType, [In()] int OutputSpaceID, [In()] int Count, [In, Out()] ref System.Array Points);
+        void TransformPoints([In()] Pelrenor.GeoMedia.PCSS.CSPointConstants InputPointType, [In()] int InputSpaceID, [In()] Pelrenor.GeoMedia.PCSS.CSPointConstants OutputPointType, [In()] int OutputSpaceID, [In()] int Count, [In, Out()] ref System.Array Points);
         #endregion
         #region Method TransformPoint
         /// <summary>
         /// Method signature TransformPoint for interface Pelrenor.PelvoLio.PCSS.IGMAltCoordSystemPath
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-        void TransformPoint([In()] Pelrenor.PelvoLio.PCSS.CSPointConstants InputPointType, [In()] int InputSpaceID, [In()] Pelrenor.PelvoLio.PCSS.CSPointConstants OutputPointType, [In()] int OutputSpaceID, [In(), Out()] ref double X, [In(), Out()] ref double Y, [In(), Out()] ref double Z);
+        void TransformPoint([In()] Pelrenor.GeoMedia.PCSS.CSPointConstants InputPointType, [In()] int InputSpaceID, [In()] Pelrenor.GeoMedia.PCSS.CSPointConstants OutputPointType, [In()] int OutputSpaceID, [In(), Out()] ref double X, [In(), Out()] ref double Y, [In(), Out()] ref double Z);
         #endregion
         #region Method RecomputeInternalPaths
         /// <summary>
@@ -488,7 +488,7 @@ namespace Pelrenor.PelvoLio.PCSS {
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         [return: MarshalAs(UnmanagedType.Interface)]
-        Pelrenor.PelvoLio.PCSS.AltCoordSystemPath Item([In(), MarshalAs(UnmanagedType.BStr)] string Name);
+        Pelrenor.GeoMedia.PCSS.AltCoordSystemPath Item([In(), MarshalAs(UnmanagedType.BStr)] string Name);
         #endregion
         #region Method Delete
         /// <summary>

@@ -1,4 +1,4 @@
-namespace Pelrenor.PelvoLio.PCSS {
+namespace Pelrenor.GeoMedia.PCSS {
 
 using System;
 using System.Reflection;
@@ -194,10 +194,10 @@ public enum MatrixConstants {
  TypeLibTypeAttribute(TypeLibTypeFlags.FCanCreate),
  ClassInterfaceAttribute(ClassInterfaceType.None),
  ComImport]
-public class ObservationsClass : Pelrenor.PelvoLio.PCSS.DGMObservations, Observations, System.Collections.IEnumerable {
+public class ObservationsClass : Pelrenor.GeoMedia.PCSS.DGMObservations, Observations, System.Collections.IEnumerable {
     [MethodImpl(MethodImplOptions.InternalCall), DispId(1610743811)]
     [return: MarshalAs(UnmanagedType.Interface)]
-    virtual public extern Pelrenor.PelvoLio.PCSS.Observation Add();
+    virtual public extern Pelrenor.GeoMedia.PCSS.Observation Add();
 
     /// <summary>
     /// The index is passed as a VARIANT, so any value that fits in a VARIANT may be given; what it
@@ -211,7 +211,7 @@ public class ObservationsClass : Pelrenor.PelvoLio.PCSS.DGMObservations, Observa
 
     [MethodImpl(MethodImplOptions.InternalCall), DispId(0)]
     [return: MarshalAs(UnmanagedType.Interface)]
-    virtual public extern Pelrenor.PelvoLio.PCSS.Observation Item([In, MarshalAs(UnmanagedType.Struct)] object index);
+    virtual public extern Pelrenor.GeoMedia.PCSS.Observation Item([In, MarshalAs(UnmanagedType.Struct)] object index);
 
     [MethodImpl(MethodImplOptions.InternalCall), DispId(-4), TypeLibFunc(TypeLibFuncFlags.FHidden)]
     [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=1.0.5000.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
@@ -227,28 +227,28 @@ public class ObservationsClass : Pelrenor.PelvoLio.PCSS.DGMObservations, Observa
  TypeLibTypeAttribute(TypeLibTypeFlags.FCanCreate),
  ClassInterfaceAttribute(ClassInterfaceType.None),
  ComImport]
-public class LeastSquaresClass : Pelrenor.PelvoLio.PCSS.DGMLeastSquares, LeastSquares {
+public class LeastSquaresClass : Pelrenor.GeoMedia.PCSS.DGMLeastSquares, LeastSquares {
     [MethodImpl(MethodImplOptions.InternalCall), DispId(1610743852)]
-    virtual public extern void CopyTo([In, MarshalAs(UnmanagedType.Interface)] Pelrenor.PelvoLio.PCSS.LeastSquares LeastSquaresDest);
+    virtual public extern void CopyTo([In, MarshalAs(UnmanagedType.Interface)] Pelrenor.GeoMedia.PCSS.LeastSquares LeastSquaresDest);
 
     /// <summary>
     /// The result comes back through the out parameter, not as a return value.
     /// </summary>
     [MethodImpl(MethodImplOptions.InternalCall), DispId(1610743853)]
-    virtual public extern void IsTransformationValid([In] Pelrenor.PelvoLio.PCSS.CSPointConstants InputPointType, [In] int InputSpaceID, [In] Pelrenor.PelvoLio.PCSS.CSPointConstants OutputPointType, [In] int OutputSpaceID, out bool IsValid);
+    virtual public extern void IsTransformationValid([In] Pelrenor.GeoMedia.PCSS.CSPointConstants InputPointType, [In] int InputSpaceID, [In] Pelrenor.GeoMedia.PCSS.CSPointConstants OutputPointType, [In] int OutputSpaceID, out bool IsValid);
 
     /// <summary>
     /// Points is passed by reference in both directions: the COM side reads Count points and writes
     /// the transformed values back into the same array.
     /// </summary>
     [MethodImpl(MethodImplOptions.InternalCall), DispId(1610743854)]
-    virtual public extern void TransformPoints([In] Pelrenor.PelvoLio.PCSS.CSPointConstants InputPointType, [In] int InputSpaceID, [In] Pelrenor.PelvoLio.PCSS.CSPointConstants OutputPointType, [In] int OutputSpaceID, [In] int Count, [In] [Out] ref Array Points);
+    virtual public extern void TransformPoints([In] Pelrenor.GeoMedia.PCSS.CSPointConstants InputPointType, [In] int InputSpaceID, [In] Pelrenor.GeoMedia.PCSS.CSPointConstants OutputPointType, [In] int OutputSpaceID, [In] int Count, [In] [Out] ref Array Points);
 
     /// <summary>
     /// X, Y and Z are both input and output; their values are replaced in place.
     /// </summary>
     [MethodImpl(MethodImplOptions.InternalCall), DispId(1610743855)]
-    virtual public extern void TransformPoint([In] Pelrenor.PelvoLio.PCSS.CSPointConstants InputPointType, [In] int InputSpaceID, [In] Pelrenor.PelvoLio.PCSS.CSPointConstants OutputPointType, [In] int OutputSpaceID, [In] [Out] ref double X, [In] [Out] ref double Y, [In] [Out] ref double Z);
+    virtual public extern void TransformPoint([In] Pelrenor.GeoMedia.PCSS.CSPointConstants InputPointType, [In] int InputSpaceID, [In] Pelrenor.GeoMedia.PCSS.CSPointConstants OutputPointType, [In] int OutputSpaceID, [In] [Out] ref double X, [In] [Out] ref double Y, [In] [Out] ref double Z);
 
     [MethodImpl(MethodImplOptions.InternalCall), DispId(1610743856)]
     virtual public extern void CalculateTransformation();

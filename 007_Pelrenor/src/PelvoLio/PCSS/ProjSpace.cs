@@ -1,4 +1,4 @@
-namespace Pelrenor.PelvoLio.PCSS
+namespace Pelrenor.GeoMedia.PCSS
 {
     using System;
     using System.Runtime.CompilerServices;

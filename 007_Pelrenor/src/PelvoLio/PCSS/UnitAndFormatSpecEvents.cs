@@ -1,6 +1,6 @@
 #pragma warning disable 1591
 
-namespace Pelrenor.PelvoLio.PCSS
+namespace Pelrenor.GeoMedia.PCSS
 {
 
     using System;
@@ -28,7 +28,5 @@ namespace Pelrenor.PelvoLio.PCSS
     /// Handler type for the Change event; hidden from COM, so only .NET subscribers use it.
     /// </summary>
     [ComVisible(false)]
-    [DefaultMember("Invoke")]
-    [TypeLibType(((short)(TypeLibTypeFlags.FHidden)))]
     public delegate void UnitAndFormatSpecEvents_ChangeEventHandler();
 }

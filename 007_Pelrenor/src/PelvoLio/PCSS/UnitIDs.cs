@@ -1,6 +1,6 @@
 #pragma warning disable 1591
 
-namespace Pelrenor.PelvoLio.PCSS
+namespace Pelrenor.GeoMedia.PCSS
 {
 
     using System;

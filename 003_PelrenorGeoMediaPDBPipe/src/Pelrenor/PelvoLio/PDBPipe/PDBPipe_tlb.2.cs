@@ -1,6 +1,6 @@
 #pragma warning disable 1591
 
-namespace Pelrenor.PelvoLio.PDBPipe {
+namespace Pelrenor.GeoMedia.PDBPipe {
     
     
     /// <summary>

@@ -1,4 +1,4 @@
-namespace Pelrenor.PelvoLio.PDBPipe
+namespace Pelrenor.GeoMedia.PDBPipe
 {
     using System;
     using System.Runtime.CompilerServices;
@@ -21,7 +21,7 @@ namespace Pelrenor.PelvoLio.PDBPipe
         /// AfterAppend receives the same flag.
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall)]
-        void BeforeAppend([In(), MarshalAs(UnmanagedType.Interface)] GRecordset pGRecordset, out bool vbCanceled);
+        void BeforeAppend([In(), MarshalAs(UnmanagedType.Interface)] GRecordset pGRecordset, ref bool vbCanceled);
         
         /// <summary>
         /// vbCanceled reports whether a BeforeAppend handler vetoed the append, so handlers should
@@ -34,7 +34,7 @@ namespace Pelrenor.PelvoLio.PDBPipe
         /// Setting vbCanceled to true vetoes removing this recordset.
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall)]
-        void BeforeRemove([In(), MarshalAs(UnmanagedType.Interface)] GRecordset pGRecordset, out bool vbCanceled);
+        void BeforeRemove([In(), MarshalAs(UnmanagedType.Interface)] GRecordset pGRecordset, ref bool vbCanceled);
         
         /// <summary>
         /// vbCanceled reports whether the removal was vetoed in BeforeRemove.
@@ -48,7 +48,6 @@ namespace Pelrenor.PelvoLio.PDBPipe
     ///             delegate.
     /// </para>
     /// </summary>
-    [TypeLibType(16)]
     [ComVisibleAttribute(false)]
     public delegate void _GMRecordsetsEvents_AfterAppendEventHandler([In()] bool vbCanceled, [In(), MarshalAs(UnmanagedType.Interface)] GRecordset pGRecordset);
 
@@ -58,7 +57,6 @@ namespace Pelrenor.PelvoLio.PDBPipe
     /// </para>
     /// </summary>
     [ComVisibleAttribute(false)]
-    [TypeLibType(16)]
     public delegate void _GMRecordsetsEvents_AfterRemoveEventHandler([In()] bool vbCanceled, [In(), MarshalAs(UnmanagedType.Interface)] GRecordset pGRecordset);
     
     /// <summary>
@@ -66,7 +64,6 @@ namespace Pelrenor.PelvoLio.PDBPipe
     ///             delegate.
     /// </para>
     /// </summary>
-    [TypeLibType(16)]
     [ComVisibleAttribute(false)]
     public delegate void _GMRecordsetsEvents_BeforeAppendEventHandler([In(), MarshalAs(UnmanagedType.Interface)] GRecordset pGRecordset, out bool vbCanceled);
 
@@ -75,7 +72,6 @@ namespace Pelrenor.PelvoLio.PDBPipe
     ///             delegate.
     /// </para>
     /// </summary>
-    [TypeLibType(16)]
     [ComVisibleAttribute(false)]
     public delegate void _GMRecordsetsEvents_BeforeRemoveEventHandler([In(), MarshalAs(UnmanagedType.Interface)] GRecordset pGRecordset, out bool vbCanceled);
     
@@ -163,7 +159,7 @@ namespace Pelrenor.PelvoLio.PDBPipe
         /// processed; setting the out flag to true asks it to stop before the remaining records.
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall)]
-        void RecordProcessed([In()] int NumberOfRecordsProcessed, out bool pvbCancelRemainingRecords);
+        void RecordProcessed([In()] int NumberOfRecordsProcessed, ref bool pvbCancelRemainingRecords);
     }
     
     /// <summary>
@@ -171,7 +167,6 @@ namespace Pelrenor.PelvoLio.PDBPipe
     ///             delegate.
     /// </para>
     /// </summary>
-    [TypeLibType(16)]
     [ComVisibleAttribute(false)]
     public delegate void _IndexCachePipeEvents_RecordProcessedEventHandler([In()] int NumberOfRecordsProcessed, out bool pvbCancelRemainingRecords);
     

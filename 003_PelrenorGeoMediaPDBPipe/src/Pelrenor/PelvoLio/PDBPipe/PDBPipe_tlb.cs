@@ -1,4 +1,4 @@
-namespace Pelrenor.PelvoLio.PDBPipe
+namespace Pelrenor.GeoMedia.PDBPipe
 {
     using System;
     using System.Runtime.InteropServices;

@@ -1,4 +1,4 @@
-namespace Pelrenor.PelvoLio.PClient
+namespace Pelrenor.GeoMedia.PClient
 {
     using System.Runtime.InteropServices;
 

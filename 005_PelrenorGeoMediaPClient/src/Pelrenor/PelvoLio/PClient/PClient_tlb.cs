@@ -1,10 +1,10 @@
-namespace Pelrenor.PelvoLio.PClient
+namespace Pelrenor.GeoMedia.PClient
 {
     using System;
     using System.Runtime.CompilerServices;
     using System.Runtime.InteropServices;
     using System.Security.Permissions;
-    using Pelrenor.PelvoLio.PCSS;
+    using Pelrenor.GeoMedia.PCSS;
 
     /// <summary>
     /// ComImport with no class interface: every member is extern and dispatched to the registered
@@ -176,19 +176,19 @@ namespace Pelrenor.PelvoLio.PClient
         /// single typed values. Callers must unpack each variant before use.
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60030004)]
-        public virtual extern bool FindAllSnapPoints([MarshalAs(UnmanagedType.IDispatch), In] object locatedObject, [In, MarshalAs(UnmanagedType.Interface)] Pelrenor.PelvoLio.PBasic.point point, [MarshalAs(UnmanagedType.IDispatch)] out object parentGeometry, [MarshalAs(UnmanagedType.Interface)] out Pelrenor.PelvoLio.PBasic.GeometryCollection snapGeometry, [MarshalAs(UnmanagedType.Interface)] out Pelrenor.PelvoLio.PBasic.Points snapPoint, [MarshalAs(UnmanagedType.Struct)] out object snapType, [MarshalAs(UnmanagedType.Struct)] out object snapDistance, [MarshalAs(UnmanagedType.Struct)] out object keyPointIndex, [MarshalAs(UnmanagedType.Struct)] out object keyPointTotalIndex);
+        public virtual extern bool FindAllSnapPoints([MarshalAs(UnmanagedType.IDispatch), In] object locatedObject, [In, MarshalAs(UnmanagedType.Interface)] Pelrenor.GeoMedia.PBasic.point point, [MarshalAs(UnmanagedType.IDispatch)] out object parentGeometry, [MarshalAs(UnmanagedType.Interface)] out Pelrenor.GeoMedia.PBasic.GeometryCollection snapGeometry, [MarshalAs(UnmanagedType.Interface)] out Pelrenor.GeoMedia.PBasic.Points snapPoint, [MarshalAs(UnmanagedType.Struct)] out object snapType, [MarshalAs(UnmanagedType.Struct)] out object snapDistance, [MarshalAs(UnmanagedType.Struct)] out object keyPointIndex, [MarshalAs(UnmanagedType.Struct)] out object keyPointTotalIndex);
         /// <summary>
         /// Returns whether a snap was found. The out values are only meaningful when it returns
         /// true. snapLine is optional and may come back empty when the snap is not along a line.
         /// </summary>
         [DispId(0x60030005), MethodImpl(MethodImplOptions.InternalCall)]
-        public virtual extern bool SnapToLocatedObject([MarshalAs(UnmanagedType.IDispatch), In] object locatedObject, [In, MarshalAs(UnmanagedType.Interface)] Pelrenor.PelvoLio.PBasic.point point, [MarshalAs(UnmanagedType.IDispatch)] out object parentGeometry, [MarshalAs(UnmanagedType.IDispatch)] out object snapGeometry, [MarshalAs(UnmanagedType.Interface)] out Pelrenor.PelvoLio.PBasic.point snapPoint, out int snapType, out double snapDistance, out int keyPointIndex, out int keyPointTotalIndex, [MarshalAs(UnmanagedType.Struct), Optional] out object snapLine);
+        public virtual extern bool SnapToLocatedObject([MarshalAs(UnmanagedType.IDispatch), In] object locatedObject, [In, MarshalAs(UnmanagedType.Interface)] Pelrenor.GeoMedia.PBasic.point point, [MarshalAs(UnmanagedType.IDispatch)] out object parentGeometry, [MarshalAs(UnmanagedType.IDispatch)] out object snapGeometry, [MarshalAs(UnmanagedType.Interface)] out Pelrenor.GeoMedia.PBasic.point snapPoint, out int snapType, out double snapDistance, out int keyPointIndex, out int keyPointTotalIndex, [MarshalAs(UnmanagedType.Struct), Optional] out object snapLine);
         /// <summary>
         /// Same contract as SnapToLocatedObject, but it starts from a bare geometry, so there is no
         /// located object and no parent geometry to report.
         /// </summary>
         [DispId(0x60030006), MethodImpl(MethodImplOptions.InternalCall)]
-        public virtual extern bool SnapToGeometry([MarshalAs(UnmanagedType.IDispatch), In] object Geometry, [In, MarshalAs(UnmanagedType.Interface)] Pelrenor.PelvoLio.PBasic.point point, [MarshalAs(UnmanagedType.IDispatch)] out object snapGeometry, [MarshalAs(UnmanagedType.Interface)] out Pelrenor.PelvoLio.PBasic.point snapPoint, out int snapType, out double snapDistance, out int keyPointIndex, out int keyPointTotalIndex, [MarshalAs(UnmanagedType.Struct), Optional] out object snapLine);
+        public virtual extern bool SnapToGeometry([MarshalAs(UnmanagedType.IDispatch), In] object Geometry, [In, MarshalAs(UnmanagedType.Interface)] Pelrenor.GeoMedia.PBasic.point point, [MarshalAs(UnmanagedType.IDispatch)] out object snapGeometry, [MarshalAs(UnmanagedType.Interface)] out Pelrenor.GeoMedia.PBasic.point snapPoint, out int snapType, out double snapDistance, out int keyPointIndex, out int keyPointTotalIndex, [MarshalAs(UnmanagedType.Struct), Optional] out object snapLine);
     }
 
     public enum SnapTypeConstants

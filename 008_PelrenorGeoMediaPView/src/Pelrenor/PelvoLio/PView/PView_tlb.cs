@@ -3,7 +3,7 @@ using System.Runtime.InteropServices;
 using System.Runtime.CompilerServices;
 using System.Collections;
 
-namespace Pelrenor.PelvoLio.PView
+namespace Pelrenor.GeoMedia.PView
 {
 	[ComImport]
 	[Guid("09713452-9D72-11D5-9283-0000E22B9EF0")]
@@ -29,7 +29,7 @@ namespace Pelrenor.PelvoLio.PView
 		public virtual extern void Delete([In, MarshalAs(UnmanagedType.Struct)] object vIndex);
 	}
 }
-namespace Pelrenor.PelvoLio.PView
+namespace Pelrenor.GeoMedia.PView
 {
 	[Guid("09713477-9D72-11D5-9283-0000E22B9EF0")]
 	public abstract class StylePropertyConstants
@@ -515,7 +515,7 @@ namespace Pelrenor.PelvoLio.PView
 		public const string gmgroPropertyTransparentPixelValues =  "TransparentPixelValues";
 	}
 }
-namespace Pelrenor.PelvoLio.PView
+namespace Pelrenor.GeoMedia.PView
 {
 	[Guid("0971345C-9D72-11D5-9283-0000E22B9EF0")]
 	public enum StylePurposeConstants : int
@@ -543,7 +543,7 @@ namespace Pelrenor.PelvoLio.PView
 		gmgroPurposeCollection = 4096
 	}
 }
-namespace Pelrenor.PelvoLio.PView
+namespace Pelrenor.GeoMedia.PView
 {
 	[Guid("09713478-9D72-11D5-9283-0000E22B9EF0")]
 	public abstract class StyleRendererNameConstants
@@ -603,7 +603,7 @@ namespace Pelrenor.PelvoLio.PView
 		public const string gmgroRendererNameImage =  "Image";
 	}
 }
-namespace Pelrenor.PelvoLio.PView
+namespace Pelrenor.GeoMedia.PView
 {
 	[Guid("09713479-9D72-11D5-9283-0000E22B9EF0")]
 	public enum StyleRotationOptionConstants : int
@@ -623,7 +623,7 @@ namespace Pelrenor.PelvoLio.PView
 		gmgroAlwaysKeepUpright = 7
 	}
 }
-namespace Pelrenor.PelvoLio.PView
+namespace Pelrenor.GeoMedia.PView
 {
 	[Guid("09713495-9D72-11D5-9283-0000E22B9EF0")]
 	public enum StyleSequenceTypeConstants : int
@@ -659,7 +659,7 @@ namespace Pelrenor.PelvoLio.PView
 		gmgroSequenceTypeCustom = 32767
 	}
 }
-namespace Pelrenor.PelvoLio.PView
+namespace Pelrenor.GeoMedia.PView
 {
 	[Guid("0971349B-9D72-11D5-9283-0000E22B9EF0")]
 	public enum StyleSequenceUnitModeConstants : int
@@ -699,7 +699,7 @@ namespace Pelrenor.PelvoLio.PView
 		public virtual extern void GetStyleHelpInformation([In, MarshalAs(UnmanagedType.BStr)] string bstrStyleType, [In, MarshalAs(UnmanagedType.BStr)] string bstrControlType, [Out, MarshalAs(UnmanagedType.BStr)] out string pbstrHelpFileName, out int plHelpID);
 	}
 }
-namespace Pelrenor.PelvoLio.PView
+namespace Pelrenor.GeoMedia.PView
 {
 	[Guid("0971348F-9D72-11D5-9283-0000E22B9EF0")]
 	public enum StyleStaggerDirectionConstants : int
@@ -709,7 +709,7 @@ namespace Pelrenor.PelvoLio.PView
 		gmgroStaggerDirectionY = 1
 	}
 }
-namespace Pelrenor.PelvoLio.PView
+namespace Pelrenor.GeoMedia.PView
 {
 	[Guid("0971348E-9D72-11D5-9283-0000E22B9EF0")]
 	public abstract class StyleSymbolConstants
@@ -811,7 +811,7 @@ namespace Pelrenor.PelvoLio.PView
 		public const string gmgroSymbolFilledStar =  "16";
 	}
 }
-namespace Pelrenor.PelvoLio.PView
+namespace Pelrenor.GeoMedia.PView
 {
 	[Guid("09713491-9D72-11D5-9283-0000E22B9EF0")]
 	public enum StyleTextJustificationConstants : int
@@ -823,7 +823,7 @@ namespace Pelrenor.PelvoLio.PView
 		gmgroTextJustificationRight = 3
 	}
 }
-namespace Pelrenor.PelvoLio.PView
+namespace Pelrenor.GeoMedia.PView
 {
 	[Guid("097134E0-9D72-11D5-9283-0000E22B9EF0")]
 	public enum StyleTransitionTypeConstants : int
@@ -835,7 +835,7 @@ namespace Pelrenor.PelvoLio.PView
 		gmgroTransitionTypeRampColor = 2
 	}
 }
-namespace Pelrenor.PelvoLio.PView
+namespace Pelrenor.GeoMedia.PView
 {
 	public abstract class StyleTransparentConstant
 	{
@@ -843,7 +843,7 @@ namespace Pelrenor.PelvoLio.PView
 		public const int gmsRGBTransparent = -2;
 	}
 }
-namespace Pelrenor.PelvoLio.PView
+namespace Pelrenor.GeoMedia.PView
 {
 	[Guid("0971347B-9D72-11D5-9283-0000E22B9EF0")]
 	public enum StyleUnitTypeConstants : int
@@ -879,7 +879,7 @@ namespace Pelrenor.PelvoLio.PView
 		public virtual extern IEnumerator GetEnumerator();
 	}
 }
-namespace Pelrenor.PelvoLio.PView
+namespace Pelrenor.GeoMedia.PView
 {
 	[ComImport]
 	[Guid("0971349F-9D72-11D5-9283-0000E22B9EF0")]

@@ -1,11 +1,11 @@
-namespace Pelrenor.PelvoLio.PView {
+namespace Pelrenor.GeoMedia.PView {
 	using System.Runtime.CompilerServices;
 	using System.Runtime.InteropServices;
 	
 	[ComImport()]
 	[GuidAttribute("0E5F5491-A537-11CF-BEEF-08003601E3E7")]
 	[ClassInterfaceAttribute(ClassInterfaceType.None)]
-	[ComSourceInterfacesAttribute(typeof(Pelrenor.PelvoLio.PView.IGMLegendEntryEvents))]
+	[ComSourceInterfacesAttribute(typeof(Pelrenor.GeoMedia.PView.IGMLegendEntryEvents))]
 	[TypeLibTypeAttribute(((System.Int16)(2)))]
 	public class LegendEntriesClass : _DGMLegendEntries, LegendEntries, IGMLegendEntryEvents_Event, IGMLegendEntries, System.Collections.IEnumerable {
 		
@@ -212,7 +212,7 @@ namespace Pelrenor.PelvoLio.PView {
 	[ComImport()]
 	[GuidAttribute("C78A2622-9165-11CF-BED2-08003601E3E7")]
 	[ClassInterfaceAttribute(ClassInterfaceType.None)]
-	[ComSourceInterfacesAttribute(typeof(Pelrenor.PelvoLio.PView._ILegendEvents))]
+	[ComSourceInterfacesAttribute(typeof(Pelrenor.GeoMedia.PView._ILegendEvents))]
 	[TypeLibTypeAttribute(((System.Int16)(2)))]
 	public class LegendClass : _DGMLegend, Legend, _ILegendEvents_Event {
 		
@@ -328,7 +328,7 @@ namespace Pelrenor.PelvoLio.PView {
 		/// Typed against the GDO recordset interface from a separate namespace.
 		/// </summary>
 		[DispId(3)]
-		Pelrenor.PelvoLio.GDO.GRecordset Recordset {
+		Pelrenor.GeoMedia.PDBPipe.GRecordset Recordset {
 			[TypeLibFunc(((System.Int16)(64)))]
 			[DispId(3)]
 			[return: MarshalAs(UnmanagedType.Interface)]
