@@ -1036,7 +1036,7 @@ StartNewProject_err:
         path = System.Reflection.Assembly.GetExecutingAssembly.Location
         ' ictr is the 1-based position of the last backslash, and Substring(0, ictr - 1) keeps the
         ' folder without it. For "C:\Wiz\Wiz.dll" ictr is 7 and the folder is "C:\Wiz".
-        ictr = InStrRev(path, "\")
+        ictr = InStrRev(Replace(path, "/", "\"), "\")
 
         'Create Templates path in VS80 environment...  NOTE:  tempalte files must be installed under VS80 "Templates" sub-dir for this to work
         If ProjectType = 0 Then
@@ -1176,7 +1176,7 @@ StartNewProject_err:
         If IsMapViewListener Then
             'Copy the Axevent_ocx.dll into the bin directory
             path = System.Reflection.Assembly.GetExecutingAssembly.Location
-            ictr = InStrRev(path, "\")
+            ictr = InStrRev(Replace(path, "/", "\"), "\")
             tmppath1 = AppendSlash((path.Substring(0, ictr - 1)))
             tmppath1 = tmppath1 & "..\Program\" & szFile
 

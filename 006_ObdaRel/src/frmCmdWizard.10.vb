@@ -217,7 +217,7 @@ Partial Friend Class frmCmdWizard
 		sLangID = VB.Left(sLangID, 2)
 		duplicate = VB.Right(sLangID, 1)
 		vAssemblyLocation = System.Reflection.Assembly.GetExecutingAssembly.Location
-		lDotNetPos = InStrRev(vAssemblyLocation, "\")
+		lDotNetPos = InStrRev(Replace(vAssemblyLocation, "/", "\"), "\")
 		' InStrRev is 1-based, so pos - 1 is the length up to the last backslash, and that
 		' backslash is left out. For example, "C:\a\b.dll" gives 5, then Substring(0, 4) gives
 		' "C:\a".

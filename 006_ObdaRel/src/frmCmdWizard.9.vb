@@ -73,7 +73,7 @@ Partial Friend Class frmCmdWizard
             ' - 1) keeps everything before it. For example, "C:\Wiz\bin\x.dll" has its last
             ' "\" at position 11, which gives "C:\Wiz\bin". A path with no backslash gives
             ' nPos = 0, so Substring throws and the error handler runs.
-            Dim nPos As Integer = InStrRev(szAssemblyLoc, "\")
+            Dim nPos As Integer = InStrRev(Replace(szAssemblyLoc, "/", "\"), "\")
             Dim szCmdWizProgramDir As String = szAssemblyLoc.Substring(0, nPos - 1)
 
             ' The same trim applied to the bin folder yields its parent. "D:\Proj\Foo\bin"
