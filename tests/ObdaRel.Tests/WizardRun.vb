@@ -4,6 +4,9 @@ Imports System.Windows.Forms
 Imports ObdaRel
 Imports VisualStudio
 
+' The wizard's windows run on one thread at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' Runs the wizard as the Visual Studio stand-in does (Connect.OnConnection, Exec, OnDisconnection)
 ' and drives it from window timers: a script runs on the open wizard, and every message box that
 ' appears meanwhile is recorded and answered with Answer.
@@ -51,6 +54,17 @@ Friend Class WizardRun
         starter.Stop()
         If failure IsNot Nothing Then Throw New Exception("Wizard script failed", failure)
     End Sub
+
+    ' A text of the wizard's string table (ObdaRel.StringTable.txt), as its LoadResString calls give it.
+    Public Shared Function Text(ByVal id As Integer) As String
+        Using reader As New IO.StreamReader(GetType(Connect).Assembly.GetManifestResourceStream("ObdaRel.StringTable.txt"))
+            Dim line As String = reader.ReadLine()
+            Do Until line.StartsWith(id & vbTab)
+                line = reader.ReadLine()
+            Loop
+            Return line.Substring(line.IndexOf(vbTab) + 1).Replace("\n", vbCrLf)
+        End Using
+    End Function
 
     Public Sub Disconnect()
         Connect.OnDisconnection(Extensibility.ext_DisconnectMode.ext_dm_HostShutdown, New Object() {})
