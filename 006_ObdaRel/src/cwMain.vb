@@ -371,7 +371,7 @@ DoesFileExist_Error:
 		Dim bUncommentNestedString As Boolean
 	End Structure
 ''' <summary>
-''' Returns everything up to and including the last backslash. sPath is consumed through ByRef. For
+''' Returns everything up to and including the last backslash (or slash). sPath is consumed through ByRef. For
 ''' "C:\a\b.txt" this returns "C:\a\" and leaves sPath as "b.txt". A path with no backslash returns
 ''' "".
 ''' </summary>
@@ -381,7 +381,7 @@ Public Function GetDirName(ByRef sPath As String) As String
     Dim bEnd As Boolean
     sTempo = ""
     Do 
-        nCar = VB.InStr(sPath, "\")
+        nCar = VB.InStr(Replace(sPath, "/", "\"), "\")
         If nCar Then
             bEnd = False
             sTempo = sTempo & VB.Left(sPath, nCar)
@@ -514,7 +514,7 @@ Public Function GetFileName(ByRef sPath As String) As String
     sRest = sPath
     Do 
 
-        nCar = VB.InStr(sRest, "\")              ' Get first slash.
+        nCar = VB.InStr(Replace(sRest, "/", "\"), "\")              ' Get first slash.
         If nCar Then
             bEnd = False
             sRest = VB.Right(sRest, VB.Len(sRest) - nCar)

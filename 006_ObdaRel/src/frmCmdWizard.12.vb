@@ -474,7 +474,7 @@ ErrorHandler:
 	''' </summary>
 	Private Function getfiletitle(ByVal strCurrPltsetfile As String)
 		Dim strBuffer As String
-		strBuffer = strCurrPltsetfile
+		strBuffer = Replace(strCurrPltsetfile, "/", "\")
 		Do While InStr(strBuffer, "\") <> 0
 			strBuffer = VB.Right(strBuffer, Len(strBuffer) - InStr(strBuffer, "\"))
 		Loop
