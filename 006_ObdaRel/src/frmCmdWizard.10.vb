@@ -89,8 +89,8 @@ Partial Friend Class frmCmdWizard
 				txtLMCustomBMPName.Focus()
 				Exit Sub
 			End If
-			mobjBitmapMgr.LMBMPFilename = cwMain.GetFileName(txtLMCustomBMPName.Text)
-			loc = cwMain.GetDirName(txtLMCustomBMPName.Text)
+			mobjBitmapMgr.LMBMPFilename = cwMain.GetFileName((txtLMCustomBMPName.Text))
+			loc = cwMain.GetDirName((txtLMCustomBMPName.Text))
 			If loc <> "" Then
 				mobjBitmapMgr.LMBitmapLocation = loc
 			Else
@@ -132,8 +132,8 @@ Partial Friend Class frmCmdWizard
 				txtSCCustomBMPName.Focus()
 				Exit Sub
 			End If
-			mobjBitmapMgr.SCBMPFilename = cwMain.GetFileName(txtSCCustomBMPName.Text)
-			loc = cwMain.GetDirName(txtSCCustomBMPName.Text)
+			mobjBitmapMgr.SCBMPFilename = cwMain.GetFileName((txtSCCustomBMPName.Text))
+			loc = cwMain.GetDirName((txtSCCustomBMPName.Text))
 			If loc <> "" Then
 				mobjBitmapMgr.SCBitmapLocation = loc
 			Else
@@ -175,8 +175,8 @@ Partial Friend Class frmCmdWizard
 				txtSMCustomBMPName.Focus()
 				Exit Sub
 			End If
-			mobjBitmapMgr.SMBMPFilename = cwMain.GetFileName(txtSMCustomBMPName.Text)
-			loc = cwMain.GetDirName(txtSMCustomBMPName.Text)
+			mobjBitmapMgr.SMBMPFilename = cwMain.GetFileName((txtSMCustomBMPName.Text))
+			loc = cwMain.GetDirName((txtSMCustomBMPName.Text))
 			If loc <> "" Then
 				mobjBitmapMgr.SMBitmapLocation = loc
 			Else

@@ -278,22 +278,22 @@ ErrorHandler:
                         Exit Sub
                     End If
                     On Error GoTo 0
-                    ' "NotAMapViewListener" maps to 0, and numeric text 1 to 6 maps to the same
-                    ' number. Other numbers leave the type at its previous value.
+                    ' The names that the .xml writer uses (GeneralMgrClass) map to 0 to 6. Other
+                    ' text leaves the type at its previous value.
                     Select Case (cmdCommandPriority)
                         Case "NotAMapViewListener"
                             csViewListenerCommandType = 0
-                        Case 1
+                        Case "TrackerCommand"
                             csViewListenerCommandType = 1
-                        Case 2
+                        Case "SelectionCommand"
                             csViewListenerCommandType = 2
-                        Case 3
+                        Case "PlacementCommand"
                             csViewListenerCommandType = 3
-                        Case 4
+                        Case "EditCommand"
                             csViewListenerCommandType = 4
-                        Case 5
+                        Case "ViewChangeCommand"
                             csViewListenerCommandType = 5
-                        Case 6
+                        Case "DefineSubviewCommand"
                             csViewListenerCommandType = 6
                         Case Else
 

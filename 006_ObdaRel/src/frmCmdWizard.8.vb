@@ -569,8 +569,8 @@ ErrHandler:
 				Exit Sub
 			Else
 				'Find and set the BMPFileName and BitmapLocation properties.
-				mobjBitmapMgr.SCBMPFilename = GetFileName(txtSCCustomBMPName.Text)
-				sDirName = GetDirName(txtSCCustomBMPName.Text)
+				mobjBitmapMgr.SCBMPFilename = GetFileName((txtSCCustomBMPName.Text))
+				sDirName = GetDirName((txtSCCustomBMPName.Text))
 				If sDirName <> "" Then
 					mobjBitmapMgr.SCBitmapLocation = sDirName
 				Else
@@ -609,8 +609,8 @@ ErrHandler:
 				Exit Sub
 			Else
 				'Find and set the BMPFileName and BitmapLocation properties.
-				mobjBitmapMgr.SMBMPFilename = GetFileName(txtSMCustomBMPName.Text)
-				sDirName = GetDirName(txtSMCustomBMPName.Text)
+				mobjBitmapMgr.SMBMPFilename = GetFileName((txtSMCustomBMPName.Text))
+				sDirName = GetDirName((txtSMCustomBMPName.Text))
 				If sDirName <> "" Then
 					mobjBitmapMgr.SMBitmapLocation = sDirName
 				Else

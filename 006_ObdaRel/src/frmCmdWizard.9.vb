@@ -85,7 +85,7 @@ Partial Friend Class frmCmdWizard
             ' The installer path is relative to the wizard's own assembly folder. /prod and
             ' /cmdset take the application name from the intro frame and the class name from
             ' the command name box.
-            Dim syscommand As String = szCmdWizProgramDir & "\..\Program\InstallAppcmd.exe" & " /s /prod " & mobjGenMgr.ApplicationName & " /cmdset " & mobjClassMgr.Classname & " /loc " & szDestDir & " /dll" & szDestDir
+            Dim syscommand As String = szCmdWizProgramDir & "\..\Program\InstallAppcmd.exe" & " /s /prod " & mobjGenMgr.ApplicationName & " /cmdset " & mobjClassMgr.Classname & " /loc " & szDestDir & " /dll " & szDestDir
             ' Errors from Shell are swallowed here, so a missing installer does not stop the
             ' source files from being generated. Wait is False, so generation continues while
             ' the installer runs.
@@ -838,7 +838,7 @@ ErrorHandler:
     Private Sub frmCmdWizard_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
 
         ' Focus moves to Next only while the intro frame is the active picture.
-        If mctlActivePicture.Equals(picIntro.Image) = True Then
+        If mctlActivePicture.Equals(picIntro) = True Then
             ' Give focus to the Next push button
             cmdIntroNext.Focus()
         End If
