@@ -23,6 +23,9 @@ namespace Pelrenor.GeoMedia.GMEventControlLib
         /// DispId. Because of PreserveSig, the int return is the raw HRESULT and a failure is not
         /// thrown as an exception. Callers must check the value themselves.
         /// </summary>
+        [DispId(1)]
+        public virtual extern int HesitationTime { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         [DispId(2)]
         public virtual extern int RemoveMapView([MarshalAs(UnmanagedType.Interface)] GMMapView MapviewDispatch);
@@ -131,6 +134,9 @@ namespace Pelrenor.GeoMedia.GMEventControlLib
         /// EventControlClass. Calls made through the class and through the interface reach the same
         /// member only while the two agree.
         /// </summary>
+        [DispId(1)]
+        int HesitationTime { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
         [DispId(2)]
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         int RemoveMapView([MarshalAs(UnmanagedType.Interface)] GMMapView MapviewDispatch);

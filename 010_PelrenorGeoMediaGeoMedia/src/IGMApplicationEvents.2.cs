@@ -20,7 +20,7 @@ namespace Pelrenor.GeoMedia.GeoMedia
     /// false to allow the open.
     /// </summary>
     [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-    void BeforeDocumentOpen([In()] [MarshalAs(UnmanagedType.BStr)] string fileName, out bool vbCancel);
+    void BeforeDocumentOpen([In()] [MarshalAs(UnmanagedType.BStr)] string fileName, ref bool vbCancel);
     
     /// <summary>
     /// vbCancel here is a report, not a veto. Setting it does nothing.
@@ -29,7 +29,7 @@ namespace Pelrenor.GeoMedia.GeoMedia
     void AfterDocumentOpen([In()] bool vbCancel);
     
     [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-    void BeforeDocumentSave([In()] [MarshalAs(UnmanagedType.BStr)] string fileName, out bool vbCancel);
+    void BeforeDocumentSave([In()] [MarshalAs(UnmanagedType.BStr)] string fileName, ref bool vbCancel);
     
     [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
     void AfterDocumentSave([In()] bool vbCancel);
@@ -38,7 +38,7 @@ namespace Pelrenor.GeoMedia.GeoMedia
     /// Unlike open and save, no file name is passed. Assign vbCancel either way.
     /// </summary>
     [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-    void BeforeDocumentClose(out bool vbCancel);
+    void BeforeDocumentClose(ref bool vbCancel);
     
     [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
     void AfterDocumentClose([In()] bool vbCancel);
@@ -48,7 +48,7 @@ namespace Pelrenor.GeoMedia.GeoMedia
     /// raised.
     /// </summary>
     [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-    void BeforeApplicationExit(out bool vbCancel);
+    void BeforeApplicationExit(ref bool vbCancel);
     
     [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
     void ApplicationExitCanceled();
@@ -57,7 +57,7 @@ namespace Pelrenor.GeoMedia.GeoMedia
     /// The panel does not exist yet, so none is passed. Only the veto flag is available.
     /// </summary>
     [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-    void BeforeDockableControlNew(out bool vbCancel);
+    void BeforeDockableControlNew(ref bool vbCancel);
     
     [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
     void AfterDockableControlNew([In()] [MarshalAs(UnmanagedType.IDispatch)] object pDockableControl, [In()] bool vbCancel);
@@ -66,19 +66,19 @@ namespace Pelrenor.GeoMedia.GeoMedia
     /// The panel is still alive here, and vbCancel set to true keeps it.
     /// </summary>
     [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-    void BeforeDockableControlDelete([In()] [MarshalAs(UnmanagedType.IDispatch)] object pDockableControl, out bool vbCancel);
+    void BeforeDockableControlDelete([In()] [MarshalAs(UnmanagedType.IDispatch)] object pDockableControl, ref bool vbCancel);
     
     [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
     void AfterDockableControlDelete([In()] [MarshalAs(UnmanagedType.IDispatch)] object pDockableControl, [In()] bool vbCancel);
     
     [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-    void BeforeDockableControlShow([In()] [MarshalAs(UnmanagedType.IDispatch)] object pDockableControl, out bool vbCancel);
+    void BeforeDockableControlShow([In()] [MarshalAs(UnmanagedType.IDispatch)] object pDockableControl, ref bool vbCancel);
     
     [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
     void AfterDockableControlShow([In()] [MarshalAs(UnmanagedType.IDispatch)] object pDockableControl, [In()] bool vbCancel);
     
     [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-    void BeforeDockableControlHide([In()] [MarshalAs(UnmanagedType.IDispatch)] object pDockableControl, out bool vbCancel);
+    void BeforeDockableControlHide([In()] [MarshalAs(UnmanagedType.IDispatch)] object pDockableControl, ref bool vbCancel);
     
     [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
     void AfterDockableControlHide([In()] [MarshalAs(UnmanagedType.IDispatch)] object pDockableControl, [In()] bool vbCancel);
@@ -94,13 +94,13 @@ namespace Pelrenor.GeoMedia.GeoMedia
     /// to show a custom one.
     /// </summary>
     [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-    void OverrideMapWindowPopUpMenu([In()] [MarshalAs(UnmanagedType.IDispatch)] object pMapWindow, [In()] double x, [In()] double y, out bool vbCancel);
+    void OverrideMapWindowPopUpMenu([In()] [MarshalAs(UnmanagedType.IDispatch)] object pMapWindow, [In()] double x, [In()] double y, ref bool vbCancel);
     
     /// <summary>
     /// Receives the located objects under the cursor. vbCancel set to true suppresses the host's
     /// default hover behaviour.
     /// </summary>
     [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-    void OverrideMapWindowHover([In()] [MarshalAs(UnmanagedType.IDispatch)] object pMapWindow, [In()] [MarshalAs(UnmanagedType.IDispatch)] object pLocatedObjectsCollection, [In()] double x, [In()] double y, [In()] double z, out bool vbCancel);
+    void OverrideMapWindowHover([In()] [MarshalAs(UnmanagedType.IDispatch)] object pMapWindow, [In()] [MarshalAs(UnmanagedType.IDispatch)] object pLocatedObjectsCollection, [In()] double x, [In()] double y, [In()] double z, ref bool vbCancel);
   }
 }

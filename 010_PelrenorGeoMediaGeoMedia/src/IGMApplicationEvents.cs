@@ -8,7 +8,6 @@ namespace Pelrenor.GeoMedia.GeoMedia
   /// Handler shape for the event sink. The bool is passed in and only reports whether the action
   /// was cancelled; changing it has no effect.
   /// </summary>
-  [TypeLibType(((short)(16)))]
   [ComVisible(false)]
   public delegate void IGMApplicationEvents_AfterDockableControlDeleteEventHandler([In()] [MarshalAs(UnmanagedType.IDispatch)] object pDockableControl, [In()] bool vbCancel);
 }

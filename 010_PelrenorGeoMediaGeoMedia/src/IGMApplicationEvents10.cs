@@ -7,7 +7,6 @@ namespace Pelrenor.GeoMedia.GeoMedia
   /// <summary>
   /// out parameter: set it to true to keep the panel from being deleted.
   /// </summary>
-  [TypeLibType(((short)(16)))]
   [ComVisible(false)]
   public delegate void IGMApplicationEvents_BeforeDockableControlDeleteEventHandler([In()] [MarshalAs(UnmanagedType.IDispatch)] object pDockableControl, out bool vbCancel);
 }

@@ -7,7 +7,6 @@ namespace Pelrenor.GeoMedia.GeoMedia
   /// <summary>
   /// Runs after a panel is created. The panel arrives as IDispatch, and vbCancel is input only.
   /// </summary>
-  [TypeLibType(((short)(16)))]
   [ComVisible(false)]
   public delegate void IGMApplicationEvents_AfterDockableControlNewEventHandler([In()] [MarshalAs(UnmanagedType.IDispatch)] object pDockableControl, [In()] bool vbCancel);
 }

@@ -8,7 +8,6 @@ namespace Pelrenor.GeoMedia.GeoMedia
   /// Runs after a panel is shown. vbCancel reports the outcome and cannot be changed by the
   /// handler.
   /// </summary>
-  [TypeLibType(((short)(16)))]
   [ComVisible(false)]
   public delegate void IGMApplicationEvents_AfterDockableControlShowEventHandler([In()] [MarshalAs(UnmanagedType.IDispatch)] object pDockableControl, [In()] bool vbCancel);
 }

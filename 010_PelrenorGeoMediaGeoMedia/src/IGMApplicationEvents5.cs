@@ -7,7 +7,6 @@ namespace Pelrenor.GeoMedia.GeoMedia
   /// <summary>
   /// Runs after a document closes. The flag is read only and tells whether the close went ahead.
   /// </summary>
-  [TypeLibType(((short)(16)))]
   [ComVisible(false)]
   public delegate void IGMApplicationEvents_AfterDocumentCloseEventHandler([In()] bool vbCancel);
 }

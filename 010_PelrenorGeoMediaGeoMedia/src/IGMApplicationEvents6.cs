@@ -7,7 +7,6 @@ namespace Pelrenor.GeoMedia.GeoMedia
   /// <summary>
   /// Runs after an open attempt. The flag is input only, so check it before using the document.
   /// </summary>
-  [TypeLibType(((short)(16)))]
   [ComVisible(false)]
   public delegate void IGMApplicationEvents_AfterDocumentOpenEventHandler([In()] bool vbCancel);
 }

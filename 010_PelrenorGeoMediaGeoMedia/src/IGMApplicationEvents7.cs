@@ -7,7 +7,6 @@ namespace Pelrenor.GeoMedia.GeoMedia
   /// <summary>
   /// Runs after a save attempt. Read the flag; setting it has no effect.
   /// </summary>
-  [TypeLibType(((short)(16)))]
   [ComVisible(false)]
   public delegate void IGMApplicationEvents_AfterDocumentSaveEventHandler([In()] bool vbCancel);
 }

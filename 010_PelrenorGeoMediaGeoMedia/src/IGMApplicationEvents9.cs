@@ -7,7 +7,6 @@ namespace Pelrenor.GeoMedia.GeoMedia
   /// <summary>
   /// out parameter: the handler must assign it, and true stops the application from exiting.
   /// </summary>
-  [TypeLibType(((short)(16)))]
   [ComVisible(false)]
   public delegate void IGMApplicationEvents_BeforeApplicationExitEventHandler(out bool vbCancel);
 }

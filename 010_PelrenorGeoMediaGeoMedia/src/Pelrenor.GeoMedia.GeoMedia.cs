@@ -1240,7 +1240,7 @@ namespace Pelrenor.GeoMedia.GeoMedia
 		
 		public void  Dispose()
 		{
-			Finalize();
+			// Finalize(); -- C# forbids calling it directly (CS0245); no finalizer is declared here
 			// Suppressing finalization keeps the garbage collector from running the cleanup a
 			// second time after Dispose has already done it.
 			System.GC.SuppressFinalize(this);

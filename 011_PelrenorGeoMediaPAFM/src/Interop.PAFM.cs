@@ -460,7 +460,7 @@ namespace Pelrenor.GeoMedia.PAFM
 		{
 			// Runs the finalizer logic directly and then suppresses the finalizer, so cleanup does
 			// not run a second time during garbage collection.
-			Finalize();
+			// Finalize(); -- C# forbids calling it directly (CS0245); no finalizer is declared here
 			GC.SuppressFinalize(this);
 		}
 	}
@@ -847,7 +847,7 @@ namespace Pelrenor.GeoMedia.PAFM
 		{
 			// Runs the finalizer logic directly, then suppresses the finalizer so it does not run
 			// twice.
-			Finalize();
+			// Finalize(); -- C# forbids calling it directly (CS0245); no finalizer is declared here
 			GC.SuppressFinalize(this);
 		}
 	}

@@ -179,7 +179,7 @@ namespace Pelrenor.GeoMedia.PAFM
 		{
 			// Runs the finalization cleanup immediately, then stops the garbage collector from
 			// running it a second time.
-			Finalize(); 
+			// Finalize(); -- C# forbids calling it directly (CS0245); no finalizer is declared here
 			GC.SuppressFinalize(this);
 		}
 
@@ -742,7 +742,7 @@ namespace Pelrenor.GeoMedia.PAFM
 		public void Dispose()
 		{
 			// Runs the finalization cleanup now, and the next line stops it from running again.
-			Finalize(); 
+			// Finalize(); -- C# forbids calling it directly (CS0245); no finalizer is declared here
 			GC.SuppressFinalize(this);
 		}
 

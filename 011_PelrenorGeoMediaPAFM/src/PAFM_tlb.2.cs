@@ -217,7 +217,6 @@ namespace Pelrenor.GeoMedia.PAFM {
     /// Occurs immediately before an association is made.  You may cancel the operation by
     /// setting the vbCanceled parameter to true in your event handler.
     /// </summary>
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     [ComVisible(false)]
     public delegate void _GAssociationRoleClassEvents_BeforeAssociateEventHandler([In()] [MarshalAs(UnmanagedType.Interface)] GAssociationRole objAssociationRole, [In()] [MarshalAs(UnmanagedType.Interface)] GFeature objFeature, out bool vbCanceled);
     
@@ -226,7 +225,6 @@ namespace Pelrenor.GeoMedia.PAFM {
     /// disassociation go ahead.
     /// </summary>
     [ComVisible(false)]
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public delegate void _GAssociationRoleClassEvents_BeforeDisassociateEventHandler([In()] [MarshalAs(UnmanagedType.Interface)] GAssociationRole objAssociationRole, [In()] [MarshalAs(UnmanagedType.Interface)] GFeature objFeature, out bool vbCancel);
     
     [ComImport()]
@@ -310,7 +308,7 @@ namespace Pelrenor.GeoMedia.PAFM {
         /// setting the vbCancel parameter to true in your event handler.   You may apply
         /// data validation rules in this method.
         /// </summary>
-        void BeforeSetValue([In()] [MarshalAs(UnmanagedType.Interface)] GAttribute objAttribute, [In()] [MarshalAs(UnmanagedType.Struct)] object vNewValue, out bool vbCancel);
+        void BeforeSetValue([In()] [MarshalAs(UnmanagedType.Interface)] GAttribute objAttribute, [In()] [MarshalAs(UnmanagedType.Struct)] object vNewValue, ref bool vbCancel);
         
         /// <summary>
         /// Occurs immediately after the setting of an attribute value.  
@@ -322,7 +320,6 @@ namespace Pelrenor.GeoMedia.PAFM {
     /// The handler must assign vbCancel before it returns. Setting it to true cancels the value
     /// change.
     /// </summary>
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     [ComVisible(false)]
     public delegate void _GAttributeClassEvents_BeforeSetValueEventHandler([In()] [MarshalAs(UnmanagedType.Interface)] GAttribute objAttribute, [In()] [MarshalAs(UnmanagedType.Struct)] object vNewValue, out bool vbCancel);
     
@@ -411,7 +408,7 @@ namespace Pelrenor.GeoMedia.PAFM {
         /// </summary>
         [DispId(9)]
         [return: MarshalAs(UnmanagedType.Interface)]
-        GFeature GetFeature([In()] [MarshalAs(UnmanagedType.Interface)] Pelrenor.GeoMedia.GDO.GRecordset objSelection);
+        GFeature GetFeature([In()] [MarshalAs(UnmanagedType.Interface)] Pelrenor.GeoMedia.PDBPipe.GRecordset objSelection);
         
         /// <summary>
         /// Every parameter after bstrFilter is an optional VARIANT. When one is omitted from C#, it
@@ -419,6 +416,6 @@ namespace Pelrenor.GeoMedia.PAFM {
         /// </summary>
         [DispId(10)]
         [return: MarshalAs(UnmanagedType.Interface)]
-        Pelrenor.GeoMedia.GDO.GRecordset OpenSelection([In()] [MarshalAs(UnmanagedType.BStr)] string bstrFilter, [In()] [Optional()] [MarshalAs(UnmanagedType.Struct)] object vType, [In()] [Optional()] [MarshalAs(UnmanagedType.Struct)] object vOptions, [In()] [Optional()] [MarshalAs(UnmanagedType.Struct)] object vSpatialOperator, [In()] [Optional()] [MarshalAs(UnmanagedType.Struct)] object vSpatialGeometryFilter, [In()] [Optional()] [MarshalAs(UnmanagedType.Struct)] object vGeometryFieldName);
+        Pelrenor.GeoMedia.PDBPipe.GRecordset OpenSelection([In()] [MarshalAs(UnmanagedType.BStr)] string bstrFilter, [In()] [Optional()] [MarshalAs(UnmanagedType.Struct)] object vType, [In()] [Optional()] [MarshalAs(UnmanagedType.Struct)] object vOptions, [In()] [Optional()] [MarshalAs(UnmanagedType.Struct)] object vSpatialOperator, [In()] [Optional()] [MarshalAs(UnmanagedType.Struct)] object vSpatialGeometryFilter, [In()] [Optional()] [MarshalAs(UnmanagedType.Struct)] object vGeometryFieldName);
     }
 }

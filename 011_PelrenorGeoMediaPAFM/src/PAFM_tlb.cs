@@ -8,7 +8,7 @@ namespace Pelrenor.GeoMedia.PAFM
     using System.Runtime.InteropServices;
     using System.Runtime.InteropServices.CustomMarshalers;
     using System.Collections;
-    using Pelrenor.GeoMedia.GDO;
+    using Pelrenor.GeoMedia.PDBPipe;
     
     
     /// <summary>
@@ -202,7 +202,7 @@ namespace Pelrenor.GeoMedia.PAFM
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(9)]
         [return: MarshalAs(UnmanagedType.Interface)]
-        public virtual extern GFeature GetFeature([In, MarshalAs(UnmanagedType.Interface)] Pelrenor.GeoMedia.GDO.GRecordset objSelection);
+        public virtual extern GFeature GetFeature([In, MarshalAs(UnmanagedType.Interface)] Pelrenor.GeoMedia.PDBPipe.GRecordset objSelection);
         /// <summary>
         /// Only bstrFilter is required. The Optional parameters with no value are sent as missing
         /// VARIANTs, so the library applies its own defaults for type, options and the spatial
@@ -211,7 +211,7 @@ namespace Pelrenor.GeoMedia.PAFM
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(10)]
         [return: MarshalAs(UnmanagedType.Interface)]
-        public virtual extern Pelrenor.GeoMedia.GDO.GRecordset OpenSelection([In, MarshalAs(UnmanagedType.BStr)] string bstrFilter, [In, Optional, MarshalAs(UnmanagedType.Struct)] object vType, [In, Optional, MarshalAs(UnmanagedType.Struct)] object vOptions, [In, Optional, MarshalAs(UnmanagedType.Struct)] object vSpatialOperator, [In, Optional, MarshalAs(UnmanagedType.Struct)] object vSpatialGeometryFilter, [In, Optional, MarshalAs(UnmanagedType.Struct)] object vGeometryFieldName);
+        public virtual extern Pelrenor.GeoMedia.PDBPipe.GRecordset OpenSelection([In, MarshalAs(UnmanagedType.BStr)] string bstrFilter, [In, Optional, MarshalAs(UnmanagedType.Struct)] object vType, [In, Optional, MarshalAs(UnmanagedType.Struct)] object vOptions, [In, Optional, MarshalAs(UnmanagedType.Struct)] object vSpatialOperator, [In, Optional, MarshalAs(UnmanagedType.Struct)] object vSpatialGeometryFilter, [In, Optional, MarshalAs(UnmanagedType.Struct)] object vGeometryFieldName);
     }
     
     /// <summary>

@@ -18,7 +18,7 @@ namespace Pelrenor.GeoMedia.PAFM {
         /// Trapping _GFeatureClassEvents.BeforeAddNew
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        void BeforeAddNew(out bool pvbCancel);
+        void BeforeAddNew(ref bool pvbCancel);
         
         /// <summary>
         /// Trapping _GFeatureClassEvents.AfterAddNew
@@ -30,7 +30,7 @@ namespace Pelrenor.GeoMedia.PAFM {
         /// Trapping _GFeatureClassEvents.BeforeEdit
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        void BeforeEdit([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] GFeature objFeature, out bool vbCancel);
+        void BeforeEdit([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] GFeature objFeature, ref bool vbCancel);
         
         /// <summary>
         /// Trapping _GFeatureClassEvents.AfterEdit
@@ -42,7 +42,7 @@ namespace Pelrenor.GeoMedia.PAFM {
         /// Trapping _GFeatureClassEvents.BeforeCancelUpdate
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        void BeforeCancelUpdate([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] GFeature objFeature, out bool vbCancel);
+        void BeforeCancelUpdate([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] GFeature objFeature, ref bool vbCancel);
         
         /// <summary>
         /// Trapping _GFeatureClassEvents.AfterCancelUpdate
@@ -54,7 +54,7 @@ namespace Pelrenor.GeoMedia.PAFM {
         /// Trapping _GFeatureClassEvents.BeforeUpdate
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        void BeforeUpdate([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] GFeature objFeature, out bool vbCancel);
+        void BeforeUpdate([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] GFeature objFeature, ref bool vbCancel);
         
         /// <summary>
         /// Trapping _GFeatureClassEvents.AfterUpdate
@@ -66,7 +66,7 @@ namespace Pelrenor.GeoMedia.PAFM {
         /// Trapping _GFeatureClassEvents.BeforeDelete
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        void BeforeDelete([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] GFeature objFeature, out bool vbCancel);
+        void BeforeDelete([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] GFeature objFeature, ref bool vbCancel);
         
         /// <summary>
         /// Trapping _GFeatureClassEvents.AfterDelete
@@ -78,70 +78,60 @@ namespace Pelrenor.GeoMedia.PAFM {
     /// <summary>
     /// Delegate _GFeatureClassEvents_BeforeAddNewEventHandler
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _GFeatureClassEvents_BeforeAddNewEventHandler(out bool pvbCancel);
     
     /// <summary>
     /// Delegate _GFeatureClassEvents_AfterAddNewEventHandler
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _GFeatureClassEvents_AfterAddNewEventHandler([System.Runtime.InteropServices.InAttribute()] bool vbCanceled, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] GFeature objFeature);
     
     /// <summary>
     /// Delegate _GFeatureClassEvents_BeforeEditEventHandler
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _GFeatureClassEvents_BeforeEditEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] GFeature objFeature, out bool vbCancel);
     
     /// <summary>
     /// Delegate _GFeatureClassEvents_AfterEditEventHandler
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _GFeatureClassEvents_AfterEditEventHandler([System.Runtime.InteropServices.InAttribute()] bool vbCanceled, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] GFeature objFeature);
     
     /// <summary>
     /// Delegate _GFeatureClassEvents_BeforeCancelUpdateEventHandler
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _GFeatureClassEvents_BeforeCancelUpdateEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] GFeature objFeature, out bool vbCancel);
     
     /// <summary>
     /// Delegate _GFeatureClassEvents_AfterCancelUpdateEventHandler
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _GFeatureClassEvents_AfterCancelUpdateEventHandler([System.Runtime.InteropServices.InAttribute()] bool vbCanceled, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] GFeature objFeature);
     
     /// <summary>
     /// Delegate _GFeatureClassEvents_BeforeUpdateEventHandler
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _GFeatureClassEvents_BeforeUpdateEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] GFeature objFeature, out bool vbCancel);
     
     /// <summary>
     /// Delegate _GFeatureClassEvents_AfterUpdateEventHandler
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _GFeatureClassEvents_AfterUpdateEventHandler([System.Runtime.InteropServices.InAttribute()] bool vbCanceled, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] GFeature objFeature);
     
     /// <summary>
     /// Delegate _GFeatureClassEvents_BeforeDeleteEventHandler
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _GFeatureClassEvents_BeforeDeleteEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] GFeature objFeature, out bool vbCancel);
     
     /// <summary>
     /// Delegate _GFeatureClassEvents_AfterDeleteEventHandler
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _GFeatureClassEvents_AfterDeleteEventHandler([System.Runtime.InteropServices.InAttribute()] bool vbCanceled, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Struct)] object vKeys);
 }

@@ -42,21 +42,18 @@ namespace Pelrenor.GeoMedia.PAFM {
     /// <summary>
     /// Delegate _GPersistMgrEvents_AfterInsertEventHandler
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _GPersistMgrEvents_AfterInsertEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(UnmanagedType.Interface)] Pelrenor.GeoMedia.PAFM.GPersist pGPersist);
 
     /// <summary>
     /// Delegate _GPersistMgrEvents_AfterUpdateEventHandler
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _GPersistMgrEvents_AfterUpdateEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(UnmanagedType.Interface)] Pelrenor.GeoMedia.PAFM.GPersist pGPersist);
 
     /// <summary>
     /// Delegate _GPersistMgrEvents_BeforeDeleteEventHandler
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void _GPersistMgrEvents_BeforeDeleteEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(UnmanagedType.Interface)] Pelrenor.GeoMedia.PAFM.GPersist pGPersist);
 }

@@ -1,0 +1,8 @@
+namespace Pelrenor.GeoMedia.GeoMedia
+{
+    using System.Runtime.InteropServices;
+    using System.Runtime.CompilerServices;
+
+    [ComVisible(false)]
+    public delegate void IGMApplicationEvents_BeforeDocumentOpenEventHandler([In, MarshalAs(UnmanagedType.BStr)] string fileName, out bool vbCancel);
+}
