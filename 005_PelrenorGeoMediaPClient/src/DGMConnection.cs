@@ -60,5 +60,8 @@ namespace Pelrenor.GeoMedia.PClient {
         [DispIdAttribute(1610743847)]
         [return: MarshalAs(UnmanagedType.Interface)]
         GMCollectionReadOnly GetOriginatingPipes();
+        
+        [DispIdAttribute(1610743848)]
+        GDatabase Database { [return: MarshalAs(UnmanagedType.Interface)] get; }
     }
 }

@@ -13,6 +13,12 @@ namespace Pelrenor.GeoMedia.PClient
     {
     }
 
+    public partial class ConnectionClass
+    {
+        [DispId(1610743848)]
+        public virtual extern GDatabase Database { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+    }
+
     [ComImport, Guid("D1E81A68-C5AE-4CA7-AEC7-874804AD9D6F")]
     [CoClass(typeof(ConnectionWizardClass))]
     public interface ConnectionWizard : IGMConnectWiz
@@ -133,6 +139,25 @@ namespace Pelrenor.GeoMedia.PClient
     [ComImport, Guid("206DF75D-541A-4915-A0B5-A4E18DAC11CA")]
     [CoClass(typeof(GeometryDigitizeServiceClass))]
     public interface GeometryDigitizeService : _DGMGeometryDigitizeService
+    {
+    }
+
+    [ComImport, Guid("BCCDC7F0-0849-47C7-A90C-9809A9301A0F")]
+    [CoClass(typeof(GeometryIOClass))]
+    public interface GeometryIO : _DGMGeometryIO
+    {
+    }
+
+    [ComImport, Guid("85F5080C-8F34-4F05-A788-DF0B0E9FEBBF")]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
+    [ClassInterface(ClassInterfaceType.None)]
+    public class GeometryIOClass : _DGMGeometryIO, GeometryIO
+    {
+    }
+
+    [ComImport, Guid("6D457ACD-B38C-4453-B6EA-81086335DE18")]
+    [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
+    public interface _DGMGeometryIO
     {
     }
 

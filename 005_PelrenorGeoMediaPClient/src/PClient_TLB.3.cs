@@ -8,7 +8,7 @@ namespace Pelrenor.GeoMedia.PClient
 	/// used by PC controls to support editing of geometries.
 	///              Related topics: Using the GMLineEditor.
 	/// </summary>
-	[GuidAttribute("24BD4000-F12A-11CF-AC01-08003601B769"), ComImport]
+	[GuidAttribute("24BD4000-F12A-11CF-AC01-08003601B769"), CoClass(typeof(GeometryEditServiceClass)), ComImport]
 	public interface GeometryEditService : _DGMGeometryEditService
 	{
 	}

@@ -37,6 +37,12 @@ namespace Pelrenor.GeoMedia.PView
     {
     }
 
+    [Guid("E2B7C4D9-3A61-4F0E-9B85-7D1C26A4F903")]
+    public enum JustificationConstants
+    {
+        gm3mCenterCenter = 0
+    }
+
     [ComImport, Guid("FEEC95D3-3073-4155-96D7-4F08CB67D165")]
     [CoClass(typeof(LegendClass))]
     public interface Legend : _DGMLegend, _ILegendEvents_Event

@@ -318,6 +318,12 @@ namespace Pelrenor.GeoMedia.PView
         [DispId(8), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         [return: MarshalAs(UnmanagedType.Interface)]
         public virtual extern StyleDefinition Copy();
+
+        [DispId(1)]
+        public virtual extern StyleDefinitions StyleDefinitions { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+
+        [DispId(2)]
+        public virtual extern StyleProperties StyleProperties { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.Interface)] get; }
     }
 
     [ComImport, ClassInterface(ClassInterfaceType.None), Guid("09713453-9D72-11D5-9283-0000E22B9EF0")]
@@ -341,6 +347,9 @@ namespace Pelrenor.GeoMedia.PView
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(3)]
         [return: MarshalAs(UnmanagedType.Interface)]
         public virtual extern StyleDefinition Remove([MarshalAs(UnmanagedType.Struct), In] object vIndex);
+
+        [DispId(0)]
+        public virtual extern StyleDefinition this[[In, MarshalAs(UnmanagedType.Struct)] object index] { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.Interface)] get; }
     }
 
     [Guid("09713497-9D72-11D5-9283-0000E22B9EF0")]
@@ -439,7 +448,9 @@ namespace Pelrenor.GeoMedia.PView
     {
         gmgroFrameTypeNone = 0,
         gmgroFrameTypeRectangular = 1,
-        gmgroFrameTypeRounded = 2
+        gmgroFrameTypeRounded = 2,
+        gmFrameTypeAutoX = 3,
+        igFigure = 4
     }
 
     public abstract class StyleLengthConstants

@@ -39,5 +39,8 @@ namespace Pelrenor.GeoMedia.PView {
         [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [DispId(1610743833)]
         void Refresh();
+
+        [DispId(1610743808)]
+        LegendEntries LegendEntries { [return: MarshalAs(UnmanagedType.Interface)] get; }
     }
 }

@@ -43,6 +43,12 @@ namespace Pelrenor.GeoMedia.PView
 
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=1.0.5000.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
         new System.Collections.IEnumerator GetEnumerator();
+
+        [DispId(1610743808)]
+        int Count { get; }
+
+        [DispId(0)]
+        object this[[In, MarshalAs(UnmanagedType.Struct)] object index] { [return: MarshalAs(UnmanagedType.IDispatch)] get; }
     }
 
 }

@@ -56,6 +56,21 @@ namespace Pelrenor.GeoMedia.PView
         [DispId(1610743845)]
 
         void LoadData([MarshalAs(UnmanagedType.Struct), In, Optional] object vbForceLoad);
+
+        [DispId(1610743808)]
+        string Name { [return: MarshalAs(UnmanagedType.BStr)] get; [param: In, MarshalAs(UnmanagedType.BStr)] set; }
+
+        [DispId(1610743809)]
+        string GeometryFieldName { [return: MarshalAs(UnmanagedType.BStr)] get; [param: In, MarshalAs(UnmanagedType.BStr)] set; }
+
+        [DispId(1610743810)]
+        Pelrenor.GeoMedia.PDBPipe.GRecordset InputRecordset { [return: MarshalAs(UnmanagedType.Interface)] get; [param: In, MarshalAs(UnmanagedType.Interface)] set; }
+
+        [DispId(1610743811)]
+        object Style { [return: MarshalAs(UnmanagedType.IDispatch)] get; [param: In, MarshalAs(UnmanagedType.IDispatch)] set; }
+
+        [DispId(1610743812)]
+        Pelrenor.GeoMedia.PClient.GMProperties PropertySet { [return: MarshalAs(UnmanagedType.Interface)] get; }
     }
 
 }

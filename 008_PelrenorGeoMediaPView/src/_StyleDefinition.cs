@@ -27,5 +27,11 @@ namespace Pelrenor.GeoMedia.PView {
         [System.Runtime.InteropServices.DispIdAttribute(8)]
         [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
         StyleDefinition Copy();
+
+        [DispId(1)]
+        StyleDefinitions StyleDefinitions { [return: MarshalAs(UnmanagedType.Interface)] get; }
+
+        [DispId(2)]
+        StyleProperties StyleProperties { [return: MarshalAs(UnmanagedType.Interface)] get; }
     }
 }

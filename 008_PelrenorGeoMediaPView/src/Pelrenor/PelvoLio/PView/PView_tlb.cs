@@ -27,6 +27,9 @@ namespace Pelrenor.GeoMedia.PView
 		/// </summary>
 		[DispId(3), MethodImpl(MethodImplOptions.InternalCall)]
 		public virtual extern void Delete([In, MarshalAs(UnmanagedType.Struct)] object vIndex);
+
+		[DispId(0)]
+		public virtual extern StyleProperty this[[In, MarshalAs(UnmanagedType.Struct)] object index] { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall, MethodCodeType = System.Runtime.CompilerServices.MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.Interface)] get; }
 	}
 }
 namespace Pelrenor.GeoMedia.PView

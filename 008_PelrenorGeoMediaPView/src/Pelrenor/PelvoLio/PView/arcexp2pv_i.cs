@@ -31,6 +31,12 @@ namespace Pelrenor.GeoMedia.PView {
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[TypeLibFunc(((System.Int16)(64)))]
 		public virtual extern void Initialize([In()] [MarshalAs(UnmanagedType.IDispatch)] object pdispParent, short shType);
+
+		[DispId(1610743808)]
+		public virtual extern int Count { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] get; }
+
+		[DispId(0)]
+		public virtual extern object this[[In, MarshalAs(UnmanagedType.Struct)] object index] { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.IDispatch)] get; }
 	}
 	
 	/// <summary>
@@ -83,6 +89,21 @@ namespace Pelrenor.GeoMedia.PView {
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(1610743845)]
 		public virtual extern void LoadData([In()] [Optional()] [MarshalAs(UnmanagedType.Struct)] object vbForceLoad);
+
+		[DispId(1610743808)]
+		public virtual extern string Name { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.BStr)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [param: In, MarshalAs(UnmanagedType.BStr)] set; }
+
+		[DispId(1610743809)]
+		public virtual extern string GeometryFieldName { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.BStr)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [param: In, MarshalAs(UnmanagedType.BStr)] set; }
+
+		[DispId(1610743810)]
+		public virtual extern Pelrenor.GeoMedia.PDBPipe.GRecordset InputRecordset { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.Interface)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [param: In, MarshalAs(UnmanagedType.Interface)] set; }
+
+		[DispId(1610743811)]
+		public virtual extern object Style { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.IDispatch)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [param: In, MarshalAs(UnmanagedType.IDispatch)] set; }
+
+		[DispId(1610743812)]
+		public virtual extern Pelrenor.GeoMedia.PClient.GMProperties PropertySet { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.Interface)] get; }
 	}
 	
 	public enum LegendChangeTypeConstants {
@@ -230,6 +251,9 @@ namespace Pelrenor.GeoMedia.PView {
 		[DispId(1610743833)]
 		[TypeLibFunc(((System.Int16)(64)))]
 		public virtual extern void Refresh();
+
+		[DispId(1610743808)]
+		public virtual extern LegendEntries LegendEntries { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.Interface)] get; }
 	}
 	
 	[ComImport()]
