@@ -1,6 +1,6 @@
 namespace TeldaRio
 {
-    using PBasic;
+    using Pelrenor.GeoMedia.PBasic;
     using System;
     using System.Runtime.CompilerServices;
     using System.Runtime.InteropServices;

@@ -1,6 +1,6 @@
 namespace TeldaRio
 {
-    using PRaster;
+    using Pelrenor.GeoMedia.PRaster;
     using System;
     using System.Runtime.CompilerServices;
     using System.Runtime.InteropServices;

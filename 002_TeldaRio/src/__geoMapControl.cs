@@ -81,7 +81,7 @@ namespace TeldaRio
 
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60030029)]
         [return: MarshalAs(UnmanagedType.Interface)]
-        PView.Legend GetLegend();
+        Pelrenor.GeoMedia.PView.Legend GetLegend();
 
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6003002a)]
         void AddFeature([In] short index, [In] short ServerType, [In, MarshalAs(UnmanagedType.BStr)] string Warehouse, [In, MarshalAs(UnmanagedType.BStr)] string Feature, [In, MarshalAs(UnmanagedType.BStr)] string sConnectInfo);

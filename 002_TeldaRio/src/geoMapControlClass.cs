@@ -58,7 +58,7 @@ namespace TeldaRio
         [DispId(0x60030028)]
         public virtual extern void EnableSearchBoundingCoordinates([In] bool state);
         [DispId(0x60030029)][return: MarshalAs(UnmanagedType.Interface)]
-        public virtual extern PView.Legend GetLegend();
+        public virtual extern Pelrenor.GeoMedia.PView.Legend GetLegend();
         [DispId(0x6003002a)]
         public virtual extern void AddFeature([In] short index, [In] short ServerType, [In, MarshalAs(UnmanagedType.BStr)] string Warehouse, [In, MarshalAs(UnmanagedType.BStr)] string Feature, [In, MarshalAs(UnmanagedType.BStr)] string sConnectInfo);
         /// <summary>

@@ -212,4 +212,9 @@ namespace Pelrenor.GeoMedia.PView
     public interface _StyleDefinitionEvents_Event
     {
     }
+
+    [ComImport, Guid("228F0585-9EC6-11CF-9E47-08003601E012")]
+    public interface LocatedObjectsCollection : DGMLocatedObjectsCollection
+    {
+    }
 }

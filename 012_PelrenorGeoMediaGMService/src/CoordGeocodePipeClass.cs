@@ -14,6 +14,7 @@ namespace Pelrenor.GeoMedia.GMService
     [Guid("A6948F29-E6BA-11D2-A077-0800368EFF02"), TypeLibType(TypeLibTypeFlags.FCanCreate), ComImport, ClassInterface(ClassInterfaceType.None)]
     public class CoordGeocodePipeClass : _CoordGeocodePipe, CoordGeocodePipe, Pelrenor.GeoMedia.PDBPipe.IFieldProviderCallback
     {
+        [SpecialName] public virtual extern void _VtblGap7_3();
         /// <summary>
         /// The getter and setter for each property share a DispId, and COM tells them apart by
         /// invocation kind.

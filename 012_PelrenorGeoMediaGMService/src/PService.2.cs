@@ -272,7 +272,7 @@ namespace Pelrenor.GeoMedia.GMService {
         [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
         [System.Runtime.InteropServices.DispIdAttribute(1745027075)]
         [System.Runtime.CompilerServices.SpecialNameAttribute()]
-        public virtual extern Pelrenor.GeoMedia.PClient.GRecordset get_InputRecordset();
+        public virtual extern Pelrenor.GeoMedia.PDBPipe.GRecordset get_InputRecordset();
         
         /// <summary>
         /// Input recordset that contains the rows to be output
@@ -280,7 +280,7 @@ namespace Pelrenor.GeoMedia.GMService {
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(1745027075)]
         [System.Runtime.CompilerServices.SpecialNameAttribute()]
-        public virtual extern void set_InputRecordset([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.OutAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] ref Pelrenor.GeoMedia.PClient.GRecordset p0);
+        public virtual extern void set_InputRecordset([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.OutAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] ref Pelrenor.GeoMedia.PDBPipe.GRecordset p0);
         
         /// <summary>
         /// The Connection to contain the output results

@@ -237,12 +237,12 @@ namespace Pelrenor.GeoMedia.GMService
         [DispId(0x68030006)]
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         [SpecialName]
-        void set_InputRecordset([In, Out, MarshalAs(UnmanagedType.Interface)] ref Pelrenor.GeoMedia.PClient.GRecordset p0);
+        void set_InputRecordset([In, Out, MarshalAs(UnmanagedType.Interface)] ref Pelrenor.GeoMedia.PDBPipe.GRecordset p0);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         [return: MarshalAs(UnmanagedType.Interface)]
         [DispId(0x68030006)]
         [SpecialName]
-        Pelrenor.GeoMedia.PClient.GRecordset get_InputRecordset();
+        Pelrenor.GeoMedia.PDBPipe.GRecordset get_InputRecordset();
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         [DispId(0x68030005)]
         [SpecialName]

@@ -39,6 +39,7 @@ namespace Pelrenor.GeoMedia.GMService {
     [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate | System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     public class GeometryInfoPipeClsClass : Pelrenor.GeoMedia.GMService._GeometryInfoPipeCls, GeometryInfoPipeCls, Pelrenor.GeoMedia.PDBPipe.IFieldProviderCallback {
+        [System.Runtime.CompilerServices.SpecialNameAttribute()] public virtual extern void _VtblGap7_3();
         
         /// <summary>
         /// The callback members are marked hidden in the type library. They are meant for the
@@ -99,6 +100,7 @@ namespace Pelrenor.GeoMedia.GMService {
     [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate)]
     [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     public class GraphicsTextPipeClass : Pelrenor.GeoMedia.GMService._GraphicsTextPipe, GraphicsTextPipe, Pelrenor.GeoMedia.PDBPipe.IFieldProviderCallback {
+        [System.Runtime.CompilerServices.SpecialNameAttribute()] public virtual extern void _VtblGap7_3();
         
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.TypeLibFuncAttribute(System.Runtime.InteropServices.TypeLibFuncFlags.FHidden)]
@@ -142,6 +144,7 @@ namespace Pelrenor.GeoMedia.GMService {
     [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate | System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     public class GMGeometryInfoPipeClass : Pelrenor.GeoMedia.GMService._GMGeometryInfoPipe, GMGeometryInfoPipe, Pelrenor.GeoMedia.PDBPipe.IFieldProviderCallback {
+        [System.Runtime.CompilerServices.SpecialNameAttribute()] public virtual extern void _VtblGap7_3();
         
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.TypeLibFuncAttribute(System.Runtime.InteropServices.TypeLibFuncFlags.FHidden)]

@@ -93,7 +93,7 @@ namespace Pelrenor.GeoMedia.GMService
         public void Dispose()
         {
             // Dispose and the finalizer share the same cleanup path.
-            this.Finalize();
+            // this.Finalize(); -- C# forbids calling it directly (CS0245); no finalizer is declared here
             GC.SuppressFinalize(this);
         }
     }

@@ -89,7 +89,7 @@ namespace Pelrenor.GeoMedia.GMService
         public void Dispose()
         {
             // Dispose runs the same cleanup as finalization, then suppresses the finalizer.
-            this.Finalize();
+            // this.Finalize(); -- C# forbids calling it directly (CS0245); no finalizer is declared here
             GC.SuppressFinalize(this);
         }
     }

@@ -88,7 +88,7 @@ namespace Pelrenor.GeoMedia.GMService
         public void Dispose()
         {
             // Shares cleanup with the finalizer and prevents it from running a second time.
-            this.Finalize();
+            // this.Finalize(); -- C# forbids calling it directly (CS0245); no finalizer is declared here
             GC.SuppressFinalize(this);
         }
     }

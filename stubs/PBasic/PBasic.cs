@@ -368,4 +368,23 @@ namespace Pelrenor.GeoMedia.PBasic
         [DispId(3)]
         double K { get; [param: In] set; }
     }
+
+    [CoClass(typeof(RectangleGeometryClass))]
+    [ComImport, Guid("65D2EA8D-E4F7-467B-A963-943387939BBC")]
+    public interface RectangleGeometry : _DGMRectangleGeometry
+    {
+    }
+
+    [ComImport, Guid("A56D57B3-6198-4D11-92EA-C344FEC62752")]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
+    [ClassInterface(ClassInterfaceType.None)]
+    public class RectangleGeometryClass : _DGMRectangleGeometry, RectangleGeometry
+    {
+    }
+
+    [ComImport, Guid("20472576-F8C9-4749-9A07-4B72EF88E1EE")]
+    [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
+    public interface _DGMRectangleGeometry
+    {
+    }
 }
