@@ -1,0 +1,10 @@
+Option Strict Off
+Option Explicit On
+
+Public Class frmMainForm
+
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
+
+End Class
