@@ -436,7 +436,7 @@ ErrorHandler:
 		If eventArgs.KeyCode = System.Windows.Forms.Keys.F1 Then
 			Call ShowHelp2(Me.Handle.ToInt32)
 			' Opens gHelpFile at the topic named by paneltxt.
-			Call System.Windows.Forms.Help.ShowHelp(Me, gHelpFile, System.Windows.Forms.HelpNavigator.Topic, paneltxt)
+			Call System.Windows.Forms.Help.ShowHelp(Me, gHelpFile, paneltxt)
 			HelpProvider1.HelpNamespace = vbNullString
 			System.GC.Collect()
 		End If

@@ -773,7 +773,7 @@ ErrHandler:
 		' then exits silently, before ShowHelp runs.
 		Call cwMain.ShowHelp2(HlpHandle.ToInt32)
 		
-		System.Windows.Forms.Help.ShowHelp(Me, cwMain.gHelpFile, System.Windows.Forms.HelpNavigator.Topic, "FAQ.htm")
+		System.Windows.Forms.Help.ShowHelp(Me, cwMain.gHelpFile, "FAQ.htm")
 		HelpProvider1.HelpNamespace = Nothing
 		
 		Exit Sub

@@ -4,9 +4,6 @@ Imports System.Windows.Forms
 Imports ObdaRel
 Imports VisualStudio
 
-' The wizard's windows run on one thread at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ' Runs the wizard as the Visual Studio stand-in does (Connect.OnConnection, Exec, OnDisconnection)
 ' and drives it from window timers: a script runs on the open wizard, and every message box that
 ' appears meanwhile is recorded and answered with Answer.
