@@ -24,7 +24,7 @@ Friend Class ChartRun
     Public Sub New(Optional ByVal workspaceName As String = "ComarquesCat.gws")
         Folder = IO.Path.Combine(IO.Path.GetTempPath(), "gm-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(Folder)
-        Dim shipped As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim shipped As String = IO.Path.GetDirectoryName(GetType(ChartRun).Assembly.Location)
         IO.File.Copy(IO.Path.Combine(shipped, "ComarquesCat.gws"), IO.Path.Combine(Folder, workspaceName))
         IO.File.Copy(IO.Path.Combine(shipped, "ComarquesCat.sql"), IO.Path.Combine(Folder, "ComarquesCat.sql"))
         App = GeoMediaApplication.Open(IO.Path.Combine(Folder, workspaceName))
