@@ -430,9 +430,8 @@ L1:
         CnBase = Nothing
         Exit Sub
 L2:
-        ' points tells whether the last build step succeeded. If it did not, the recorded step
-        ' message is shown; otherwise the runtime error text is shown.
-        If Not points Then
+        ' A failed build step has recorded its message; otherwise the runtime error text is shown.
+        If message <> "" Then
             MsgBox(message, MsgBoxStyle.Information)
         Else
             MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Dibuixar gràfic", 0 + 64, Nothing)
@@ -684,7 +683,7 @@ L4:
         Else
             MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Dibuixar gràfic", 0 + 64, Nothing)
         End If
-        Resume L2
+        GoTo L2
 
     End Sub
 #End Region

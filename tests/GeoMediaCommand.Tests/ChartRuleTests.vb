@@ -58,4 +58,40 @@ Public Class ChartRuleTests
             Assert.Equal(41, run.Count("SELECT COUNT(*) FROM PARTICIPACIO"))
         End Using
     End Sub
+
+    ' A failed sector step reports its message once (it used to reach the handler by GoTo and
+    ' raise "Resume without error", so the message came twice).
+    <Fact>
+    Public Sub FailedSectorStepShowsItsMessageOnce()
+        Using run As New ChartRun()
+            run.SeedYear(2012)
+            run.Run(Sub(f)
+                        run.Execute("ALTER TABLE GRAFICSECTORS RENAME TO GRAFICSECTORS_OLD")
+                        f.RadioButSectors.Checked = True
+                        f.cmbComarca.Text = "Osona"
+                        f.cmbConvocatoria1.Text = "2012"
+                        f.btnDibuixarGrafic.PerformClick()
+                    End Sub)
+            Assert.Single(run.Messages, Function(m) m = "Error Procedent de Procediment de construcció Quadre de gràfic de Sectors")
+        End Using
+    End Sub
+
+    ' An error in a single-party line chart shows the error's text, not an empty message.
+    <Fact>
+    Public Sub LineChartErrorShowsTheErrorText()
+        Using run As New ChartRun()
+            run.SeedYear(2010)
+            run.SeedYear(2012)
+            run.Run(Sub(f)
+                        run.Execute("ALTER TABLE PARTICIPACIO RENAME TO PARTICIPACIO_OLD")
+                        f.cmbComarca.Text = "Bages"
+                        f.cmbPartit.Text = "PSC"
+                        f.cmbConvocatoria1.Text = "2010"
+                        f.cmbConvocatoria2.Text = "2012"
+                        f.btnDibuixarGrafic.PerformClick()
+                    End Sub)
+            Assert.DoesNotContain(run.Messages, Function(m) String.IsNullOrEmpty(m))
+            Assert.Contains(run.Messages, Function(m) m.StartsWith("Error (") AndAlso m.EndsWith(" en Dibuixar gràfic"))
+        End Using
+    End Sub
 End Class
