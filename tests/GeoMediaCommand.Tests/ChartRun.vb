@@ -88,17 +88,17 @@ Friend Class ChartRun
         Return Convert.ToInt64(App.Document.ConnectionList(0).Db.Scalar(sql))
     End Function
 
-    Public Sub Execute(ByVal sql As String)
-        App.Document.ConnectionList(0).Db.Execute(sql, New Object() {})
+    Public Sub Execute(ByVal sql As String, ByVal ParamArray values As Object())
+        App.Document.ConnectionList(0).Db.Execute(sql, values)
     End Sub
 
     ' Results of one election year, straight into PARTICIPACIO and VOTS.
     Public Sub SeedYear(ByVal year As Integer)
         For c As Integer = 1 To 41
             Dim code As String = c.ToString("00")
-            Execute(String.Format("INSERT INTO PARTICIPACIO VALUES ({0}, '{1}', {2}, {3})", year, code, 100000 + c * 1000, 60000 + c * 500 + (year Mod 10) * 100))
+            Execute("INSERT INTO PARTICIPACIO VALUES (?, ?, ?, ?)", year, code, 100000 + c * 1000, 60000 + c * 500 + (year Mod 10) * 100)
             For p As Integer = 1 To 6
-                Execute(String.Format("INSERT INTO VOTS VALUES ({0}, '{1}', {2}, {3})", year, code, p, 8000 + p * 1000 + c * 10 + (year Mod 10) * 50))
+                Execute("INSERT INTO VOTS VALUES (?, ?, ?, ?)", year, code, p, 8000 + p * 1000 + c * 10 + (year Mod 10) * 50)
             Next
         Next
     End Sub
