@@ -23,6 +23,7 @@ Partial Friend Class frmCmdWizard
 		'Separate the view listener requirements
 		'into the form selections.
 		
+		Me.chkTellMeAboutNewViews.CheckState = System.Windows.Forms.CheckState.Unchecked
 		If mobjGenMgr.ViewListenerRequirements - 16 >= 0 Then
 			Me.chkTellMeAboutNewViews.CheckState = System.Windows.Forms.CheckState.Checked
 			mobjGenMgr.ViewListenerRequirements = mobjGenMgr.ViewListenerRequirements - 16

@@ -62,34 +62,74 @@ Public Class WizardFinishTests
         w.cmdFinishFinish.PerformClick()
     End Sub
 
+    ' A VB modeless selection command with four custom bitmaps, listening to the active map view
+    ' only (ListenerMask 2).
+    Private Shared Sub CreateListener(ByVal w As frmCmdWizard, ByVal root As String, ByVal proj As String, ByVal cmd As String)
+        Intro(w, True, root, proj, cmd)
+        w.optCustomBMP.PerformClick()
+        w.cmdAddBMPNext.PerformClick()
+        For Each box As TextBox In {w.txtLCCustomBMPName, w.txtLMCustomBMPName, w.txtSCCustomBMPName, w.txtSMCustomBMPName}
+            box.Text = Path.Combine(root, box.Name.Substring(3, 2) & ".bmp")
+            File.WriteAllBytes(box.Text, {66, 77, CByte(AscW(box.Name(3))), CByte(AscW(box.Name(4)))})
+        Next
+        w.cmdCustomBMPNext.PerformClick()
+        w.optComClassModeless.PerformClick()
+        w.cmdComClassNext.PerformClick()
+        w.OptScreenCentered.PerformClick()
+        w.cmdFrmNameNext.PerformClick()
+        Check(w.chkModelessMapViewListener)
+        w.cmdModelessNext.PerformClick()
+        w.optListenToActiveMapView.PerformClick()
+        w.chkTellMeAboutNewViews.CheckState = CheckState.Unchecked
+        w.cmdListenerNext.PerformClick()
+        w.optSelection.PerformClick()
+        w.cmdCommandTypeNext.PerformClick()
+        Check(w.chkMapviewIsActive)
+        Check(w.chkGeoWorkSpaceIsOpen)
+        w.cmdEnablingConditionsNext.PerformClick()
+        w.cmdFinishFinish.PerformClick()
+    End Sub
+
+    ' Opens a registered command for edit, as the intro page's Edit option does.
+    Private Shared Sub OpenEdit(ByVal w As frmCmdWizard, ByVal cmd As String)
+        w.optVBProject.PerformClick()
+        w.optEditCommand.PerformClick()
+        w.cmdIntroNext.PerformClick()
+        GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w.cboCmdName, New Object() {EventArgs.Empty})
+        w.cboCmdName.SelectedIndex = w.cboCmdName.Items.IndexOf(cmd)
+    End Sub
+
+    ' Creates the command of CreateListener in a new folder, which it returns, and waits for its
+    ' installation.
+    Private Shared Function CreateInstalledListener(ByVal proj As String, ByVal cmd As String) As String
+        Dim root As String = NewFolder()
+        Dim create As New WizardRun() With {.Answer = DialogResult.No}
+        create.Run(Sub(w) CreateListener(w, root, proj, cmd))
+        Installed(cmd).Close()
+        Return root
+    End Function
+
+    ' Edits the listener command of CreateListener and presses Finish without changing a thing.
+    Private Shared Sub EditListenerUnchanged(ByVal cmd As String)
+        Dim run As New WizardRun() With {.Answer = DialogResult.No}
+        run.Run(Sub(w)
+                    OpenEdit(w, cmd)
+                    w.cmdCmdNameNext.PerformClick()
+                    w.cmdAddBMPNext.PerformClick()
+                    w.cmdCustomBMPNext.PerformClick()
+                    w.cmdListenerNext.PerformClick()
+                    w.cmdCommandTypeNext.PerformClick()
+                    w.cmdEnablingConditionsNext.PerformClick()
+                    Assert.True(w.fraFinish.Visible)
+                    w.cmdFinishFinish.PerformClick()
+                End Sub)
+    End Sub
+
     <Fact>
     Public Sub FinishCreatesAVbModelessListenerCommand()
         Dim root As String = NewFolder()
         Dim run As New WizardRun() With {.Answer = DialogResult.No}
-        run.Run(Sub(w)
-                    Intro(w, True, root, "ChartProj", "ChartCmd")
-                    w.optCustomBMP.PerformClick()
-                    w.cmdAddBMPNext.PerformClick()
-                    For Each box As TextBox In {w.txtLCCustomBMPName, w.txtLMCustomBMPName, w.txtSCCustomBMPName, w.txtSMCustomBMPName}
-                        box.Text = Path.Combine(root, box.Name.Substring(3, 2) & ".bmp")
-                        File.WriteAllBytes(box.Text, {66, 77, 1})
-                    Next
-                    w.cmdCustomBMPNext.PerformClick()
-                    w.optComClassModeless.PerformClick()
-                    w.cmdComClassNext.PerformClick()
-                    w.OptScreenCentered.PerformClick()
-                    w.cmdFrmNameNext.PerformClick()
-                    Check(w.chkModelessMapViewListener)
-                    w.cmdModelessNext.PerformClick()
-                    w.optListenToActiveMapView.PerformClick()
-                    w.cmdListenerNext.PerformClick()
-                    w.optSelection.PerformClick()
-                    w.cmdCommandTypeNext.PerformClick()
-                    Check(w.chkMapviewIsActive)
-                    Check(w.chkGeoWorkSpaceIsOpen)
-                    w.cmdEnablingConditionsNext.PerformClick()
-                    w.cmdFinishFinish.PerformClick()
-                End Sub)
+        run.Run(Sub(w) CreateListener(w, root, "ChartProj", "ChartCmd"))
         Dim dir As String = Path.Combine(root, "ChartProj")
         For Each f As String In {"ChartProj.vbproj", "ChartCmd.vb", "modChartCmd.vb", "frmChartCmd.vb", "frmChartCmd.Designer.vb", "frmChartCmd.resx", "ChartCmd.txt", "bin/ChartCmd.ini", "bin/ChartCmd.xml", "bin/ChartCmd_lc.bmp", "bin/ChartCmd_sm.bmp", "bin/Axevent_ocx.dll"}
             Assert.True(File.Exists(Path.Combine(dir, f)), f)
@@ -141,11 +181,7 @@ Public Class WizardFinishTests
         Installed("editcmd").Close()
         Dim edit As New WizardRun() With {.Answer = DialogResult.No}
         edit.Run(Sub(w)
-                     w.optVBProject.PerformClick()
-                     w.optEditCommand.PerformClick()
-                     w.cmdIntroNext.PerformClick()
-                     GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w.cboCmdName, New Object() {EventArgs.Empty})
-                     w.cboCmdName.SelectedIndex = w.cboCmdName.Items.IndexOf("editcmd")
+                     OpenEdit(w, "editcmd")
                      Assert.Equal("editcmd description", w.txtCmdDescription.Text)
                      w.txtCmdDescription.Text = "Edited description"
                      w.txtCmdToolTip.Text = "Edited tooltip"
@@ -163,14 +199,32 @@ Public Class WizardFinishTests
         Dim reopened As String = Nothing
         Dim again As New WizardRun()
         again.Run(Sub(w)
-                      w.optVBProject.PerformClick()
-                      w.optEditCommand.PerformClick()
-                      w.cmdIntroNext.PerformClick()
-                      GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w.cboCmdName, New Object() {EventArgs.Empty})
-                      w.cboCmdName.SelectedIndex = w.cboCmdName.Items.IndexOf("editcmd")
+                      OpenEdit(w, "editcmd")
                       reopened = w.txtCmdToolTip.Text
                   End Sub)
         Assert.Equal("Edited tooltip", reopened)
         Registry.LocalMachine.DeleteSubKey(Commands & "editcmd")
+    End Sub
+
+    <Fact>
+    Public Sub EditTwiceKeepsTheCustomBitmaps()
+        Dim root As String = CreateInstalledListener("keptbmpproj", "keptbmpcmd")
+        EditListenerUnchanged("keptbmpcmd")
+        EditListenerUnchanged("keptbmpcmd")
+        For Each size As String In {"lc", "lm", "sc", "sm"}
+            Assert.Equal(File.ReadAllBytes(Path.Combine(root, size.ToUpper() & ".bmp")), File.ReadAllBytes(Path.Combine(root, "keptbmpproj", "bin", "keptbmpcmd_" & size & ".bmp")))
+        Next
+        Registry.LocalMachine.DeleteSubKey(Commands & "keptbmpcmd")
+    End Sub
+
+    <Fact>
+    Public Sub EditKeepsTheListenerMask()
+        Dim root As String = CreateInstalledListener("maskproj", "maskcmd")
+        Dim bin As String = Path.Combine(root, "maskproj", "bin")
+        Assert.Contains("ListenerMask=2", File.ReadAllLines(Path.Combine(bin, "maskcmd.ini")))
+        EditListenerUnchanged("maskcmd")
+        Assert.Contains("ListenerMask=2", File.ReadAllLines(Path.Combine(bin, "maskcmd.ini")))
+        Assert.Contains("<ModelessListenerMask>2</ModelessListenerMask>", File.ReadAllText(Path.Combine(bin, "maskcmd.xml")))
+        Registry.LocalMachine.DeleteSubKey(Commands & "maskcmd")
     End Sub
 End Class
