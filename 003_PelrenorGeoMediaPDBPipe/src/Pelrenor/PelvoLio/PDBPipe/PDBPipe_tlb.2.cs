@@ -705,7 +705,7 @@ namespace Pelrenor.GeoMedia.PDBPipe {
         
         [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPStr)]
         [System.Runtime.InteropServices.TypeLibVarAttribute(((short)(64)))]
-        public const string gdbLangKorean = ";LANGID=0x040C;CP=494;COUNTRY=0";
+        public const string gdbLangKorean = ";LANGID=0x0412;CP=949;COUNTRY=0";
         
         [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPStr)]
         [System.Runtime.InteropServices.TypeLibVarAttribute(((short)(64)))]
