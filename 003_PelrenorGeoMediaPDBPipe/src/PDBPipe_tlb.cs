@@ -101,7 +101,7 @@ namespace Pelrenor.GeoMedia.PDBPipe
 		public virtual extern void OnLoad([In][MarshalAs(UnmanagedType.IDispatch)] object pCustomPipe);
 	}
 
-#if false // IndexCachePipeClass stands twice: the built copy is PDBPipe_tlb.5.cs's, which has the members
+#if false // IndexCachePipeClass stands twice: the built copy is PDBPipe_FilterServicesFunctionsAndQueries.cs's, which has the members
 	[Guid("2ADD3621-D8AB-11d4-9B43-00C04F7A85EF")]
 	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[ClassInterface(ClassInterfaceType.None)]

@@ -200,7 +200,7 @@ namespace Pelrenor.GeoMedia.PClient
 		void Clear();
 	}
 
-#if false // DGMGeometryStorageService stands twice: the built copy is PClient_TLB.3.cs's, beside GeometryStorageService and its class
+#if false // DGMGeometryStorageService stands twice: the built copy is PClient_GeometryEditAndStorageServices.cs's, beside GeometryStorageService and its class
 	/// <summary>
 	/// Ids start at 0x60020000 and run in declaration order; the same rule on slot order applies
 	/// here.
