@@ -1,9 +1,9 @@
 Imports System.Windows.Forms
 Imports GeoMediaCommand
 
-' One test a job (G1-G8), each from the command's start in the GeoMedia stand-in.
+' One test a job, each from the command's start in the GeoMedia stand-in.
 Public Class ChartJobTests
-    ' G1: another workspace gets the Catalan message and no form.
+    ' Another workspace gets the Catalan message and no form.
     <Fact>
     Public Sub OtherWorkspaceGetsTheMessageAndNoForm()
         Using run As New ChartRun("Altres.gws")
@@ -15,7 +15,7 @@ Public Class ChartJobTests
         End Using
     End Sub
 
-    ' G2: the form lists the comarques, the parties and the election years.
+    ' The form lists the comarques, the parties and the election years.
     <Fact>
     Public Sub FormLoadListsComarquesPartiesAndYears()
         Using run As New ChartRun()
@@ -36,7 +36,7 @@ Public Class ChartJobTests
         End Using
     End Sub
 
-    ' G3: a line chart of every party over two years.
+    ' A line chart of every party over two years.
     <Fact>
     Public Sub LineChartIsDrawnForAComarca()
         Using run As New ChartRun()
@@ -61,7 +61,7 @@ Public Class ChartJobTests
         End Using
     End Sub
 
-    ' G4: a sector chart of one year.
+    ' A sector chart of one year.
     <Fact>
     Public Sub SectorChartIsDrawnForAComarca()
         Using run As New ChartRun()
@@ -84,7 +84,7 @@ Public Class ChartJobTests
         End Using
     End Sub
 
-    ' G5: a bar chart of one year with the year before it.
+    ' A bar chart of one year with the year before it.
     <Fact>
     Public Sub BarChartIsDrawnForAComarcaWithTheYearBefore()
         Using run As New ChartRun()
@@ -107,7 +107,7 @@ Public Class ChartJobTests
         End Using
     End Sub
 
-    ' G6: a yearly Participacio file is imported into the staging table.
+    ' A yearly Participacio file is imported into the staging table.
     <Fact>
     Public Sub ParticipacioFileIsImportedIntoStaging()
         Using run As New ChartRun()
@@ -118,7 +118,7 @@ Public Class ChartJobTests
         End Using
     End Sub
 
-    ' G7: the staged year is loaded into PARTICIPACIO and VOTS, and the staging tables are emptied.
+    ' The staged year is loaded into PARTICIPACIO and VOTS, and the staging tables are emptied.
     <Fact>
     Public Sub StagedYearIsLoaded()
         Using run As New ChartRun()
@@ -131,7 +131,7 @@ Public Class ChartJobTests
         End Using
     End Sub
 
-    ' G8: closing with Yes removes the charts.
+    ' Closing with Yes removes the charts.
     <Fact>
     Public Sub CloseWithYesRemovesTheCharts()
         Using run As New ChartRun()
