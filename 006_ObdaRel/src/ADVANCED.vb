@@ -46,7 +46,7 @@ Friend Class BitMapMgrClass
         SMBitmapLocation = ""
         RCFilename = ""
         ResFilename = ""
-        ResourceType = 0 ' Default to no resource
+        ResourceType = BitmapResourceTypeConstants.wizStandardCommandButtonBitmap ' Default to no resource
         RCompilerExe = "" ' No longer used
     End Sub
     Public Sub New()
@@ -110,8 +110,7 @@ Friend Class BitMapMgrClass
         Exit Sub
 
 errExit:
-        Dim szErrorMessage As String = ErrorToString()
-        cwMain.DisplayErrorMessage(szErrorMessage, Nothing, Nothing, Nothing)
+        cwMain.DisplayErrorMessage(ErrorToString(), Nothing, Nothing, Nothing)
     End Sub
 
     'VBInst property.  Read/write property for Bitmap Manager's copy of the current
@@ -250,8 +249,8 @@ errExit:
 
     ' Bring in functions to create and add resource to VB Project.
 
-    'Create REX file and place in project bin directory.
-    Private Sub CreateREXFile()
+    'Create ResX file and place in project bin directory.
+    Private Sub CreateResXFile()
         On Error GoTo err_WriteRCFile
 
         ' Private variables
@@ -296,8 +295,7 @@ errExit:
 
         ' Error block for writing the resource file
 err_WriteRCFile:
-        Dim szErrorMessage As String = ErrorToString()
-        cwMain.DisplayErrorMessage(szErrorMessage, szSubName, Nothing, Nothing)
+        cwMain.DisplayErrorMessage(ErrorToString(), szSubName, Nothing, Nothing)
     End Sub
 
     Private Sub AddTheResourceToProject()
@@ -333,7 +331,7 @@ RemoveResourceFromProjectDone:
 
         ' Only ResourceType 1 copies the bitmaps. Every other value, including the default 0,
         ' deletes the bin copies instead.
-        If ResourceType = 1 Then
+        If ResourceType = RES_CUSTOM Then
             ' Copy bmp files to bin directory
             If LCBMPFilename <> "" Then FileCopy(LCBitmapLocation & LCBMPFilename, mobjGenMgr.CurrentPathBin & mobjClassMgr.Classname & "_lc.bmp")
             ' As with the LC copy, an empty file name skips that bitmap. The destination names
@@ -468,8 +466,7 @@ errExit:
         Exit Sub
 
 err_sub:
-        Dim szErrorMessage As String = ErrorToString()
-        cwMain.DisplayErrorMessage(szErrorMessage, szErrLoc, Nothing, Nothing)
+        cwMain.DisplayErrorMessage(ErrorToString(), szErrLoc, Nothing, Nothing)
     End Sub
 
     Public Sub ReadClass()
@@ -508,8 +505,7 @@ err_sub:
 
         Exit Sub
 err_sub:
-        Dim szErrorMessage As String = ErrorToString()
-        cwMain.DisplayErrorMessage(szErrorMessage, szErrLoc, Nothing, Nothing)
+        cwMain.DisplayErrorMessage(ErrorToString(), szErrLoc, Nothing, Nothing)
     End Sub
 
     'Modify the class file being used for this command
@@ -520,7 +516,7 @@ err_sub:
 
         ' Only WizardPurpose 0 applies the name, form and option edits. For any other value, only
         ' the description and tooltip are changed.
-        If mobjGenMgr.WizardPurpose = 0 Then
+        If mobjGenMgr.WizardPurpose = CREATINGPROJECT Then
 
             'Replace the class name in the generated code
             cwMain.AdjustAttributeName(Classname)
@@ -590,7 +586,7 @@ err_sub:
 
             ' ProjectType 0 gives a .vb file and any other value gives a .cs file. For example,
             ' "CommandClass" with CurrentPathSrc "C:\Src\" gives "C:\Src\CommandClass.vb".
-            If mobjGenMgr.ProjectType = 0 Then
+            If mobjGenMgr.ProjectType = VB_PROJECT Then
                 ClassFilename = m_szClassname & ".vb"
             Else
                 ClassFilename = m_szClassname & ".cs" 'csharp Class

@@ -107,7 +107,7 @@ Friend Class FormMgrClass
                 FormFilename = ""
             Else
                 ' ProjectType 0 selects the .vb extension; any other value selects .cs.
-                If mobjGenMgr.ProjectType = 0 Then
+                If mobjGenMgr.ProjectType = VB_PROJECT Then
                     FormFilename = Value & ".vb"        'get code file
                 Else
                     FormFilename = Value & ".cs"        'get code file
@@ -235,7 +235,7 @@ Friend Class FormMgrClass
             m_bFormIsModal = Value
             If Value = False Then           'if modeless
                 mobjGenMgr.CommandIsInProc = False
-                CommandType = -1
+                CommandType = COMMAND_TYPE_UNDEFINED
             End If
         End Set
     End Property

@@ -485,7 +485,7 @@ Public Class GeneralMgrClass
             ' ProjectType must be set before ProjectName, because the extension is fixed here and
             ' not recomputed when ProjectType changes later. 0 gives "<name>.vbproj" and any other
             ' value gives "<name>.csproj".
-            If ProjectType = 0 Then
+            If ProjectType = VB_PROJECT Then
                 ProjectFilename = (Value) + ".vbproj"
             Else
                 ProjectFilename = (Value) + ".csproj"
@@ -1002,8 +1002,8 @@ StartNewProject_err:
     Public Sub CopyTemplate()
         'Copy template files to output project directory
 
-        Dim bRetCode As Boolean
-        bRetCode = False
+        Dim bOverwrite As Boolean
+        bOverwrite = False
         On Error GoTo CopyTemplate_err
         Dim lRetCode As Integer
         Dim BitmapName As String
@@ -1039,7 +1039,7 @@ StartNewProject_err:
         ictr = InStrRev(Replace(path, "/", "\"), "\")
 
         'Create Templates path in VS80 environment...  NOTE:  tempalte files must be installed under VS80 "Templates" sub-dir for this to work
-        If ProjectType = 0 Then
+        If ProjectType = VB_PROJECT Then
             szTemplatepath = path.Substring(0, ictr - 1) & "\Templates\VB.NET\VS80\"
         Else
             szTemplatepath = path.Substring(0, ictr - 1) & "\Templates\CSharp\VS80\"
@@ -1050,7 +1050,7 @@ StartNewProject_err:
 
         ' Copy the project subfolders.  These appear as subfolders under the project.   The CopyDir sub is a recursive function that allows
         ' for hierarchical subfolder copy.
-        If ProjectType = 0 Then
+        If ProjectType = VB_PROJECT Then
             ' CopyDir raises on any file already present at the destination. The handler above is
             ' active, so that ends CopyTemplate at the error message.
             CopyDir(tmppath1 & "My Project", CurrentPathSrc & "My Project")
@@ -1059,7 +1059,7 @@ StartNewProject_err:
         End If
 
         'Copy the project file from the VS80 templates path
-        If ProjectType = 0 Then
+        If ProjectType = VB_PROJECT Then
             szTemplate1 = tmppath1 & "GEOMEDIACOMMAND.vbproj"
         Else
             szTemplate1 = tmppath1 & "GEOMEDIACOMMAND.csproj"
@@ -1070,10 +1070,10 @@ StartNewProject_err:
         ' final, since its setter chose the extension.
         CompleteProjFilename = CurrentPathSrc & m_szProjectFilename
         szNewProject = CompleteProjFilename
-        ' The third argument is the overwrite flag, and bRetCode is still False, so an existing
+        ' The third argument is the overwrite flag, and bOverwrite is still False, so an existing
         ' destination file raises. The handler then shows resource 165 and skips every remaining
         ' copy.
-        FileIO.FileSystem.CopyFile(szTemplate1, szNewProject, bRetCode)
+        FileIO.FileSystem.CopyFile(szTemplate1, szNewProject, bOverwrite)
 
         ' Set the project file attribute so it is NOT read-only.  This is important if you intend to update
         ' the project content dynamically at a later date IN the VS80 environment.   Otherwise the IDE will
@@ -1086,25 +1086,25 @@ StartNewProject_err:
         End If
 
         'Class Server File
-        If ProjectType = 0 Then
+        If ProjectType = VB_PROJECT Then
             szTemplate2 = tmppath1 & "TemplateCmdSvr.vb"
         Else
             szTemplate2 = tmppath1 & "TemplateCmdSvr.cs"
         End If
 
         szNewClass = mobjClassMgr.CompleteFilename
-        FileIO.FileSystem.CopyFile(szTemplate2, szNewClass, bRetCode)
+        FileIO.FileSystem.CopyFile(szTemplate2, szNewClass, bOverwrite)
         lRetCode = SetFileAttributes(szNewClass, FILE_ATTRIBUTE_NORMAL)
         If lRetCode = 0 Then
             MsgBox(LoadResString(166))
         End If
 
         'Module File
-        If ProjectType = 0 Then
+        If ProjectType = VB_PROJECT Then
             ' Only the Visual Basic template has a separate module file.
             szTemplate3 = tmppath1 & "MainModule.vb"
             szNewModule = mobjModuleMgr.CompleteFilename
-            FileIO.FileSystem.CopyFile(szTemplate3, szNewModule, bRetCode)
+            FileIO.FileSystem.CopyFile(szTemplate3, szNewModule, bOverwrite)
             lRetCode = SetFileAttributes(szNewModule, FILE_ATTRIBUTE_NORMAL)
             If lRetCode = 0 Then
                 MsgBox(LoadResString(166))
@@ -1115,14 +1115,14 @@ StartNewProject_err:
         If Not FormNotRequired Then
 
             ' Both branches use the same MainForm.resX template.
-            If ProjectType = 0 Then
+            If ProjectType = VB_PROJECT Then
                 szTemplate4 = tmppath1 & "MainForm.resX"
             Else
                 szTemplate4 = tmppath1 & "MainForm.resX"
             End If
 
             szNewFormresx = CurrentPathSrc & mobjFormMgr.FormName & ".resx"
-            FileIO.FileSystem.CopyFile(szTemplate4, szNewFormresx, bRetCode)
+            FileIO.FileSystem.CopyFile(szTemplate4, szNewFormresx, bOverwrite)
             lRetCode = SetFileAttributes(szNewFormresx, FILE_ATTRIBUTE_NORMAL)
             If lRetCode = 0 Then
                 MsgBox(LoadResString(166))
@@ -1131,13 +1131,13 @@ StartNewProject_err:
 
         'Form File
         If Not FormNotRequired Then
-            If ProjectType = 0 Then
+            If ProjectType = VB_PROJECT Then
                 szTemplate5 = tmppath1 & "MainForm.vb"
             Else
                 szTemplate5 = tmppath1 & "MainForm.cs"
             End If
             szNewForm = mobjFormMgr.CompleteFilename
-            FileIO.FileSystem.CopyFile(szTemplate5, szNewForm, bRetCode)
+            FileIO.FileSystem.CopyFile(szTemplate5, szNewForm, bOverwrite)
             lRetCode = SetFileAttributes(szNewForm, FILE_ATTRIBUTE_NORMAL)
             If lRetCode = 0 Then
                 MsgBox(LoadResString(166))
@@ -1146,7 +1146,7 @@ StartNewProject_err:
 
         If Not FormNotRequired Then
             'designer.vb file
-            If ProjectType = 0 Then
+            If ProjectType = VB_PROJECT Then
                 szTemplate6 = tmppath1 & "MainForm.Designer.vb"
                 szNewFormdesignervb = CurrentPathSrc & mobjFormMgr.FormName & ".Designer.vb"
             Else
@@ -1154,7 +1154,7 @@ StartNewProject_err:
                 szNewFormdesignervb = CurrentPathSrc & mobjFormMgr.FormName & ".Designer.cs"
             End If
 
-            FileIO.FileSystem.CopyFile(szTemplate6, szNewFormdesignervb, bRetCode)
+            FileIO.FileSystem.CopyFile(szTemplate6, szNewFormdesignervb, bOverwrite)
             lRetCode = SetFileAttributes(szNewFormdesignervb, FILE_ATTRIBUTE_NORMAL)
             If lRetCode = 0 Then
                 MsgBox(LoadResString(166))
@@ -1169,7 +1169,7 @@ StartNewProject_err:
         ' The key file lands in the source folder, and ModifyAssembly later writes this same path
         ' into AssemblyInfo.vb.
         szNewFormdesignervb = CurrentPathSrc & "StrongName.snk"
-        FileIO.FileSystem.CopyFile(szTemplate7, szNewFormdesignervb, bRetCode)
+        FileIO.FileSystem.CopyFile(szTemplate7, szNewFormdesignervb, bOverwrite)
         lRetCode = SetFileAttributes(szNewFormdesignervb, FILE_ATTRIBUTE_NORMAL)
 
         Dim szFile As String = "Axevent_ocx.dll"
@@ -1184,7 +1184,7 @@ StartNewProject_err:
             ' to the bin folder only for map-view listeners. ModifyProject adjusts the event
             ' control references in the opposite case.
             szTemplate6 = CurrentPathBin & szFile
-            FileIO.FileSystem.CopyFile(tmppath1, szTemplate6, bRetCode)
+            FileIO.FileSystem.CopyFile(tmppath1, szTemplate6, bOverwrite)
         End If
 
         Exit Sub
@@ -1204,8 +1204,7 @@ CopyTemplate_err:
 
         Dim srchdir As New System.IO.DirectoryInfo(src)
         'If the directory doesn't exists than create it
-        Dim binfo As Boolean = System.IO.Directory.Exists(dest)
-        If Not binfo Then
+        If Not System.IO.Directory.Exists(dest) Then
             System.IO.Directory.CreateDirectory(dest)
         End If
 
@@ -1606,7 +1605,7 @@ WriteINI_err:
         '  <BitmapRootFileName></BitmapRootFileName> 
         xmlnode = NewXMLDoc.CreateNode(XmlNodeType.Element, "BitmapRootFileName", "http://www.pelrenor.com/GeoMedia/appcmd")
         'fill in if user wants to have local bitmap resources
-        If (mobjBitmapMgr.ResourceType = 1) Then
+        If (mobjBitmapMgr.ResourceType = RES_CUSTOM) Then
             ' BitmapRootFileName carries the class name only when ResourceType is 1; otherwise it
             ' is written empty.
             xmlnode.Innertext = mobjClassMgr.Classname

@@ -142,7 +142,7 @@ ERR_HANDLER:
 	
 	Public Sub ModifyModule()
 		' Only purpose 0 adjusts the attribute name.
-		If mobjGenMgr.WizardPurpose = 0 Then
+		If mobjGenMgr.WizardPurpose = CREATINGPROJECT Then
 			AdjustAttributeName(ModuleName)
 		End If
 	End Sub
@@ -164,7 +164,7 @@ ERR_HANDLER:
 			End If
 			
 			' Project type 0 gives ".vb"; any other value gives ".cs".
-			If mobjGenMgr.ProjectType = 0 Then
+			If mobjGenMgr.ProjectType = VB_PROJECT Then
 				ModuleFilename = m_szModulename & ".vb"
 			Else
 				ModuleFilename = m_szModulename & ".cs"

@@ -530,17 +530,17 @@ Public Function GetFileName(ByRef sPath As String) As String
 
 End Function
 Public Sub SetDeviceIndependentWindow(ByRef ThisForm As System.Windows.Forms.Form)
-    Dim iVBPixpertwips_h As Integer
-    Dim iVBPixpertwips_w As Integer
-    Dim iSysPixpertwips_h As Double
-    Dim iSysPixpertwips_w As Double
+    Dim iVBTwipsPerPixel_h As Integer
+    Dim iVBTwipsPerPixel_w As Integer
+    Dim dTwipsPerPixelRatio_h As Double
+    Dim dTwipsPerPixelRatio_w As Double
     Dim I As Integer
     Dim hdcTMP As Integer
     Dim nPixelsPerInchX As Integer
     Dim nPixelsPerInchY As Integer
     ' 12 twips per pixel corresponds to 120 dots per inch (1440 / 12).
-    iVBPixpertwips_h = 12
-    iVBPixpertwips_w = 12
+    iVBTwipsPerPixel_h = 12
+    iVBTwipsPerPixel_w = 12
     hdcTMP = GetDC(ThisForm.Handle.ToInt32())
     nPixelsPerInchX = GetDeviceCaps(hdcTMP, LOGPIXELSX)
     nPixelsPerInchY = GetDeviceCaps(hdcTMP, LOGPIXELSY)
@@ -548,9 +548,9 @@ Public Sub SetDeviceIndependentWindow(ByRef ThisForm As System.Windows.Forms.For
     ReleaseDC(ThisForm.Handle.ToInt32(), hdcTMP)
     ' At 96 dots per inch the system has 15 twips per pixel, so the ratio is 12 / 15 = 0.8. The
     ' sub returns early only when both ratios are exactly 1.
-    iSysPixpertwips_w = iVBPixpertwips_w / Support.TwipsPerPixelX
-    iSysPixpertwips_h = iVBPixpertwips_h / Support.TwipsPerPixelY
-    If iSysPixpertwips_w = 1 And iSysPixpertwips_h = 1 Then
+    dTwipsPerPixelRatio_w = iVBTwipsPerPixel_w / Support.TwipsPerPixelX
+    dTwipsPerPixelRatio_h = iVBTwipsPerPixel_h / Support.TwipsPerPixelY
+    If dTwipsPerPixelRatio_w = 1 And dTwipsPerPixelRatio_h = 1 Then
         Exit Sub
     End If
     For I = 0 To ThisForm.Controls.Count - 1
@@ -859,60 +859,60 @@ End Sub
 ''' </summary>
 Public Function GetRegisteredPath(ByRef sProgId As String, ByVal keyvalue As String) As String
 	Dim sFullPath As String
-	Dim nResult As Short
+	Dim nStyle As Short
 	Dim hParentKey, hKey As Integer
     Dim res As Integer
 	Dim szTempString As String
 	Dim sMessage As String
-	Dim dwType As Integer
+	Dim cbData As Integer
     Dim rep As VB6.FixedLengthString = New VB6.FixedLengthString(255)
 
 	'Locate path of TMO
 	res = RegOpenKeyEx(HKEY_CLASSES_ROOT, sProgId, 0, KEY_QUERY_VALUE, hParentKey)
 	If (res = ERROR_SUCCESS) Then
-		' Buffer filled to 255 characters so the ANSI call has room to write; dwType carries the
+		' Buffer filled to 255 characters so the ANSI call has room to write; cbData carries the
 		' size in and the returned length out.
 		rep.Value = Space(255)
-		dwType = Len(rep.Value)
-        res = RegQueryValue((hParentKey), "CLSID", rep.Value, dwType)
+		cbData = Len(rep.Value)
+        res = RegQueryValue((hParentKey), "CLSID", rep.Value, cbData)
 		
 		If (res <> ERROR_SUCCESS) Then
 			
 			szTempString = LoadResString(171)
-			nResult = MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation
-			MsgBox(szTempString, nResult)
+			nStyle = MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation
+			MsgBox(szTempString, nStyle)
 			GetRegisteredPath = "Error"
             res = RegCloseKey(hParentKey)
 		Else
 			res = RegCloseKey(hParentKey)
-			rep.Value = Left(rep.Value, dwType)
+			rep.Value = Left(rep.Value, cbData)
 			sFullPath = rep.Value
 			
-            ' The returned length counts the terminating null, so dwType - 1 characters are kept.
-            ' A braced CLSID of 38 characters comes back with dwType = 39.
-            szTempString = New String(rep.Value, 0, dwType - 1)
+            ' The returned length counts the terminating null, so cbData - 1 characters are kept.
+            ' A braced CLSID of 38 characters comes back with cbData = 39.
+            szTempString = New String(rep.Value, 0, cbData - 1)
             szTempString = szTempString & "\InprocServer32"
 			szTempString = "CLSID\" & szTempString
 			res = RegOpenKeyEx(HKEY_CLASSES_ROOT, szTempString, 0, KEY_QUERY_VALUE, hParentKey)
 			If (res <> ERROR_SUCCESS) Then
 				sMessage = LoadResString(172)
 				sMessage = sMessage & gszNLCR & gszNLCR & szTempString
-				nResult = MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation
-				MsgBox(sMessage, nResult)
+				nStyle = MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation
+				MsgBox(sMessage, nStyle)
 				GetRegisteredPath = "Error"
                 res = RegCloseKey(hParentKey)
 			Else
                 rep.Value = Space(255)
-				dwType = Len(rep.Value)
-                res = RegQueryValueEx(hParentKey, keyvalue, 0, 1, rep.Value, dwType)
+				cbData = Len(rep.Value)
+                res = RegQueryValueEx(hParentKey, keyvalue, 0, 1, rep.Value, cbData)
                 ' Only a not-found result (2) tries the default value of a LocalServer32 subkey
                 ' beneath the opened key; if that is also not found, the routine stops here.
                 If res = 2 Then
-                    res = RegQueryValue(hParentKey, "LocalServer32", rep.Value, dwType)
+                    res = RegQueryValue(hParentKey, "LocalServer32", rep.Value, cbData)
                     If res = 2 Then
                         szTempString = LoadResString(173)
-                        nResult = MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation
-                        MsgBox(szTempString, nResult)
+                        nStyle = MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation
+                        MsgBox(szTempString, nStyle)
                         GetRegisteredPath = "Error"
                         res = RegCloseKey(hParentKey)
                         Exit Function
@@ -921,9 +921,9 @@ Public Function GetRegisteredPath(ByRef sProgId As String, ByVal keyvalue As Str
 				res = RegCloseKey(hParentKey)
                 ' For CodeBase, the text is taken from index 8 onward instead of index 0.
                 If keyvalue = "CodeBase" Then
-                    GetRegisteredPath = New String(rep.Value, 8, dwType - 1)
+                    GetRegisteredPath = New String(rep.Value, 8, cbData - 1)
                 Else
-                    GetRegisteredPath = New String(rep.Value, 0, dwType - 1)
+                    GetRegisteredPath = New String(rep.Value, 0, cbData - 1)
                 End If
 			End If
 		End If
@@ -939,66 +939,66 @@ End Function
 ''' </summary>
 Public Function GetRegisteredCommandDescriptionAndToolTip(ByRef sProgId As String) As String
 	Dim sFullPath As String
-	Dim nResult As Short
+	Dim nStyle As Short
 	Dim hParentKey, hKey As Integer
     Dim res As Integer
 	Dim szTempString As String
 	Dim szClsid As String
 	Dim sMessage As String
-	Dim dwType As Integer
+	Dim cbData As Integer
     Dim rep As VB6.FixedLengthString = New VB6.FixedLengthString(255)
 
     res = RegOpenKeyEx(HKEY_CLASSES_ROOT, sProgId, 0, KEY_QUERY_VALUE, hParentKey)
     If (res = ERROR_SUCCESS) Then
         rep.Value = Space(255)
-        dwType = Len(rep.Value)
-        res = RegQueryValue((hParentKey), "Clsid", rep.Value, dwType)
+        cbData = Len(rep.Value)
+        res = RegQueryValue((hParentKey), "Clsid", rep.Value, cbData)
 
         If (res <> ERROR_SUCCESS) Then
             szTempString = LoadResString(171)
-            nResult = MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation
-            MsgBox(szTempString, nResult)
+            nStyle = MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation
+            MsgBox(szTempString, nStyle)
             GetRegisteredCommandDescriptionAndToolTip = "Error"
             res = RegCloseKey(hParentKey)
         Else
             res = RegCloseKey(hParentKey)
-            ' Keeps all dwType characters including the terminating null; the ANSI call reads the
+            ' Keeps all cbData characters including the terminating null; the ANSI call reads the
             ' name only up to that null.
-            szClsid = Left(rep.Value, dwType)
+            szClsid = Left(rep.Value, cbData)
 
             szTempString = "CLSID"
             res = RegOpenKeyEx(HKEY_CLASSES_ROOT, szTempString, 0, KEY_QUERY_VALUE, hParentKey)
             If (res <> ERROR_SUCCESS) Then
                 sMessage = LoadResString(172)
                 sMessage = sMessage & gszNLCR & gszNLCR & szTempString
-                nResult = MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation
-                MsgBox(sMessage, nResult)
+                nStyle = MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation
+                MsgBox(sMessage, nStyle)
                 GetRegisteredCommandDescriptionAndToolTip = "Error"
                 res = RegCloseKey(hParentKey)
             Else
                 rep.Value = Space(255)
-                dwType = Len(rep.Value)
-                res = RegQueryValue((hParentKey), szClsid, rep.Value, dwType)
+                cbData = Len(rep.Value)
+                res = RegQueryValue((hParentKey), szClsid, rep.Value, cbData)
 
                 If (res <> ERROR_SUCCESS) Then
                     sMessage = LoadResString(174)
                     sMessage = sMessage & gszNLCR & gszNLCR & szClsid
-                    nResult = MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation
-                    MsgBox(sMessage, nResult)
+                    nStyle = MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation
+                    MsgBox(sMessage, nStyle)
                     GetRegisteredCommandDescriptionAndToolTip = "Error"
                     res = RegCloseKey(hParentKey)
                 Else
                     res = RegCloseKey(hParentKey)
-                    ' dwType - 1 drops the terminating null counted in the returned length.
-                    GetRegisteredCommandDescriptionAndToolTip = Left(rep.Value, dwType - 1)
+                    ' cbData - 1 drops the terminating null counted in the returned length.
+                    GetRegisteredCommandDescriptionAndToolTip = Left(rep.Value, cbData - 1)
                 End If
             End If
         End If
     Else
 		
 		szTempString = LoadResString(180)
-		nResult = MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation
-		MsgBox(szTempString, nResult)
+		nStyle = MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation
+		MsgBox(szTempString, nStyle)
 		GetRegisteredCommandDescriptionAndToolTip = "Error"
         res = RegCloseKey(hParentKey)
     End If

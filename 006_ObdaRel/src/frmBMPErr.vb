@@ -56,7 +56,7 @@ Friend Class frmBMPErr
     End Property
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
-        Dim lLoc, lLoc2, lRCLoc As Short
+        Dim lLoc, lRCLoc, lResLoc As Short
 
         ' An existing file is refused; the dialog stays open until a new name is given.
         If cwMain.DoesFileExist(cwMain.AppendSlash((filBMPErrFileList.Path)) & txtBMPErrName.Text, Nothing) Then
@@ -64,12 +64,12 @@ Friend Class frmBMPErr
         Else
             ' The match ignores case, and everything from the first ".RES", or else the first
             ' ".RC", is dropped. For example, "Cmd.res" and "Cmd.Rc" both give "Cmd".
-            lRCLoc = InStr(UCase(txtBMPErrName.Text), ".RES")
-            lLoc2 = InStr(UCase(txtBMPErrName.Text), ".RC")
-            If lRCLoc > 0 Then
+            lResLoc = InStr(UCase(txtBMPErrName.Text), ".RES")
+            lRCLoc = InStr(UCase(txtBMPErrName.Text), ".RC")
+            If lResLoc > 0 Then
+                mszRCFile = Strings.Left(txtBMPErrName.Text, lResLoc - 1)
+            ElseIf lRCLoc > 0 Then
                 mszRCFile = Strings.Left(txtBMPErrName.Text, lRCLoc - 1)
-            ElseIf lLoc2 > 0 Then
-                mszRCFile = Strings.Left(txtBMPErrName.Text, lLoc2 - 1)
             Else
                 mszRCFile = txtBMPErrName.Text
             End If

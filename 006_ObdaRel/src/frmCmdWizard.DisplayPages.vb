@@ -199,33 +199,33 @@ Partial Friend Class frmCmdWizard
 	
 	Public Sub frmCmdWizard_Load()
 		
-		Dim lDotNetPos As Integer
+		Dim lLastSlashPos As Integer
 		Dim sAssemblyDir, sResDllDir As String
-		Dim sLangID, duplicate, hex_ As Object
+		Dim sLangID, sSecondHexDigit, sLastHexDigit As Object
 		Dim vAssemblyLocation As String
 		
 		paneltxt = "introduction.htm"
-		gszNLCR = Chr(13) & Chr(10)
+		gszNLCR = vbCrLf
 		
 		' This code locates the resource dll directory by the structure of the .Net directory hierarchy
 		sLangID = GetUserDefaultLangID()
 		' The folder name is built from the last hex digit and the second hex digit of the
-		' language ID. For example, 0x409 gives "409", so hex_ is "9", duplicate is "0", and the
+		' language ID. For example, 0x409 gives "409", so sLastHexDigit is "9", sSecondHexDigit is "0", and the
 		' folder is "0009".
 		sLangID = Hex(sLangID)
-		hex_ = VB.Right(sLangID, 1)
+		sLastHexDigit = VB.Right(sLangID, 1)
 		sLangID = VB.Left(sLangID, 2)
-		duplicate = VB.Right(sLangID, 1)
+		sSecondHexDigit = VB.Right(sLangID, 1)
 		vAssemblyLocation = System.Reflection.Assembly.GetExecutingAssembly.Location
-		lDotNetPos = InStrRev(Replace(vAssemblyLocation, "/", "\"), "\")
+		lLastSlashPos = InStrRev(Replace(vAssemblyLocation, "/", "\"), "\")
 		' InStrRev is 1-based, so pos - 1 is the length up to the last backslash, and that
 		' backslash is left out. For example, "C:\a\b.dll" gives 5, then Substring(0, 4) gives
 		' "C:\a".
-		sAssemblyDir = vAssemblyLocation.Substring(0, lDotNetPos - 1)
-		sResDllDir = sAssemblyDir & "\..\resdlls\00" & duplicate & hex_ & "\cmdwiz60.chm"
+		sAssemblyDir = vAssemblyLocation.Substring(0, lLastSlashPos - 1)
+		sResDllDir = sAssemblyDir & "\..\resdlls\00" & sSecondHexDigit & sLastHexDigit & "\cmdwiz60.chm"
 		
 		' Set the help namespace
-		HelpProvider1.HelpNamespace = sAssemblyDir & "\..\resdlls\00" & duplicate & hex_ & "\cmdwiz60.chm"
+		HelpProvider1.HelpNamespace = sAssemblyDir & "\..\resdlls\00" & sSecondHexDigit & sLastHexDigit & "\cmdwiz60.chm"
 		HelpProvider1.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.Topic) 'Topic
 		
 		Me.Height = 402
@@ -310,11 +310,11 @@ Partial Friend Class frmCmdWizard
 		picFinish.Visible = True
 		
 		' A WizardPurpose of 2 matches no branch, so Label3 keeps its previous text.
-		If mobjGenMgr.WizardPurpose = 0 Then
+		If mobjGenMgr.WizardPurpose = CREATINGPROJECT Then
 			Label3.Text = LoadResString(74)
-		ElseIf mobjGenMgr.WizardPurpose = 1 Then 
+		ElseIf mobjGenMgr.WizardPurpose = EDITCOMMAND Then 
 			Label3.Text = LoadResString(75)
-		ElseIf mobjGenMgr.WizardPurpose = 3 Then 
+		ElseIf mobjGenMgr.WizardPurpose = ADDCOMMAND Then 
 			Label3.Text = LoadResString(76)
 		End If
 		
@@ -359,12 +359,12 @@ Partial Friend Class frmCmdWizard
 		
 		fraProjName.Visible = True
 		
-		If mobjGenMgr.WizardPurpose = 0 Then
+		If mobjGenMgr.WizardPurpose = CREATINGPROJECT Then
 			Label4.Text = LoadResString(77)
 			Label17.Text = LoadResString(78)
 			txtProjName.Enabled = True
 			txtNewSubDirName.Enabled = True
-		ElseIf mobjGenMgr.WizardPurpose = 3 Then 
+		ElseIf mobjGenMgr.WizardPurpose = ADDCOMMAND Then 
 			Label4.Text = LoadResString(77)
 			Label17.Text = ""
 			txtProjName.Enabled = False
@@ -421,11 +421,11 @@ ErrHandler2:
 				txtCmdDescription.Text = ""
 				txtCmdToolTip.Text = ""
 			End If
-			If mobjGenMgr.WizardPurpose = 0 Then
+			If mobjGenMgr.WizardPurpose = CREATINGPROJECT Then
 				txtCmdName.Visible = True
 				cboCmdName.Visible = False
 				Label7.Text = LoadResString(16)
-			ElseIf mobjGenMgr.WizardPurpose = 1 Or mobjGenMgr.WizardPurpose = 2 Then 
+			ElseIf mobjGenMgr.WizardPurpose = EDITCOMMAND Or mobjGenMgr.WizardPurpose = DELETECOMMAND Then 
 				txtCmdName.Visible = False
 				cboCmdName.Visible = True
 				' Twips are converted to pixels. At 96 DPI, 2040 and 3000 twips come to 136 and
@@ -434,7 +434,7 @@ ErrHandler2:
 				cboCmdName.Left = VB6.TwipsToPixelsX(3000)
 				' For purpose 2, the description, tooltip and both forward buttons are disabled,
 				' so this page cannot be passed until something else re-enables them.
-				If mobjGenMgr.WizardPurpose = 2 Then
+				If mobjGenMgr.WizardPurpose = DELETECOMMAND Then
 					Label9.Enabled = False
 					Label45.Enabled = False
 					txtCmdDescription.Enabled = False
@@ -446,8 +446,8 @@ ErrHandler2:
 					Label7.Text = LoadResString(80)
 				End If
 				cboCmdName.Focus()
-			ElseIf mobjGenMgr.WizardPurpose = 3 Then 
-				If mobjGenMgr.ProjectType = 0 Then
+			ElseIf mobjGenMgr.WizardPurpose = ADDCOMMAND Then 
+				If mobjGenMgr.ProjectType = VB_PROJECT Then
 					' The class fields are cleared first, so if no ";" is found they stay blank
 					' instead of holding a previous project's values.
 					mobjClassMgr.Classname = ""
@@ -497,7 +497,7 @@ ErrHandler2:
 					Else
 						MsgBox(LoadResString(35), MsgBoxStyle.Exclamation)
 					End If
-				ElseIf mobjGenMgr.ProjectType = 1 Then 
+				ElseIf mobjGenMgr.ProjectType = SLN_PROJECT Then 
 					txtCmdName.Visible = True
 					cboCmdName.Visible = False
 					txtCmdName.Enabled = True
@@ -595,7 +595,7 @@ ErrHandler2:
 		
 		' Every visit resets all map view listener settings, so the later pages record them again
 		' from scratch.
-		mobjGenMgr.ViewListenerRecap = Chr(13) & Chr(10) & LoadResString(8) & Chr(13) & Chr(10) & LoadResString(9) & Chr(13) & Chr(10)
+		mobjGenMgr.ViewListenerRecap = vbCrLf & LoadResString(8) & vbCrLf & LoadResString(9) & vbCrLf
 		mobjGenMgr.ViewListenerRequirementsRecap = ""
 		mobjGenMgr.ViewListenerCommandTypeRecap = ""
 		mobjGenMgr.IsMapViewListener = False
@@ -623,7 +623,7 @@ ErrHandler2:
 		
 		' When modifying, the saved requirements are split back onto the controls before the page
 		' is shown.
-		If mobjGenMgr.WizardPurpose = 1 Then
+		If mobjGenMgr.WizardPurpose = EDITCOMMAND Then
 			Call SeparateViewListenerRequirements()
 		End If
 		
@@ -642,7 +642,7 @@ ErrHandler2:
 		picCommandType.Image = picCmdWizard.Image
 		picCommandType.Visible = True
 		
-		If mobjGenMgr.WizardPurpose = 1 Then
+		If mobjGenMgr.WizardPurpose = EDITCOMMAND Then
 			Call SeparateViewListenerCommandType()
 		End If
 		
@@ -658,7 +658,7 @@ ErrHandler2:
 		picEnablingConditions.Visible = False
 		picEnablingConditions.Image = picCmdWizard.Image
 		picEnablingConditions.Visible = True
-		If mobjGenMgr.WizardPurpose = 1 Then Call SeparateCommandsEnablingConditions()
+		If mobjGenMgr.WizardPurpose = EDITCOMMAND Then Call SeparateCommandsEnablingConditions()
 		
 		SetDefault(cmdEnablingConditionsNext, True)
 		
@@ -694,27 +694,27 @@ ErrHandler2:
 	Private Sub EraseListeners()
 		
 		' The recap is restarted here, so leaving this page again replaces the earlier text.
-		mobjGenMgr.ViewListenerRequirementsRecap = LoadResString(87) & Chr(13) & Chr(10)
+		mobjGenMgr.ViewListenerRequirementsRecap = LoadResString(87) & vbCrLf
 		
 		fraListeners.Visible = False
 		' The listener codes are 1 for custom startup, 2 for the active map view and 8 for all map
 		' views. If none is checked, ViewListener keeps its previous value.
 		If optHasCustomStartupRequirements.Checked Then
 			mobjGenMgr.ViewListener = 1 'HasCustomStartupRequirements
-			mobjGenMgr.ViewListenerRequirementsRecap = mobjGenMgr.ViewListenerRequirementsRecap & LoadResString(88) & Chr(13) & Chr(10)
+			mobjGenMgr.ViewListenerRequirementsRecap = mobjGenMgr.ViewListenerRequirementsRecap & LoadResString(88) & vbCrLf
 		ElseIf optListenToActiveMapView.Checked Then 
 			mobjGenMgr.ViewListener = 2
-			mobjGenMgr.ViewListenerRequirementsRecap = mobjGenMgr.ViewListenerRequirementsRecap & LoadResString(89) & Chr(13) & Chr(10)
+			mobjGenMgr.ViewListenerRequirementsRecap = mobjGenMgr.ViewListenerRequirementsRecap & LoadResString(89) & vbCrLf
 		ElseIf optListenToAllMapViews.Checked Then 
 			mobjGenMgr.ViewListener = 8
-			mobjGenMgr.ViewListenerRequirementsRecap = mobjGenMgr.ViewListenerRequirementsRecap & LoadResString(90) & Chr(13) & Chr(10)
+			mobjGenMgr.ViewListenerRequirementsRecap = mobjGenMgr.ViewListenerRequirementsRecap & LoadResString(90) & vbCrLf
 		End If
 		mobjGenMgr.ViewListenerRequirements = mobjGenMgr.ViewListener
 		If chkTellMeAboutNewViews.CheckState = System.Windows.Forms.CheckState.Checked Then
 			' New-view notification adds 16 to the code. For example, all map views plus new views
 			' gives 8 + 16 = 24.
 			mobjGenMgr.ViewListenerRequirements = mobjGenMgr.ViewListener + 16
-			mobjGenMgr.ViewListenerRequirementsRecap = mobjGenMgr.ViewListenerRequirementsRecap & LoadResString(91) & Chr(13) & Chr(10)
+			mobjGenMgr.ViewListenerRequirementsRecap = mobjGenMgr.ViewListenerRequirementsRecap & LoadResString(91) & vbCrLf
 		End If
 		
 	End Sub

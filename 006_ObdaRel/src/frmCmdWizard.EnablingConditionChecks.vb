@@ -30,7 +30,7 @@ Partial Friend Class frmCmdWizard
         'GeoMedia entries
         Dim strAppRegKey, gotcha, valueofDllPath, valueofDirectory As String
         Dim ndx As Short, ndx3 As Integer
-        Dim foundBackslash As Boolean
+        Dim bAlreadyListed As Boolean
         strTemp = ""
 
         currelement = ""
@@ -109,7 +109,7 @@ Partial Friend Class frmCmdWizard
 
                 'see if the project file exists in the directory immediately above the dll directory
 
-                If mobjGenMgr.ProjectType = 0 Then 'VB
+                If mobjGenMgr.ProjectType = VB_PROJECT Then 'VB
                     ' The project file is looked for one level above the AppCmdDllPath directory
                     ' and is named after the ProgID prefix. Example: "C:\Cmds\bin" with "MyCmds"
                     ' checks "C:\Cmds\bin\..\MyCmds.vbproj", that is C:\Cmds\MyCmds.vbproj. Only
@@ -183,20 +183,20 @@ Partial Friend Class frmCmdWizard
 
             'match strings against cmdhandler array
             '0 - cmdhand, 1 - app
-            foundBackslash = False
+            bAlreadyListed = False
             ' The range is inclusive, so the spare slot at cboindex is compared too. The compare
             ' ignores case, so a catalogue command named like a registry entry in any casing is
             ' not listed twice.
             For ndx3 = 0 To cboindex
                 If UCase(cmdnamearray(ndx3)) = UCase(strTemp) Then
-                    foundBackslash = True
+                    bAlreadyListed = True
                     Exit For
                 Else
-                    foundBackslash = False
+                    bAlreadyListed = False
                 End If
             Next ndx3
 
-            If foundBackslash = False Then
+            If bAlreadyListed = False Then
                 'check codebase
                 If cwMain.GetRegisteredPath(strTemp, "CodeBase") = "Error" Then
                     ' Leaves the whole catalogue loop at the first command whose CodeBase lookup

@@ -82,9 +82,9 @@ Partial Friend Class frmCmdWizard
 		
 		' Any ResourceType other than 1 selects the no-bitmap option, including values other than
 		' 0 and 1.
-		If mobjBitmapMgr.ResourceType = 1 Then 
+		If mobjBitmapMgr.ResourceType = RES_CUSTOM Then 
 			optCustomBMP.Checked = True
-		ElseIf mobjBitmapMgr.ResourceType = 0 Then 
+		ElseIf mobjBitmapMgr.ResourceType = BitmapResourceTypeConstants.wizStandardCommandButtonBitmap Then 
 			optNoBMP.Checked = True
 		Else
 			optNoBMP.Checked = True
@@ -104,11 +104,11 @@ Partial Friend Class frmCmdWizard
 	Private Sub EraseAddBMPFrame()
 		fraAddBMP.Visible = False
 		If optCustomBMP.Checked = True Then 
-			mobjBitmapMgr.ResourceType = 1
+			mobjBitmapMgr.ResourceType = RES_CUSTOM
 		ElseIf optNoBMP.Checked = True Then 
 			' Choosing no bitmap clears all four names and locations. Stale paths from an earlier
 			' custom choice can then never reach the generated project.
-			mobjBitmapMgr.ResourceType = 0
+			mobjBitmapMgr.ResourceType = BitmapResourceTypeConstants.wizStandardCommandButtonBitmap
 			mobjBitmapMgr.LCBMPFilename = ""
 			mobjBitmapMgr.LMBMPFilename = ""
 			mobjBitmapMgr.SCBMPFilename = ""
@@ -122,7 +122,7 @@ Partial Friend Class frmCmdWizard
 			' added in EraseCustomBMPFrame.
 			mobjGenMgr.BitmapRecapString = VB6.LoadResString(99) + vbCrLf
 		Else
-			mobjBitmapMgr.ResourceType = 0
+			mobjBitmapMgr.ResourceType = BitmapResourceTypeConstants.wizStandardCommandButtonBitmap
 			mobjBitmapMgr.LCBMPFilename = ""
 			mobjBitmapMgr.LMBMPFilename = ""
 			mobjBitmapMgr.SCBMPFilename = ""
@@ -134,7 +134,7 @@ Partial Friend Class frmCmdWizard
 		End If
 		
 		' The recap is rebuilt only when WizardPurpose is 1.
-		If mobjGenMgr.WizardPurpose = 1 Then 
+		If mobjGenMgr.WizardPurpose = EDITCOMMAND Then 
 			'Recreate the recap information.
 			CreateRecapString()
 		End If
@@ -163,7 +163,7 @@ Partial Friend Class frmCmdWizard
 		
 		' Each of the four bitmaps is checked on its own. A missing file clears both its location
 		' and its name, so that text box shows empty while the others keep their paths.
-		If mobjBitmapMgr.ResourceType = 1 Then 
+		If mobjBitmapMgr.ResourceType = RES_CUSTOM Then 
             'checks if the large color bitmap file entered in the 
             'new command registration forms exists. Default value is
             'cw root directory. User could have changed the path to a 
@@ -218,7 +218,7 @@ Partial Friend Class frmCmdWizard
 	Private Sub EraseCustomBMPFrame()
 		fraCustomBMP.Visible = False
 		' With ResourceType 0 the recap is replaced by the single no-bitmap line.
-		If mobjBitmapMgr.ResourceType = 0 Then 
+		If mobjBitmapMgr.ResourceType = BitmapResourceTypeConstants.wizStandardCommandButtonBitmap Then 
 			mobjGenMgr.BitmapRecapString = VB6.LoadResString(99) + vbCrLf
 		Else
 			' Lines are appended to the existing BitmapRecapString, one per bitmap that has a
@@ -239,7 +239,7 @@ Partial Friend Class frmCmdWizard
             End If
         End If
 
-        If mobjGenMgr.WizardPurpose = 1 Then
+        If mobjGenMgr.WizardPurpose = EDITCOMMAND Then
 			'Recreate the recap information.
 			CreateRecapString()
 		End If
@@ -264,67 +264,67 @@ Partial Friend Class frmCmdWizard
 			' active (2) plus one column selected (4) gives 6. Even with every flag set, the total
 			' stays within a signed 32-bit value. CheckState 1 is Checked; an indeterminate box
 			' adds nothing.
-			If chkDataviewActive.CheckState = 1 Then 
+			If chkDataviewActive.CheckState = System.Windows.Forms.CheckState.Checked Then 
 				mobjGenMgr.CommandsEnablingConditions = mobjGenMgr.CommandsEnablingConditions + 2
 				mobjGenMgr.CommandsEnablingConditionsRecap = mobjGenMgr.CommandsEnablingConditionsRecap + "     + " + chkDataviewActive.Text + vbCrLf
 			End If
 			
-			If chkDataViewUpdateable.CheckState = 1 Then 
+			If chkDataViewUpdateable.CheckState = System.Windows.Forms.CheckState.Checked Then 
 				mobjGenMgr.CommandsEnablingConditions = mobjGenMgr.CommandsEnablingConditions + 268435456
 				mobjGenMgr.CommandsEnablingConditionsRecap = mobjGenMgr.CommandsEnablingConditionsRecap + "     + " + chkDataViewUpdateable.Text + vbCrLf
 			End If
 			
-			If chkDataViewHasRows.CheckState = 1 Then 
+			If chkDataViewHasRows.CheckState = System.Windows.Forms.CheckState.Checked Then 
 				mobjGenMgr.CommandsEnablingConditions = mobjGenMgr.CommandsEnablingConditions + 67108864
 				mobjGenMgr.CommandsEnablingConditionsRecap = mobjGenMgr.CommandsEnablingConditionsRecap + "     + " + chkDataViewHasRows.Text + vbCrLf
 			End If
 			
-			If chkDataViewHasColumns.CheckState = 1 Then 
+			If chkDataViewHasColumns.CheckState = System.Windows.Forms.CheckState.Checked Then 
 				mobjGenMgr.CommandsEnablingConditions = mobjGenMgr.CommandsEnablingConditions + 134217728
 				mobjGenMgr.CommandsEnablingConditionsRecap = mobjGenMgr.CommandsEnablingConditionsRecap + "     + " + chkDataViewHasColumns.Text + vbCrLf
 			End If
 			
-			If chkDataviewOneColumnSelected.CheckState = 1 Then 
+			If chkDataviewOneColumnSelected.CheckState = System.Windows.Forms.CheckState.Checked Then 
 				mobjGenMgr.CommandsEnablingConditions = mobjGenMgr.CommandsEnablingConditions + 4
 				mobjGenMgr.CommandsEnablingConditionsRecap = mobjGenMgr.CommandsEnablingConditionsRecap + "     + " + chkDataviewOneColumnSelected.Text + vbCrLf
 			End If
 			
-			If chkDataviewColumnsSelected.CheckState = 1 Then 
+			If chkDataviewColumnsSelected.CheckState = System.Windows.Forms.CheckState.Checked Then 
 				mobjGenMgr.CommandsEnablingConditions = mobjGenMgr.CommandsEnablingConditions + 8
 				mobjGenMgr.CommandsEnablingConditionsRecap = mobjGenMgr.CommandsEnablingConditionsRecap + "     + " + chkDataviewColumnsSelected.Text + vbCrLf
 			End If
 			
-			If chkDataviewOneRowSelected.CheckState = 1 Then 
+			If chkDataviewOneRowSelected.CheckState = System.Windows.Forms.CheckState.Checked Then 
 				mobjGenMgr.CommandsEnablingConditions = mobjGenMgr.CommandsEnablingConditions + 16
 				mobjGenMgr.CommandsEnablingConditionsRecap = mobjGenMgr.CommandsEnablingConditionsRecap + "     + " + chkDataviewOneRowSelected.Text + vbCrLf
 			End If
 			
-			If chkDataViewRowsSelected.CheckState = 1 Then 
+			If chkDataViewRowsSelected.CheckState = System.Windows.Forms.CheckState.Checked Then 
 				mobjGenMgr.CommandsEnablingConditions = mobjGenMgr.CommandsEnablingConditions + 32
 				mobjGenMgr.CommandsEnablingConditionsRecap = mobjGenMgr.CommandsEnablingConditionsRecap + "     + " + chkDataViewRowsSelected.Text + vbCrLf
 			End If
 			
-			If chkDataViewOneCellSelected.CheckState = 1 Then 
+			If chkDataViewOneCellSelected.CheckState = System.Windows.Forms.CheckState.Checked Then 
 				mobjGenMgr.CommandsEnablingConditions = mobjGenMgr.CommandsEnablingConditions + 64
 				mobjGenMgr.CommandsEnablingConditionsRecap = mobjGenMgr.CommandsEnablingConditionsRecap + "     + " + chkDataViewOneCellSelected.Text + vbCrLf
 			End If
 			
-			If chkDataViewCellsSelected.CheckState = 1 Then 
+			If chkDataViewCellsSelected.CheckState = System.Windows.Forms.CheckState.Checked Then 
 				mobjGenMgr.CommandsEnablingConditions = mobjGenMgr.CommandsEnablingConditions + 128
 				mobjGenMgr.CommandsEnablingConditionsRecap = mobjGenMgr.CommandsEnablingConditionsRecap + "     + " + chkDataViewCellsSelected.Text + vbCrLf
 			End If
 			
-			If chkDataViewColumnTypeIsNumber.CheckState = 1 Then 
+			If chkDataViewColumnTypeIsNumber.CheckState = System.Windows.Forms.CheckState.Checked Then 
 				mobjGenMgr.CommandsEnablingConditions = mobjGenMgr.CommandsEnablingConditions + 256
 				mobjGenMgr.CommandsEnablingConditionsRecap = mobjGenMgr.CommandsEnablingConditionsRecap + "     + " + chkDataViewColumnTypeIsNumber.Text + vbCrLf
 			End If
 			
-			If chkDataViewColumnTypeIsHypertext.CheckState = 1 Then 
+			If chkDataViewColumnTypeIsHypertext.CheckState = System.Windows.Forms.CheckState.Checked Then 
 				mobjGenMgr.CommandsEnablingConditions = mobjGenMgr.CommandsEnablingConditions + 512
 				mobjGenMgr.CommandsEnablingConditionsRecap = mobjGenMgr.CommandsEnablingConditionsRecap + "     + " + chkDataViewColumnTypeIsHypertext.Text + vbCrLf
 			End If
 			
-			If chkDataViewRowBeingEdited.CheckState = 1 Then 
+			If chkDataViewRowBeingEdited.CheckState = System.Windows.Forms.CheckState.Checked Then 
 				mobjGenMgr.CommandsEnablingConditions = mobjGenMgr.CommandsEnablingConditions + 1024
 				mobjGenMgr.CommandsEnablingConditionsRecap = mobjGenMgr.CommandsEnablingConditionsRecap + "     + " + chkDataViewRowBeingEdited.Text + vbCrLf
 			End If
@@ -491,7 +491,7 @@ ErrorHandler:
         On Error GoTo ErrorHandler
         Dim IX As Integer
         Dim tmpFileName As String
-        If mobjGenMgr.WizardPurpose = 0 Then
+        If mobjGenMgr.WizardPurpose = CREATINGPROJECT Then
             ' The collection is 1-based and is walked from the end, so folders added last are
             ' removed first.
             For IX = mcolSubDirNames.Count To 1 Step -1

@@ -147,8 +147,7 @@ Partial Friend Class frmCmdWizard
             ' Add the command to the project
             iRetStatus = MsgBox(LoadResString(49) & gszNLCR & gszNLCR & LoadResString(50) & gszNLCR & gszNLCR & LoadResString(51), MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "GeoMedia Command Wizard")
 
-            ' 6 is the Yes result of MsgBox.
-            If iRetStatus = 6 Then
+            If iRetStatus = MsgBoxResult.Yes Then
                 Dim dteDev8 As EnvDTE.DTE
 
                 ' This attaches to a running Visual Studio instance registered under this
@@ -187,7 +186,7 @@ Partial Friend Class frmCmdWizard
             ' Add the command to the project
             iRetStatus = MsgBox(LoadResString(54) & gszNLCR & gszNLCR & LoadResString(55) & gszNLCR & gszNLCR & LoadResString(51), MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "GeoMedia Command Wizard")
 
-            If iRetStatus = 6 Then
+            If iRetStatus = MsgBoxResult.Yes Then
                 Dim dteDev8 As EnvDTE.DTE
 
                 dteDev8 = Runtime.InteropServices.Marshal.GetActiveObject("VisualStudio.DTE.8.0")
@@ -199,7 +198,7 @@ Partial Friend Class frmCmdWizard
                 ' Add the command to the project
                 iRetStatus = MsgBox(LoadResString(49) & gszNLCR & gszNLCR & LoadResString(51), MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "GeoMedia Command Wizard")
 
-                If iRetStatus = 6 Then
+                If iRetStatus = MsgBoxResult.Yes Then
 
                     'Save components changes.        
                     If (mobjGenMgr.AreComponentsDirty() = True) Then
@@ -207,7 +206,7 @@ Partial Friend Class frmCmdWizard
                         iRetStatus = MsgBox(LoadResString(52) & gszNLCR & gszNLCR & LoadResString(52), MsgBoxStyle.YesNo Or MsgBoxStyle.Exclamation, "GeoMedia Command Wizard")
 
                         ' did the user choose to write the configuration file?
-                        If iRetStatus = 6 Then
+                        If iRetStatus = MsgBoxResult.Yes Then
                             ' The components file is overwritten only after a second Yes on
                             ' the exclamation prompt.
                             SaveComponents()
@@ -246,8 +245,7 @@ Partial Friend Class frmCmdWizard
 ' szErrorMsg still holds the default message loaded at the top, because nothing in this method
 ' changes it.
 FailedToPerformOperation:
-        Dim szErr As String = ErrorToString()
-        DisplayErrorMessage(szErr, szErrorMsg, Nothing, Nothing)
+        DisplayErrorMessage(ErrorToString(), szErrorMsg, Nothing, Nothing)
 
         'kill the form
         Me.Close()
@@ -830,8 +828,7 @@ ErrorHandler:
         Me.drvProjLoc.Drive = sOldDrive
         mobjGenMgr.CurrentPath = CurDir(drvProjLoc.Drive)      ' Restore previous value.
 
-        Dim szErr As String = ErrorToString()
-        DisplayErrorMessage(szErr, sFailuerMessage, Nothing, Nothing)
+        DisplayErrorMessage(ErrorToString(), sFailuerMessage, Nothing, Nothing)
     End Sub
     ' Handler for VB Wizard Activate event
 
@@ -867,7 +864,7 @@ ErrorHandler:
 
         If eventSender.Checked = True Then
             ' Indicate to the manager that NO resource has been requested
-            mobjBitmapMgr.ResourceType = 0
+            mobjBitmapMgr.ResourceType = BitmapResourceTypeConstants.wizStandardCommandButtonBitmap
 
         End If
 

@@ -204,7 +204,7 @@ ErrorHandler:
         ' named after the combo text.
         KeyName = "SOFTWARE\Pelrenor\" & mobjGenMgr.ApplicationName & "\06.01\ApplicationCommands"
         Dim errorMsg As String
-        If mobjGenMgr.WizardPurpose = 1 Then
+        If mobjGenMgr.WizardPurpose = EDITCOMMAND Then
             On Error GoTo ErrHandler
             ' cmdtypearray holds strings, so with Option Strict off this compares numerically. Its
             ' order must match the combo items.
@@ -323,11 +323,11 @@ ErrorHandler:
             End If
            
             ' Any bitmap path, whether it came from the manager or the XML, switches ResourceType
-            ' to 1.
-            If bmpSMUserPath <> "" Or bmpSCUserPath <> "" Or bmpLMUserPath <> "" Or bmpLCUserPath <> "" Then mobjBitmapMgr.ResourceType = 1
+            ' to RES_CUSTOM.
+            If bmpSMUserPath <> "" Or bmpSCUserPath <> "" Or bmpLMUserPath <> "" Or bmpLCUserPath <> "" Then mobjBitmapMgr.ResourceType = RES_CUSTOM
 
             If cmdBitmapRootFileName <> "" Then
-                mobjBitmapMgr.ResourceType = 1
+                mobjBitmapMgr.ResourceType = RES_CUSTOM
                 CmdICONLocation = CmdDllPath & "\" & cmdBitmapRootFileName
                 mobjBitmapMgr.SMBMPFilename = CmdICONLocation & "_sm.bmp"
                 mobjBitmapMgr.SCBMPFilename = CmdICONLocation & "_sc.bmp"
@@ -386,7 +386,7 @@ ErrorHandler:
                 End If
             End If
             Exit Sub
-        ElseIf mobjGenMgr.WizardPurpose = 2 Then
+        ElseIf mobjGenMgr.WizardPurpose = DELETECOMMAND Then
             If cmdtypearray(cboCmdName.SelectedIndex) = 0 Then
                 On Error GoTo ErrHandler
                 ' Finish stays disabled until a description and a tooltip have been found for the

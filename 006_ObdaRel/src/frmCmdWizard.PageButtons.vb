@@ -91,7 +91,7 @@ Partial Friend Class frmCmdWizard
 		' so that property must already match the user's choice when Next is pressed.
 		If mobjBitmapMgr.ResourceType = BitmapResourceTypeConstants.wizCustomCommandButtonBitmap Then
 			DisplayCustomBMPFrame()
-		ElseIf mobjGenMgr.WizardPurpose = 1 Then 
+		ElseIf mobjGenMgr.WizardPurpose = EDITCOMMAND Then 
 			'Is Edit Command is enabled, so go directly to CommandsEnablingConditions
 			If mobjGenMgr.IsMapViewListener Then
 				DisplayListeners()
@@ -123,7 +123,7 @@ Partial Friend Class frmCmdWizard
 		
 		' Purposes 1 and 2, and project type 1, go back to the intro frame and restore the name
 		' frame's controls and button states. All other cases go back to the project-name frame.
-		If mobjGenMgr.WizardPurpose = 1 Or mobjGenMgr.WizardPurpose = 2 Or mobjGenMgr.ProjectType = 1 Then
+		If mobjGenMgr.WizardPurpose = EDITCOMMAND Or mobjGenMgr.WizardPurpose = DELETECOMMAND Or mobjGenMgr.ProjectType = SLN_PROJECT Then
 			' ** Next line changed 6/25/97
 			Label9.Enabled = True
 			'*** Next lines added 6/25/97
@@ -152,7 +152,7 @@ Partial Friend Class frmCmdWizard
 		gPCmdUnreg = New Pelrenor.GeoMedia.PCmdMgr.CommandManagerClass
 		
 		' Purpose 2 is the only case in which Finish deletes a registry entry.
-		If mobjGenMgr.WizardPurpose = 2 Then
+		If mobjGenMgr.WizardPurpose = DELETECOMMAND Then
 			'UPGRADE_WARNING: Couldn't resolve default property of object cboCmdName.Text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 			If cboCmdName.Text = "" Then
 				MsgBox(VB6.LoadResString(17), MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "GeoMedia Command Wizard")
@@ -210,14 +210,14 @@ ErrHandler:
 		cwMain.paneltxt = "addtoolbarbitmap.htm"
 		
 		' ///// Begin: Finished button of the commandName frame
-		If mobjGenMgr.WizardPurpose = 0 Then
+		If mobjGenMgr.WizardPurpose = CREATINGPROJECT Then
 			'CreateMacro
 			If txtCmdName.Text = "" Then
 				MsgBox(VB6.LoadResString(17), MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "GeoMedia Command Wizard")
 				txtCmdName.Focus()
 				Exit Sub
 			End If
-		ElseIf mobjGenMgr.WizardPurpose = 1 Then 
+		ElseIf mobjGenMgr.WizardPurpose = EDITCOMMAND Then 
 			'EditCommand
 			If cboCmdName.Text = "" Then
 				MsgBox(VB6.LoadResString(17), MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "GeoMedia Command Wizard")
@@ -228,7 +228,7 @@ ErrHandler:
 		If txtCmdDescription.Text = "" Then
 			' For purpose 3 with project type 0, Next is disabled instead of returning focus to
 			' the field, and resource string 21 is appended after two gszNLCR separators.
-			If (mobjGenMgr.WizardPurpose = 3 And mobjGenMgr.ProjectType = 0) Then 
+			If (mobjGenMgr.WizardPurpose = ADDCOMMAND And mobjGenMgr.ProjectType = VB_PROJECT) Then 
 				MsgBox(VB6.LoadResString(20) & cwMain.gszNLCR & cwMain.gszNLCR & VB6.LoadResString(21), MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
 				cmdCmdNameNext.Enabled = False
 				Exit Sub
@@ -242,7 +242,7 @@ ErrHandler:
 		If txtCmdToolTip.Text = "" Then
 			' Same rule as for the description: purpose 3 with project type 0 disables Next
 			' instead of refocusing.
-			If mobjGenMgr.WizardPurpose = 3 And mobjGenMgr.ProjectType = 0 Then 
+			If mobjGenMgr.WizardPurpose = ADDCOMMAND And mobjGenMgr.ProjectType = VB_PROJECT Then 
 				MsgBox(VB6.LoadResString(22) & cwMain.gszNLCR & cwMain.gszNLCR & VB6.LoadResString(21), MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
 				cmdCmdNameNext.Enabled = False
 				Exit Sub
@@ -261,7 +261,7 @@ ErrHandler:
 		
 		'NB. This section is executed only if the command is defined through a file to be
 		'read - not through the registry
-		If mobjGenMgr.WizardPurpose = 0 Then
+		If mobjGenMgr.WizardPurpose = CREATINGPROJECT Then
 			' For purpose 0 an existing file at CompleteFilename blocks the step, and focus
 			' returns to the name box.
 			If cwMain.DoesFileExist((mobjClassMgr.CompleteFilename)) Then
@@ -314,7 +314,7 @@ ErrHandler:
 		End If
 		' Purpose 3 skips both bitmap frames and goes straight to classification. The Back handler
 		' on that frame mirrors this.
-		If mobjGenMgr.WizardPurpose = 3 Then
+		If mobjGenMgr.WizardPurpose = ADDCOMMAND Then
 			DisplayCommandClassification()
 		Else
 			DisplayAddBMPFrame()
@@ -328,7 +328,7 @@ ErrHandler:
 		
 		' Back must mirror the forward route: purpose 3 reached classification directly from the
 		' name frame.
-		If mobjGenMgr.WizardPurpose = 3 Then
+		If mobjGenMgr.WizardPurpose = ADDCOMMAND Then
 			DisplayCmdNameFrame("Back")
 		Else
 			If mobjBitmapMgr.ResourceType = BitmapResourceTypeConstants.wizCustomCommandButtonBitmap Then
@@ -355,7 +355,7 @@ ErrHandler:
 		Else
 			' Only purpose 3 chooses between the modeless and enabling-conditions frames here.
 			' Every other purpose goes to the form-name frame.
-			If mobjGenMgr.WizardPurpose = 3 Then
+			If mobjGenMgr.WizardPurpose = ADDCOMMAND Then
 				If mobjGenMgr.CommandIsModeless Then
 					DisplayModeless()
 				Else
@@ -368,9 +368,6 @@ ErrHandler:
 		End If
 	End Sub
 	
-	'*****************************************************************************'
-	'Code Changes past this line were added for NT51653
-	'*****************************************************************************'
 	Private Sub cmdCommandTypeBack_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCommandTypeBack.Click
 		'************************************************************************************
 		'    SUB:       cmdCommandTypeBack_Click
@@ -639,7 +636,7 @@ ErrHandler:
 		
 		' Same routing as Next on the AddBMP frame, so both bitmap frames lead to the same next
 		' step.
-		If mobjGenMgr.WizardPurpose = 1 Then
+		If mobjGenMgr.WizardPurpose = EDITCOMMAND Then
 			If mobjGenMgr.IsMapViewListener Then
 				DisplayListeners()
 			Else
@@ -679,7 +676,7 @@ ErrHandler:
 		
 		' Each branch must match the forward route that reached this frame, or Back would land on
 		' a frame the user never saw.
-		If mobjGenMgr.WizardPurpose = 1 Then
+		If mobjGenMgr.WizardPurpose = EDITCOMMAND Then
 			If mobjGenMgr.IsMapViewListener Then
 				DisplayCommandType()
 			Else
@@ -689,7 +686,7 @@ ErrHandler:
 					DisplayAddBMPFrame()
 				End If
 			End If
-		ElseIf mobjGenMgr.WizardPurpose = 3 Then 
+		ElseIf mobjGenMgr.WizardPurpose = ADDCOMMAND Then 
 			If Not (mobjGenMgr.CommandIsModeless) Then
 				DisplayCommandClassification()
 			Else
@@ -743,7 +740,7 @@ ErrHandler:
 		
 		' Purposes 1 and 3 leave out FormRecapString. Both summaries join their parts in the order
 		' shown.
-		If mobjGenMgr.WizardPurpose = 1 Or mobjGenMgr.WizardPurpose = 3 Then
+		If mobjGenMgr.WizardPurpose = EDITCOMMAND Or mobjGenMgr.WizardPurpose = ADDCOMMAND Then
 			'Show the recap for a modifed modeless command.  This differs in having no form.
 			'UPGRADE_WARNING: Couldn't resolve default property of object txtRecap. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 			'UPGRADE_WARNING: Couldn't resolve default property of object mobjGenMgr.RecapString. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
@@ -766,12 +763,9 @@ ErrHandler:
 		' Any failure while showing help is swallowed: the empty handler just ends the sub.
 		On Error GoTo ErrHandler
 		
-		Dim HlpHandle As System.IntPtr
-		
-		HlpHandle = Me.Handle
 		' ToInt32 raises OverflowException when the handle does not fit in 32 bits. The handler
 		' then exits silently, before ShowHelp runs.
-		Call cwMain.ShowHelp2(HlpHandle.ToInt32)
+		Call cwMain.ShowHelp2(Me.Handle.ToInt32)
 		
 		System.Windows.Forms.Help.ShowHelp(Me, cwMain.gHelpFile, "FAQ.htm")
 		HelpProvider1.HelpNamespace = Nothing

@@ -277,18 +277,18 @@ Partial Friend Class frmCmdWizard
 		'Modal command
 		'-----------------
 		If Not mobjGenMgr.CommandIsModeless Then
-			If mobjGenMgr.WizardPurpose = 1 Then
+			If mobjGenMgr.WizardPurpose = EDITCOMMAND Then
 				'The command is not modeless.
-				If mobjGenMgr.ProjectType = 0 Then
+				If mobjGenMgr.ProjectType = VB_PROJECT Then
 					mobjGenMgr.RecapString = VB6.LoadResString(103) & mobjClassMgr.CommandToolTip & vbNewLine & vbNewLine & VB6.LoadResString(104) & mobjClassMgr.CommandDesc & vbNewLine & vbNewLine & VB6.LoadResString(105) & mobjClassMgr.CommandToolTip & vbNewLine & vbNewLine & VB6.LoadResString(106) & vbNewLine & "     + " & mobjGenMgr.CurrentPathSrc & mobjGenMgr.ProjectFilename & vbNewLine & "     + " & mobjClassMgr.CompleteFilename & vbNewLine & "     + " & mobjModuleMgr.CompleteFilename & vbNewLine & mobjGenMgr.BitmapRecapString
 				Else
 					mobjGenMgr.RecapString = VB6.LoadResString(103) & mobjClassMgr.CommandToolTip & vbNewLine & vbNewLine & VB6.LoadResString(104) & mobjClassMgr.CommandDesc & vbNewLine & vbNewLine & VB6.LoadResString(105) & mobjClassMgr.CommandToolTip & vbNewLine & vbNewLine & VB6.LoadResString(106) & vbNewLine & "     + " & mobjGenMgr.CurrentPathSrc & mobjGenMgr.ProjectFilename & vbNewLine & "     + " & mobjClassMgr.CompleteFilename & vbNewLine & mobjGenMgr.BitmapRecapString
 				End If
-			ElseIf mobjGenMgr.WizardPurpose = 3 Then 'When the wizard purpose is to create a dataview formula.
+			ElseIf mobjGenMgr.WizardPurpose = ADDCOMMAND Then 'When the wizard purpose is to create a dataview formula.
 				mobjGenMgr.RecapString = VB6.LoadResString(107) & mobjClassMgr.CommandToolTip & vbNewLine & vbNewLine & VB6.LoadResString(104) & mobjClassMgr.CommandDesc & vbNewLine & vbNewLine & VB6.LoadResString(105) & mobjClassMgr.CommandToolTip & vbNewLine & vbNewLine
 				
 			Else 'The command is not modeless.
-				If mobjGenMgr.ProjectType = 0 Then
+				If mobjGenMgr.ProjectType = VB_PROJECT Then
 					mobjGenMgr.RecapString = VB6.LoadResString(108) & mobjClassMgr.CommandToolTip & vbNewLine & vbNewLine & VB6.LoadResString(104) & mobjClassMgr.CommandDesc & vbNewLine & vbNewLine & VB6.LoadResString(105) & mobjClassMgr.CommandToolTip & vbNewLine & vbNewLine & VB6.LoadResString(106) & vbNewLine & "     + " & mobjGenMgr.CurrentPathSrc & mobjGenMgr.ProjectFilename & vbNewLine & "     + " & mobjClassMgr.CompleteFilename & vbNewLine & "     + " & mobjModuleMgr.CompleteFilename & vbNewLine & mobjGenMgr.BitmapRecapString
 				Else
 					mobjGenMgr.RecapString = VB6.LoadResString(108) & mobjClassMgr.CommandToolTip & vbNewLine & vbNewLine & VB6.LoadResString(104) & mobjClassMgr.CommandDesc & vbNewLine & vbNewLine & VB6.LoadResString(105) & mobjClassMgr.CommandToolTip & vbNewLine & vbNewLine & VB6.LoadResString(106) & vbNewLine & "     + " & mobjGenMgr.CurrentPathSrc & mobjGenMgr.ProjectFilename & vbNewLine & "     + " & mobjClassMgr.CompleteFilename & vbNewLine & mobjGenMgr.BitmapRecapString
@@ -298,12 +298,12 @@ Partial Friend Class frmCmdWizard
 
 			'Modeless command
 
-			If mobjGenMgr.WizardPurpose = 1 Then
+			If mobjGenMgr.WizardPurpose = EDITCOMMAND Then
 				mobjGenMgr.RecapString = VB6.LoadResString(112) & mobjClassMgr.CommandToolTip & vbNewLine & vbNewLine & VB6.LoadResString(104) & mobjClassMgr.CommandDesc & vbNewLine & vbNewLine & VB6.LoadResString(105) & mobjClassMgr.CommandToolTip & vbNewLine & vbNewLine & VB6.LoadResString(106) & vbNewLine & mobjGenMgr.BitmapRecapString
-			ElseIf mobjGenMgr.WizardPurpose = 3 Then 'When the user wants to create a DataView Formula.
+			ElseIf mobjGenMgr.WizardPurpose = ADDCOMMAND Then 'When the user wants to create a DataView Formula.
 				mobjGenMgr.RecapString = VB6.LoadResString(111) & mobjClassMgr.CommandToolTip & vbNewLine & vbNewLine & VB6.LoadResString(104) & mobjClassMgr.CommandDesc & vbNewLine & vbNewLine & VB6.LoadResString(105) & mobjClassMgr.CommandToolTip & vbNewLine & vbNewLine
 			Else
-				If mobjGenMgr.ProjectType = 0 Then
+				If mobjGenMgr.ProjectType = VB_PROJECT Then
 					mobjGenMgr.RecapString = VB6.LoadResString(110) & mobjClassMgr.CommandToolTip & vbNewLine & vbNewLine & VB6.LoadResString(104) & mobjClassMgr.CommandDesc & vbNewLine & vbNewLine & VB6.LoadResString(105) & mobjClassMgr.CommandToolTip & vbNewLine & vbNewLine & VB6.LoadResString(106) & vbNewLine & "     + " & mobjGenMgr.CurrentPathSrc & mobjGenMgr.ProjectFilename & vbNewLine & "     + " & mobjClassMgr.CompleteFilename & vbNewLine & "     + " & mobjModuleMgr.CompleteFilename & vbNewLine & mobjGenMgr.BitmapRecapString
 				Else
 					mobjGenMgr.RecapString = VB6.LoadResString(110) & mobjClassMgr.CommandToolTip & vbNewLine & vbNewLine & VB6.LoadResString(104) & mobjClassMgr.CommandDesc & vbNewLine & vbNewLine & VB6.LoadResString(105) & mobjClassMgr.CommandToolTip & vbNewLine & vbNewLine & VB6.LoadResString(106) & vbNewLine & "     + " & mobjGenMgr.CurrentPathSrc & mobjGenMgr.ProjectFilename & vbNewLine & "     + " & mobjClassMgr.CompleteFilename & vbNewLine & mobjGenMgr.BitmapRecapString
@@ -473,9 +473,9 @@ ErrorHandler:
 	''' Strips everything up to the last backslash, so "C:\a\b.txt" gives "b.txt". A string with no
 	''' backslash comes back unchanged, and one ending in a backslash gives "".
 	''' </summary>
-	Private Function getfiletitle(ByVal strCurrPltsetfile As String)
+	Private Function getfiletitle(ByVal sPath As String)
 		Dim strBuffer As String
-		strBuffer = Replace(strCurrPltsetfile, "/", "\")
+		strBuffer = Replace(sPath, "/", "\")
 		Do While InStr(strBuffer, "\") <> 0
 			strBuffer = VB.Right(strBuffer, Len(strBuffer) - InStr(strBuffer, "\"))
 		Loop
