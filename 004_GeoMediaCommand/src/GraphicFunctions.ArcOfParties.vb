@@ -10,7 +10,7 @@ Partial Public NotInheritable Class GraphicFunctions
     ''' </summary>
     Public Function Build_ArcOfParties(ByVal pComarca As String, ByVal pResultats As frmCHARTSDATA.ResultatsPartits, ByVal pOrigen As PBasic.point, ByVal pXPreGran As Double, ByVal pYPreGran As Double, ByVal pXPostGran As Double, ByVal pYPostGran As Double, ByVal pXPrePetit As Double, ByVal pYPrePetit As Double, ByVal pXPostPetit As Double, ByVal pYPostPetit As Double) As Object
         Dim objGenericFunctions As New GeneralFuncions
-        Dim ErrHandler As Boolean = True
+        Dim Resultat As Boolean = True
         Dim objGeometriaStorage As PClient.GeometryStorageService
         Dim pWin As Pelrenor.GeoMedia.MapviewLib.GMMapView
         Dim objArcGeometryGran, objArcGeometryPetit As New PBasic.ArcGeometry
@@ -246,13 +246,13 @@ Out_function:
         objConnexio = Nothing
 
 
-        Build_ArcOfParties = ErrHandler
+        Build_ArcOfParties = Resultat
         Exit Function
 ' Any error is shown, then the cleanup still runs before the function returns False.
 Error_Handler:
         MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Build ArcOfParties", MsgBoxStyle.Information)
 
-        ErrHandler = False
+        Resultat = False
         Resume Out_function
 
     End Function

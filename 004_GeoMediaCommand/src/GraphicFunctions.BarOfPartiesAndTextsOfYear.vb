@@ -4,7 +4,6 @@ Option Explicit On
 Imports Pelrenor.GeoMedia.MapviewLib
 Imports PView
 Imports Pelrenor.GeoMedia.PClient
-Imports DataBaseData
 Imports PBasic
 Imports GDO
 

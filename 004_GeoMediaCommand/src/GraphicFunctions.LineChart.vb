@@ -28,7 +28,7 @@ Partial Public NotInheritable Class GraphicFunctions
         Dim gStyleSvc As PView.StyleService
 
         Dim gConex As GeoMedia.PClient.Connection
-        Dim iSourceRS As GeoMedia.PClient.OriginatingPipe
+        Dim iSourcePipe As GeoMedia.PClient.OriginatingPipe
         Dim iLiniesRS As GDO.GRecordset
         Dim vComarca As String
         Dim vGeom As Object
@@ -394,9 +394,9 @@ Partial Public NotInheritable Class GraphicFunctions
         gAppService.GeometryToStorage(gColl, vGeom)
 
 
-        gConex.CreateOriginatingPipe(iSourceRS)
+        gConex.CreateOriginatingPipe(iSourcePipe)
 
-        With iSourceRS
+        With iSourcePipe
             .Table = "GraficLinies"
             .GeometryFieldName = "Geometry"
             'incorporamos el filtr
@@ -404,7 +404,7 @@ Partial Public NotInheritable Class GraphicFunctions
         End With
         ' The recordset is read after the filter is set, so it holds only rows for pComarca.
         ' Single quotes in pComarca are doubled so the value stays inside the filter literal.
-        iLiniesRS = iSourceRS.OutputRecordset
+        iLiniesRS = iSourcePipe.OutputRecordset
 
         ' One row per region: if the filter finds rows, the first one gets the new geometry;
         ' otherwise a row is added with COMARCA and the geometry. When several rows match, only
@@ -474,7 +474,7 @@ Partial Public NotInheritable Class GraphicFunctions
 
         vComarca = clsGeneral.DLookup("[NOM_COMAR]", "COMARQUES", "D.[COMARCA]='" & Replace(pComarca, "'", "''") & "'")
 
-        'Creamos objeto del tipo Leventry para la leyenda del grafic
+        'Creamos objeto del tipo LegendEntry para la leyenda del grafic
         legEntry = CreateObject("Geomedia.LegendEntry", "")
 
 
@@ -491,7 +491,7 @@ Partial Public NotInheritable Class GraphicFunctions
             .GeometryFieldName = "Geometry"
             ' The pipe's recordset is read again after the edit or insert, so the entry shows only
             ' the row for pComarca with the new geometry.
-            .InputRecordset = iSourceRS.OutputRecordset
+            .InputRecordset = iSourcePipe.OutputRecordset
             .Style = style
             .PropertySet.Append(iProp)
 
@@ -549,7 +549,7 @@ L0:
         legEntry = Nothing
         dMapView = Nothing
         gAppService = Nothing
-        iSourceRS = Nothing
+        iSourcePipe = Nothing
         iLiniesRS = Nothing
         gConex = Nothing
 

@@ -16,7 +16,7 @@ Partial Public NotInheritable Class GraphicFunctions
         Dim mStyleService As PView.StyleService
 
         Dim pPoint1, pPoint2, pPoint3, mPt4, pPoint6 As PBasic.point
-        Dim pGestorPob As Object
+        Dim objGenericFunctions As Object
         Dim pReturnOK As Boolean
         Dim mConnection As Pelrenor.GeoMedia.PClient.Connection
         Dim q As Pelrenor.GeoMedia.PClient.OriginatingPipe
@@ -29,7 +29,7 @@ Partial Public NotInheritable Class GraphicFunctions
         pPoint1 = New PBasic.point
         mLine = New PBasic.PolylineGeometry
         pReturnOK = True
-        pGestorPob = New GeneralFuncions
+        objGenericFunctions = New GeneralFuncions
 
         On Error GoTo ErrHandler
         Dim mOrigenX As Double = pOrigen.X
@@ -145,7 +145,7 @@ Partial Public NotInheritable Class GraphicFunctions
         mConnection.CreateOriginatingPipe(q)
         With q
             ' The party code is trimmed and upper-cased before matching. Only these six codes
-            ' select a table, and the same codes select the colour at 186, so a new party
+            ' select a table, and the same codes select the line colour below, so a new party
             ' needs an entry in both places.
             Select Case UCase(Trim(pResultats(0).Partit))
                 Case "PP"
@@ -215,7 +215,7 @@ Partial Public NotInheritable Class GraphicFunctions
                     mStyleDef.StyleProperties.Item("Color").Value = RGB(0, 182, 0)
             End Select
         End With
-        pComarcaNom = pGestorPob.DLookup("[NOM_COMAR]", "COMARQUES", "D.[COMARCA]='" & Replace(pComarca, "'", "''") & "'")
+        pComarcaNom = objGenericFunctions.DLookup("[NOM_COMAR]", "COMARQUES", "D.[COMARCA]='" & Replace(pComarca, "'", "''") & "'")
         mLegendEntry = CreateObject("Geomedia.LegendEntry")
         mGMProperty.Name = "Title"
         mGMProperty.Value = "Partit: " & UCase(Trim(pResultats(0).Partit))
@@ -288,7 +288,7 @@ ErrHandler:
         Dim mCoordsTexts As String
         Dim mConnection As Pelrenor.GeoMedia.PClient.Connection
         Dim pReturnOK As Boolean
-        Dim pGestorPob As New GeneralFuncions
+        Dim objGenericFunctions As New GeneralFuncions
         Dim q As Pelrenor.GeoMedia.PClient.OriginatingPipe
         Dim pComarcaNom As String
         Dim mPipe As Object
@@ -305,7 +305,7 @@ ErrHandler:
         mConnection.CreateOriginatingPipe(q)
         ' The display name is looked up from COMARQUES by county code, using the same quote
         ' doubling as the filters.
-        pComarcaNom = pGestorPob.DLookup("[NOM_COMAR]", "COMARQUES", "D.[COMARCA]='" & Replace(pComarca, "'", "''") & "'")
+        pComarcaNom = objGenericFunctions.DLookup("[NOM_COMAR]", "COMARQUES", "D.[COMARCA]='" & Replace(pComarca, "'", "''") & "'")
 
         ' The voter count is shown with group separators and no decimals.
         mCoordsTexts = "Comarca: " & Trim(pComarcaNom) & " Eleccions: " & pConvocatoria & " - Votants: " & Format(pVotants, "#,##0.")
@@ -321,7 +321,7 @@ ErrHandler:
             .Normal.I = 0
             .Normal.J = 0
             .Normal.K = 1
-            .Alignment = 0
+            .Alignment = JustificationConstants.gm3mCenterCenter
             .Rotation = 0
         End With
 
@@ -414,7 +414,7 @@ ErrHandler:
         pMapWindow.Legend.Fit()
 ExitProc:
         mCoordsTexts = vbNullString
-        pGestorPob = Nothing
+        objGenericFunctions = Nothing
         mPipe = Nothing
         mTextGeom = Nothing
         mStyleDef0 = Nothing

@@ -31,13 +31,12 @@ Public Function Build_TextsOfGrafics(ByVal pResultats() As frmCHARTSDATA.Resulta
 
     Dim vLblG() As LabelGraphic
 
-    'Main Functions Pointer:
-    Dim vMainApp As Object
+    Dim objGenericFunctions As Object
 
     Dim obool As Boolean
 
     obool = True
-    vMainApp = New GeneralFuncions()
+    objGenericFunctions = New GeneralFuncions()
 
     ' Rows written before an error stay in the table; the handler only reports, returns False and
     ' runs CleanUp.
@@ -58,7 +57,7 @@ Public Function Build_TextsOfGrafics(ByVal pResultats() As frmCHARTSDATA.Resulta
     Dim vComarca As String
 
     ' Quotes are doubled so a county code containing an apostrophe stays inside the SQL literal.
-    vComarca = vMainApp.DLookup("[NOM_COMAR]", "COMARQUES", "D.[COMARCA]='" & Replace(pComarca, "'", "''") & "'")
+    vComarca = objGenericFunctions.DLookup("[NOM_COMAR]", "COMARQUES", "D.[COMARCA]='" & Replace(pComarca, "'", "''") & "'")
 
     vLabel = "GraC"
 
@@ -90,7 +89,7 @@ Public Function Build_TextsOfGrafics(ByVal pResultats() As frmCHARTSDATA.Resulta
         .Normal.I = 0
         .Normal.J = 0
         .Normal.K = 1
-        .Alignment = 0
+        .Alignment = JustificationConstants.gm3mCenterCenter
         .Rotation = 0
     End With
 
@@ -279,8 +278,8 @@ Public Function Build_TextsOfGrafics(ByVal pResultats() As frmCHARTSDATA.Resulta
     ' the second gets colour and translucency.
     ObjStyleService.GetStyle("Area Style", EntityStyle)
 
-    LineRaoStyle = CType(CType(EntityStyle.StyleDefinitions, PView.StyleDefinitions).Item(0), PView.StyleDefinition).StyleDefinitions.Item(0)
-    With CType(LineRaoStyle.StyleProperties, PView.StyleProperties)
+    LineRaoStyle = EntityStyle.StyleDefinitions.Item(0).StyleDefinitions.Item(0)
+    With LineRaoStyle.StyleProperties
         With .Item("Width")
             .Value = 35
         End With
@@ -289,8 +288,8 @@ Public Function Build_TextsOfGrafics(ByVal pResultats() As frmCHARTSDATA.Resulta
         End With
     End With
 
-    FondStyle = CType(CType(EntityStyle.StyleDefinitions, PView.StyleDefinitions).Item(1), PView.StyleDefinition).StyleDefinitions.Item(0)
-    With CType(FondStyle.StyleProperties, PView.StyleProperties)
+    FondStyle = EntityStyle.StyleDefinitions.Item(1).StyleDefinitions.Item(0)
+    With FondStyle.StyleProperties
         With .Item("Color")
             .Value = RGB(180, 180, 255)
         End With
@@ -300,7 +299,7 @@ Public Function Build_TextsOfGrafics(ByVal pResultats() As frmCHARTSDATA.Resulta
     End With
 
     ObjStyleService.GetStyle("Text Style", ColorLetra)
-    With CType(ColorLetra.StyleProperties, PView.StyleProperties)
+    With ColorLetra.StyleProperties
         With .Item("FontName")
             .Value = "Arial"
         End With
@@ -365,7 +364,7 @@ CleanUp:
     vGeometry = Nothing
     mTextObject = Nothing
     vComarca = Nothing
-    vMainApp = Nothing
+    objGenericFunctions = Nothing
     LineRaoStyle = Nothing
     FondStyle = Nothing
     ColorLetra = Nothing

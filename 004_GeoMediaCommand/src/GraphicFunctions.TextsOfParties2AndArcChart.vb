@@ -28,11 +28,11 @@ Partial Public NotInheritable Class GraphicFunctions
         Dim CpStyleService As PView.StyleService
         Dim nom_layer As String, x_coord As Double, y_coord As Double
 
-        Dim Percentatge As Double, recordsetRetol As GDO.GRecordset, DoRecorset As Boolean
+        Dim Percentatge As Double, recordsetRetol As GDO.GRecordset, Resultat As Boolean
 
         ' Only the error handler sets this to False, so the function returns True whenever
         ' every step completes.
-        DoRecorset = True
+        Resultat = True
         vProperty = New Pelrenor.GeoMedia.PClient.GMProperty
 
         On Error GoTo Error_Handler
@@ -134,7 +134,7 @@ Partial Public NotInheritable Class GraphicFunctions
             .Normal.I = (0)
             .Normal.J = (0)
             .Normal.K = (1)
-            .Alignment = (0)
+            .Alignment = JustificationConstants.gm3mCenterCenter
             .Rotation = 0
             .text = nom_layer
         End With
@@ -148,7 +148,7 @@ Partial Public NotInheritable Class GraphicFunctions
             .Normal.I = (0)
             .Normal.J = (0)
             .Normal.K = (1)
-            .Alignment = (0)
+            .Alignment = JustificationConstants.gm3mCenterCenter
             .Rotation = 0
             ' The "Percent" named format multiplies by 100 and shows two decimals with a
             ' percent sign, so pPercentatge must be a fraction. For example, 0.4567 becomes
@@ -188,7 +188,7 @@ Partial Public NotInheritable Class GraphicFunctions
             .Filter = "COMARCA='" & Replace(pComarca, "'", "''") & "' AND GRAFIC='" & Replace(pGrafic, "'", "''") & "' AND TIPUS=1"
         End With
 
-        recordsetRetol = CType(cpOriginatingPipe.OutputRecordset, GDO.GRecordset)
+        recordsetRetol = cpOriginatingPipe.OutputRecordset
 
 
         ' When rows match, the cursor ends on the first one and only that row receives the new
@@ -218,7 +218,7 @@ Partial Public NotInheritable Class GraphicFunctions
         With cpOriginatingPipe
             .Filter = "COMARCA='" & Replace(pComarca, "'", "''") & "' AND GRAFIC='" & Replace(pGrafic, "'", "''") & "' AND TIPUS=2"
         End With
-        recordsetRetol = CType(cpOriginatingPipe.OutputRecordset, GDO.GRecordset)
+        recordsetRetol = cpOriginatingPipe.OutputRecordset
 
         If recordsetRetol.BOF = False And recordsetRetol.EOF = False Then    'Si no està buit
             recordsetRetol.MoveLast()
@@ -281,14 +281,14 @@ Exit_Handler:
 
         ' The return value is set after the clean-up, so both the normal path and the error
         ' path end here.
-        Build_TextsOfParties2 = DoRecorset
+        Build_TextsOfParties2 = Resultat
         Exit Function
 
 Error_Handler:
         ' On any error a message box is shown and execution resumes at Exit_Handler. The
         ' references are released there on both the normal path and the error path.
         MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Build TextOfparties2", MsgBoxStyle.Information)
-        DoRecorset = False
+        Resultat = False
         Resume Exit_Handler
 
     End Function
@@ -366,7 +366,7 @@ Error_Handler:
 
         End With
 
-        recordsetRetol = CType(cpOriginatingPipe.OutputRecordset, GDO.GRecordset)
+        recordsetRetol = cpOriginatingPipe.OutputRecordset
 
 
         ' This follows the same rule as the labels: the first matching row is updated,

@@ -6,10 +6,10 @@ Partial Public NotInheritable Class GraphicFunctions
         Dim PBasicGeometria As PBasic.GeometryCollection
         Dim PBasicPoligons As PBasic.PolygonGeometry
         Dim I As Long
-        Dim L As Long
+        Dim intPosicioBoundary As Long
         Dim intAreaMax As Long
         Dim bolHiHaBoundary As Boolean
-        Dim intPosicioBoundary As Long
+        Dim intPosicioPoligon As Long
 
         Dim dblX As Double, dblY As Double, dblXorigen As Double, dblYorigen As Double, dblMaxX As Double, dblMaxY As Double
 
@@ -27,7 +27,7 @@ Partial Public NotInheritable Class GraphicFunctions
 
                 intAreaMax = 0
                 ' With no polygon or boundary part, item 1 is used as it is.
-                intPosicioBoundary = 1
+                intPosicioPoligon = 1
                 bolHiHaBoundary = False
 
                 For I = 1 To PBasicGeometria.Count
@@ -39,25 +39,25 @@ Partial Public NotInheritable Class GraphicFunctions
                             ' comparison keeps the first part when counts tie.
                             If PBasicPoligons.Points.Count > intAreaMax Then
                                 intAreaMax = PBasicPoligons.Points.Count
-                                intPosicioBoundary = I
+                                intPosicioPoligon = I
                             End If
 
                         Case "BoundaryGeometry"
                             bolHiHaBoundary = True
                             ' Any boundary part takes precedence over every polygon part, and the
                             ' last boundary in the collection is the one used.
-                            L = I
+                            intPosicioBoundary = I
 
                     End Select
                 Next
 
                 If Not bolHiHaBoundary Then
-                    PBasicPoligons = PBasicGeometria.Item(intPosicioBoundary)
+                    PBasicPoligons = PBasicGeometria.Item(intPosicioPoligon)
                     ' The chosen part is written back to storage form because ExtraeCentroPoligon
                     ' reads storage, not geometry.
                     objStrgSrvc.GeometryToStorage(PBasicPoligons, objecte)
                 Else
-                    PBasicBoundary = PBasicGeometria.Item(L)
+                    PBasicBoundary = PBasicGeometria.Item(intPosicioBoundary)
                     ' Only the exterior ring is kept, and any holes are dropped.
                     PBasicPoligons = PBasicBoundary.Exterior
                     objStrgSrvc.GeometryToStorage(PBasicPoligons, objecte)
@@ -94,7 +94,7 @@ Exit_Sub:
         bolHiHaBoundary = Nothing
         dblX = Nothing
         dblY = Nothing
-        L = Nothing
+        intPosicioBoundary = Nothing
         dblXorigen = Nothing
         dblYorigen = Nothing
         dblMaxX = Nothing

@@ -118,8 +118,7 @@ L0:
         CnBase = Nothing
         Exit Sub
 L1:
-        ' 64 is MsgBoxStyle.Information.
-        MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Carregar el formulari", 0 + 64, Nothing)
+        MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Carregar el formulari", MsgBoxStyle.Information, Nothing)
         ' Resume clears the error and continues to the cleanup at L0.
         Resume L0
     End Sub
@@ -192,7 +191,7 @@ L1:
 L0:
         Exit Sub
 L1:
-        MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Dibuixar gràfic", 0 + 64, Nothing)
+        MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Dibuixar gràfic", MsgBoxStyle.Information, Nothing)
         Resume L0
     End Sub
 
@@ -207,7 +206,7 @@ L1:
         Dim GeomSvc As GeometryStorageService
         Dim PuntoOrigen As Object
         Dim StrCondi, StrSql, StrComarca As String
-        Dim mLFrom, mLTo, mZFrom, mZTo, mRFrom, mRTo As Double
+        Dim dblMinX, dblMinY, dblCentreX, dblCentreY, dblMaxX, dblMaxY As Double
         Dim RsVots, RsComarques As GRecordset
         Dim objConnexion As Connection
         Dim varGeomOut As Object
@@ -216,7 +215,7 @@ L1:
         Dim DbBase As GDatabase
         Dim objCmbComarca1 As Double
         Dim tableOfResults() As ResultatsPartits
-        Dim points As Boolean
+        Dim correcte As Boolean
         Dim message As String
         Dim codi_partit As Long
         Dim scale As Double
@@ -282,12 +281,12 @@ L1:
         GeomSvc = gobjGeoApp.CreateService("GeoMedia.GeometryStorageService")
         varGeomOut = RsComarques.GFields("Geometry").Value
         'punto de origen donde se empezará a situar el gráfico de comarcas
-        Call objDibuix.calculaPuntoOrigen(varGeomOut, StrComarca, mZFrom, mZTo, mLFrom, mLTo, mRFrom, mRTo)
+        Call objDibuix.calculaPuntoOrigen(varGeomOut, StrComarca, dblCentreX, dblCentreY, dblMinX, dblMinY, dblMaxX, dblMaxY)
 
-        ' The chart is placed 10 units right of mRFrom and at mLTo, as returned by
+        ' The chart is placed 10 units right of dblMaxX and at dblMinY, as returned by
         ' calculaPuntoOrigen for this comarca's geometry.
-        origen.X = mRFrom + 10
-        origen.Y = mLTo
+        origen.X = dblMaxX + 10
+        origen.Y = dblMinY
         origen.Z = 0
         'Construim el quadre per als grafic
         If objDibuix.Build_LineChart(StrComarca, origen, UBound(tableOfResults)) Then
@@ -370,11 +369,11 @@ L1:
                         End Select
 
                         'Construimos la linea de datos:
-                        points = objDibuix.Build_LineOfParties(tableOfResults, origen, StrComarca)
-                        If points Then
+                        correcte = objDibuix.Build_LineOfParties(tableOfResults, origen, StrComarca)
+                        If correcte Then
                             'Construim els textos de cada dada
-                            points = objDibuix.Build_TextsOfParties(codi_partit, origen, StrComarca, GRAFIC_LINIES)
-                            If Not points Then
+                            correcte = objDibuix.Build_TextsOfParties(codi_partit, origen, StrComarca, GRAFIC_LINIES)
+                            If Not correcte Then
                                 message = "Error Procedent de Procediment de construcció Etiqueta de Partits"
                             End If
                         Else
@@ -400,14 +399,14 @@ L1:
             message = "Error Procedent de Procediment de construcció Quadre de gràfic de Linies"
         End If
 L1:
-        points = Nothing
-        mLFrom = Nothing
-        mLTo = Nothing
-        mRFrom = Nothing
-        mRTo = Nothing
+        correcte = Nothing
+        dblMinX = Nothing
+        dblMinY = Nothing
+        dblMaxX = Nothing
+        dblMaxY = Nothing
         scale = Nothing
-        mZFrom = Nothing
-        mZTo = Nothing
+        dblCentreX = Nothing
+        dblCentreY = Nothing
         objCmbComarca1 = Nothing
         StrSql = Nothing
         StrComarca = Nothing
@@ -434,7 +433,7 @@ L2:
         If message <> "" Then
             MsgBox(message, MsgBoxStyle.Information)
         Else
-            MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Dibuixar gràfic", 0 + 64, Nothing)
+            MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Dibuixar gràfic", MsgBoxStyle.Information, Nothing)
         End If
         Resume L1
 
@@ -448,7 +447,7 @@ L2:
         ' Declarem variables necesaries
         Dim objClass, objDibuix As Object
         Dim StrCondi, StrSql, StrComarca As String
-        Dim mLFrom, mLTo, mZFrom, mZTo, mRFrom, mRTo As Double
+        Dim dblMinX, dblMinY, dblCentreX, dblCentreY, dblMaxX, dblMaxY As Double
         Dim objMapView As MapviewLib.GMMapView
         Dim objFS As Object
         Dim GeomSvc As Pelrenor.GeoMedia.PClient.GeometryStorageService
@@ -463,7 +462,7 @@ L2:
         Dim RsVots As GRecordset
         Dim scale As Double
         Dim v 'resultados
-        Dim q As New ResultatsPartits
+        Dim resultat As New ResultatsPartits
         Dim iX, i As Integer
         Dim Vots, x1, x2, y1, y2 As Double
         Dim SumaPorcentajes As Double
@@ -479,7 +478,7 @@ L2:
         Dim message, notError As String
         Dim objPipe As OriginatingPipe
         Dim objConnexion As Connection
-        Dim angulini, anguldesti, modul, angul2, angul1 As Double
+        Dim xPrePetit, xPostPetit, modul, yPrePetit, yPostPetit As Double
         Dim xEtiqueta, yEtiqueta As Double
 
         objClass = New GeneralFuncions
@@ -499,12 +498,12 @@ L2:
             Call RsVots.MoveLast()
             Call RsVots.MoveFirst()
             ' Only the first row is read, since the query is limited to one year of one comarca.
-            q.Anyo = CInt(RsVots.GFields("ANYO").Value)
-            q.Cens = RsVots.GFields("CENS_ELECTORAL").Value
-            q.Votans = RsVots.GFields("VOTANTS").Value
-            q.Partit = cmbPartit.Text
+            resultat.Anyo = CInt(RsVots.GFields("ANYO").Value)
+            resultat.Cens = RsVots.GFields("CENS_ELECTORAL").Value
+            resultat.Votans = RsVots.GFields("VOTANTS").Value
+            resultat.Partit = cmbPartit.Text
             codi_partit = 0
-            q.Vots = 0
+            resultat.Vots = 0
         Else
             MsgBox("No existeixen dades per la sol·licitut")
             GoTo L2
@@ -522,22 +521,22 @@ L2:
         Call RsComarques.MoveFirst()
         GeomSvc = gobjGeoApp.CreateService("GeoMedia.GeometryStorageService")
         varGeomOut = RsComarques.GFields("Geometry").Value
-        Call objDibuix.calculaPuntoOrigen(varGeomOut, StrComarca, mZFrom, mZTo, mLFrom, mLTo, mRFrom, mRTo)
-        origen.X = mRFrom + 10
-        ' The frame and sectors are built from a point 5000 below mLTo, while the party labels use
-        ' posicio at mLTo itself.
-        origen.Y = mLTo - 5000
+        Call objDibuix.calculaPuntoOrigen(varGeomOut, StrComarca, dblCentreX, dblCentreY, dblMinX, dblMinY, dblMaxX, dblMaxY)
+        origen.X = dblMaxX + 10
+        ' The frame and sectors are built from a point 5000 below dblMinY, while the party labels use
+        ' posicio at dblMinY itself.
+        origen.Y = dblMinY - 5000
         origen.Z = 0
-        posicio.X = mRFrom + 10
-        posicio.Y = mLTo
+        posicio.X = dblMaxX + 10
+        posicio.Y = dblMinY
         posicio.Z = 0
 
         'Construim el quadre per als grafic
-        If objDibuix.Build_arcChart(StrComarca, origen, q.Anyo) Then
+        If objDibuix.Build_arcChart(StrComarca, origen, resultat.Anyo) Then
             'Construim els textos del grafic
-            If objDibuix.Build_TextsOfArcChart(origen, StrComarca, q.Anyo, q.Votans) Then
+            If objDibuix.Build_TextsOfArcChart(origen, StrComarca, resultat.Anyo, resultat.Votans) Then
                 ' The sector centre is moved 30000 right of and 5000 above the frame origin, and
-                ' the start points below are offsets from this centre.
+                ' the start correcte below are offsets from this centre.
                 origen.X = origen.X + 30000
                 origen.Y = origen.Y + 5000
 
@@ -550,11 +549,11 @@ L2:
                 x2 = origen.X - 28000
                 y2 = origen.Y
 
-                angulini = origen.X - 7000
-                angul2 = origen.Y
+                xPrePetit = origen.X - 7000
+                yPrePetit = origen.Y
 
-                anguldesti = origen.X - 7000
-                angul1 = origen.Y
+                xPostPetit = origen.X - 7000
+                yPostPetit = origen.Y
 
                 SumaVots = 0
                 For i = 1 To 6
@@ -562,61 +561,61 @@ L2:
                     ' bar charts look them up by name in PARTITS. The Select Case below pairs them
                     ' as 1 PP, 2 CIU, 3 ALTRES, 4 PSC, 5 ERC, 6 IC_V and must stay in step with
                     ' that table.
-                    q.Vots = objClass.dlookup("[VOTS]", "VOTS", "D.[CODI_COMARCA]='" & StrComarca & "' AND D.[CODI_PARTIT]=" & i & " AND [ANYO]=" & Val(cmbConvocatoria1.Text))
+                    resultat.Vots = objClass.dlookup("[VOTS]", "VOTS", "D.[CODI_COMARCA]='" & StrComarca & "' AND D.[CODI_PARTIT]=" & i & " AND [ANYO]=" & Val(cmbConvocatoria1.Text))
                     ' Vots is the running total of the parties before this one plus half of this
                     ' party's votes, so it marks the middle of the sector. SumaVots is the running
                     ' total after this party. With VOTANTS 1000 and the first two parties at 300
                     ' and 200, the first pass gives Vots 150 and SumaVots 300, and the second
                     ' gives Vots 400 and SumaVots 500.
-                    Vots = SumaVots + q.Vots / 2
-                    SumaVots = SumaVots + q.Vots
+                    Vots = SumaVots + resultat.Vots / 2
+                    SumaVots = SumaVots + resultat.Vots
                     ' Both fractions are taken of VOTANTS, not of the six parties' sum, so the
                     ' last sector ends at fraction 1 only when the six VOTS rows add up to
                     ' VOTANTS. In the example above, the labels sit at 0.15 and 0.40 and the
                     ' sectors end at 0.30 and 0.50. When VOTANTS is 0 the Double division gives
                     ' Infinity or NaN instead of raising an error.
-                    SumaPorcentajes = Vots / q.Votans
-                    Votos = SumaVots / q.Votans
+                    SumaPorcentajes = Vots / resultat.Votans
+                    Votos = SumaVots / resultat.Votans
 
                     'establecer punto de origen de cada Vector de partido:
                     x2 = objClass.getCoordenadaX(origen, Votos, 1)
                     y2 = objClass.getcoordenadaY(origen, Votos, 1)
-                    anguldesti = objClass.getCoordenadaX(origen, Votos, 2)
-                    angul1 = objClass.getcoordenadaY(origen, Votos, 2)
+                    xPostPetit = objClass.getCoordenadaX(origen, Votos, 2)
+                    yPostPetit = objClass.getcoordenadaY(origen, Votos, 2)
                     xEtiqueta = objClass.getcoordenadax(origen, SumaPorcentajes, 3)
                     yEtiqueta = objClass.getcoordenadaY(origen, SumaPorcentajes, 3)
 
                     Select Case i
                         Case 1
-                            q.Partit = "PP"
+                            resultat.Partit = "PP"
                             codi_partit = 1 'PP'
                         Case 2
-                            q.Partit = "CIU"
+                            resultat.Partit = "CIU"
                             codi_partit = 2 'CIU'
                         Case 3
-                            q.Partit = "ALTRES"
+                            resultat.Partit = "ALTRES"
                             codi_partit = 3 'ALTRES'
                         Case 4
-                            q.Partit = "PSC"
+                            resultat.Partit = "PSC"
                             codi_partit = 4
                         Case 5
-                            q.Partit = "ERC"
+                            resultat.Partit = "ERC"
                             codi_partit = 5
                         Case 6
-                            q.Partit = "IC_V"
+                            resultat.Partit = "IC_V"
                             codi_partit = 6
                     End Select
 
                     'Construimos el arco representativo de los partidos.
-                    If objDibuix.Build_ArcOfParties(StrComarca, q, origen, x1, y1, x2, y2, angulini, angul2, anguldesti, angul1) Then
+                    If objDibuix.Build_ArcOfParties(StrComarca, resultat, origen, x1, y1, x2, y2, xPrePetit, yPrePetit, xPostPetit, yPostPetit) Then
                         ' The end point of this sector becomes the start point of the next, so
                         ' sectors are laid edge to edge in party order.
                         x1 = x2
                         y1 = y2
-                        angulini = anguldesti
-                        angul2 = angul1
+                        xPrePetit = xPostPetit
+                        yPrePetit = yPostPetit
                         'Construim els textos de cada dada
-                        If Not objDibuix.Build_TextsOfParties2(codi_partit, posicio, StrComarca, GRAFIC_SECTORS, xEtiqueta, yEtiqueta, (q.Vots / q.Votans)) Then
+                        If Not objDibuix.Build_TextsOfParties2(codi_partit, posicio, StrComarca, GRAFIC_SECTORS, xEtiqueta, yEtiqueta, (resultat.Vots / resultat.Votans)) Then
                             message = "Error Procedent de Procediment de construcció de les Etiquetes dels Partits. Gràfic de Sectors"
                             GoTo L4
                         End If
@@ -634,23 +633,23 @@ L2:
             GoTo L4
         End If
 L2:
-        mLFrom = Nothing
-        mLTo = Nothing
-        mRFrom = Nothing
-        mRTo = Nothing
+        dblMinX = Nothing
+        dblMinY = Nothing
+        dblMaxX = Nothing
+        dblMaxY = Nothing
         x1 = Nothing
         y1 = Nothing
         x2 = Nothing
         y2 = Nothing
-        angulini = Nothing
-        angul2 = Nothing
-        anguldesti = Nothing
-        angul1 = Nothing
+        xPrePetit = Nothing
+        yPrePetit = Nothing
+        xPostPetit = Nothing
+        yPostPetit = Nothing
         xEtiqueta = Nothing
         yEtiqueta = Nothing
         scale = Nothing
-        mZFrom = Nothing
-        mZTo = Nothing
+        dblCentreX = Nothing
+        dblCentreY = Nothing
         modul = Nothing
         Vots = Nothing
         SumaVots = Nothing
@@ -664,7 +663,7 @@ L2:
         message = Nothing
         varGeomOut = Nothing
         objFS = Nothing
-        q = Nothing
+        resultat = Nothing
         objDibuix = Nothing
         objClass = Nothing
         origen = Nothing
@@ -681,7 +680,7 @@ L4:
         If message <> "" Then
             MsgBox(message, MsgBoxStyle.Information)
         Else
-            MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Dibuixar gràfic", 0 + 64, Nothing)
+            MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Dibuixar gràfic", MsgBoxStyle.Information, Nothing)
         End If
         GoTo L2
 
@@ -699,7 +698,7 @@ L4:
         Dim GeomSvc As Pelrenor.GeoMedia.PClient.GeometryStorageService
         Dim PuntoOrigen As Object
         Dim StrCondi, StrSql, StrComarca As String
-        Dim mLFrom, mLTo, mZFrom, mZTo, mRFrom, mRTo As Double
+        Dim dblMinX, dblMinY, dblCentreX, dblCentreY, dblMaxX, dblMaxY As Double
         Dim RsComarques, RsVots, RsVots2 As GRecordset
         Dim FSExists As Boolean
         Dim objConnexion As Connection
@@ -711,10 +710,10 @@ L4:
         Dim tableOfResults() As ResultatsPartits
         Dim LocalTableOfYear() As Integer
         Dim LenArray As Integer
-        Dim points As Boolean
+        Dim correcte As Boolean
         Dim message As String
         Dim codi_partit As Long
-        Dim proba As New point
+        Dim origen As New point
         Dim scale As Double
         Dim periodes(1) As Integer
 
@@ -738,7 +737,7 @@ L4:
                 RsVots.MoveNext()
             Next
         Else
-            MsgBox("No se han trobat ejercicis amb dades per processar", 0 + 64, Nothing)
+            MsgBox("No se han trobat ejercicis amb dades per processar", MsgBoxStyle.Information, Nothing)
             GoTo L1
         End If
         'generar la query
@@ -811,21 +810,21 @@ L4:
         GeomSvc = gobjGeoApp.CreateService("GeoMedia.GeometryStorageService")
         varGeomOut = RsComarques.GFields("Geometry").Value
         'punto de origen donde se empezará a situar el gráfico de comarcas
-        Call objDibuix.calculaPuntoOrigen(varGeomOut, StrComarca, mZFrom, mZTo, mLFrom, mLTo, mRFrom, mRTo)
-        ' The frame is placed 5000 below mLTo, and after it is built the texts start at mLTo
+        Call objDibuix.calculaPuntoOrigen(varGeomOut, StrComarca, dblCentreX, dblCentreY, dblMinX, dblMinY, dblMaxX, dblMaxY)
+        ' The frame is placed 5000 below dblMinY, and after it is built the texts start at dblMinY
         ' itself.
-        proba.X = mRFrom + 10
-        proba.Y = mLTo - 5000
-        proba.Z = 0
+        origen.X = dblMaxX + 10
+        origen.Y = dblMinY - 5000
+        origen.Z = 0
 
         'Construim el quadre per als grafic
-        If objDibuix.Build_BARChart(StrComarca, proba) Then
+        If objDibuix.Build_BARChart(StrComarca, origen) Then
             'punto de origen donde se empezará a escribir los textos de comarcas
-            proba.X = mRFrom + 10
-            proba.Y = mLTo
-            proba.Z = 0
+            origen.X = dblMaxX + 10
+            origen.Y = dblMinY
+            origen.Z = 0
             'Construim els textos del grafic
-            If objDibuix.Build_TextsOfGrafics(tableOfResults, proba, StrComarca, GRAFIC_BARRES) Then
+            If objDibuix.Build_TextsOfGrafics(tableOfResults, origen, StrComarca, GRAFIC_BARRES) Then
                 For inc = 0 To 5
                     'Construimos el boceto de cada periodo 
                     Select Case inc
@@ -900,12 +899,12 @@ L4:
                     'Construimos las barras:
                     For periode = 0 To RsVots.RecordCount - 1
                         ' The period index positions each bar within the party's group.
-                        If objDibuix.Build_BarOfParties(tableOfResults(periode), proba, StrComarca, periode) Then
+                        If objDibuix.Build_BarOfParties(tableOfResults(periode), origen, StrComarca, periode) Then
                             'en este punto se construyen los textos de las barras pero solo se hace para la primera barra del conjunto de barras
                             'esto se aplica tanto para el caso de mirar todos los partidos en todos los años como para el caso de que se mire
                             'algun partido y algun año.
                             If periode = 0 Then
-                                If Not objDibuix.Build_TextsOfParties(codi_partit, proba, StrComarca, GRAFIC_BARRES) Then
+                                If Not objDibuix.Build_TextsOfParties(codi_partit, origen, StrComarca, GRAFIC_BARRES) Then
                                     message = "Error Procedent de Procediment de construcció de Etiquetes de cada Partit"
                                     GoTo L1
                                 End If
@@ -917,7 +916,7 @@ L4:
                     Next
                 Next inc
                 'Construim els textos de les anualitats de les barres
-                If Not objDibuix.Build_TextsOfYearInBarGrafic(periodes, proba, StrComarca) Then message = "Error en Procediment de construcció Etiquetes del gràfic"
+                If Not objDibuix.Build_TextsOfYearInBarGrafic(periodes, origen, StrComarca) Then message = "Error en Procediment de construcció Etiquetes del gràfic"
             Else
                 message = "Error Procedent de Procediment de construcció Textos del Gràfic"
             End If
@@ -925,13 +924,13 @@ L4:
             message = "Error Procedent de Procediment de construcció Quadre de gràfic de Linies"
         End If
 L1:
-        mLFrom = Nothing
-        mLTo = Nothing
-        mRFrom = Nothing
-        mRTo = Nothing
+        dblMinX = Nothing
+        dblMinY = Nothing
+        dblMaxX = Nothing
+        dblMaxY = Nothing
         scale = Nothing
-        mZFrom = Nothing
-        mZTo = Nothing
+        dblCentreX = Nothing
+        dblCentreY = Nothing
         objCmbComarca1 = Nothing
         StrSql = Nothing
         StrComarca = Nothing
@@ -944,7 +943,7 @@ L1:
         tableOfResults = Nothing
         objDibuix = Nothing
         objClass = Nothing
-        proba = Nothing
+        origen = Nothing
         GeomSvc = Nothing
         objMapView = Nothing
         RsVots = Nothing
@@ -957,7 +956,7 @@ L2:
         If message <> "" Then
             MsgBox(message, MsgBoxStyle.Information)
         Else
-            MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Dibuixar gràfic", 0 + 64, Nothing)
+            MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Dibuixar gràfic", MsgBoxStyle.Information, Nothing)
         End If
         Resume L1
     End Sub
@@ -1120,7 +1119,7 @@ L2:
 
 #Region "Borrar datos temporales"
     Private Sub removeTableData()
-        Dim notErro As Boolean = False
+        Dim hiHaError As Boolean = False
         Dim i As Integer = 1
         Dim objClass As New GeneralFuncions
 
@@ -1196,8 +1195,8 @@ L2:
 L0:
         Exit Sub
 L1:
-        notErro = True
-        MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Remove Tables Data", 0 + 64, Nothing)
+        hiHaError = True
+        MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Remove Tables Data", MsgBoxStyle.Information, Nothing)
         Resume L0
     End Sub
 #End Region
@@ -1205,7 +1204,7 @@ L1:
 #Region "Algunes Accions d'altres components"
     Private Sub showComarcaAndGraphic(ByVal pComarca As String)
         On Error GoTo L1
-        Dim mLFrom, mLTo, mZFrom, mZTo, inc, mRFrom, mRTo, maxim, minim, marge As Double
+        Dim dblMinX, dblMinY, dblCentreX, dblCentreY, inc, dblMaxX, dblMaxY, maxim, minim, marge As Double
         Dim StrComarca As String
         Dim obtenirDades, objDibuix As Object
         Dim objPipe As OriginatingPipe
@@ -1233,18 +1232,18 @@ L1:
         Call rsComarques.MoveFirst()
         varGeomOut = rsComarques.GFields("Geometry").Value
         'punto de origen donde se empezará a situar el gráfico de comarcas
-        Call objDibuix.calculaPuntoOrigen(varGeomOut, StrComarca, mZFrom, mZTo, mLFrom, mLTo, mRFrom, mRTo)
-        point1.X = mLFrom
-        point1.Y = mLTo
+        Call objDibuix.calculaPuntoOrigen(varGeomOut, StrComarca, dblCentreX, dblCentreY, dblMinX, dblMinY, dblMaxX, dblMaxY)
+        point1.X = dblMinX
+        point1.Y = dblMinY
         point1.Z = 0
-        ' The zoom box reaches 60000 right of mRFrom and at least 40000 above mLTo, so the chart
-        ' placed right of the comarca stays in view. With mLTo 4,600,000 and mRTo 4,620,000, the
+        ' The zoom box reaches 60000 right of dblMaxX and at least 40000 above dblMinY, so the chart
+        ' placed right of the comarca stays in view. With dblMinY 4,600,000 and dblMaxY 4,620,000, the
         ' top is 4,640,000.
-        point2.X = mRFrom + 60000
-        If mRTo > mLTo + 40000 Then
-            point2.Y = mRTo
+        point2.X = dblMaxX + 60000
+        If dblMaxY > dblMinY + 40000 Then
+            point2.Y = dblMaxY
         Else
-            point2.Y = mLTo + 40000
+            point2.Y = dblMinY + 40000
         End If
         With objMapView
             .ZoomArea(point1.X, point1.Y, point1.Z, point2.X, point2.Y, point2.Z)
@@ -1254,13 +1253,13 @@ L1:
             objMapView.DisplayScale = scale
         End With
 L0:
-        mLFrom = Nothing
-        mLTo = Nothing
-        mRFrom = Nothing
-        mRTo = Nothing
+        dblMinX = Nothing
+        dblMinY = Nothing
+        dblMaxX = Nothing
+        dblMaxY = Nothing
         scale = Nothing
-        mZFrom = Nothing
-        mZTo = Nothing
+        dblCentreX = Nothing
+        dblCentreY = Nothing
         minim = Nothing
         inc = Nothing
         maxim = Nothing
@@ -1277,7 +1276,7 @@ L0:
         objConnexion = Nothing
         Exit Sub
 L1:
-        MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Dibuixar gràfic", 0 + 64, Nothing)
+        MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Dibuixar gràfic", MsgBoxStyle.Information, Nothing)
         Resume L0
     End Sub
 #End Region
@@ -1416,7 +1415,7 @@ L2:
         Exit Sub
 L3:
         leer_datos = False
-        MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Dibuixar gràfic", 0 + 64, Nothing)
+        MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Dibuixar gràfic", MsgBoxStyle.Information, Nothing)
         Resume L2
     End Sub
 
@@ -1445,7 +1444,7 @@ L0:
 
         Exit Sub
 L1:
-        MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Dibuixar gràfic", 0 + 64, Nothing)
+        MsgBox("Error (" & Err.Number & "): " & Err.Description & " en Dibuixar gràfic", MsgBoxStyle.Information, Nothing)
         Resume L0
     End Sub
 
