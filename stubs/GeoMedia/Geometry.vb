@@ -304,8 +304,7 @@ Public NotInheritable Class GeometryText
 
     Public Shared Function Read(ByVal s As String) As Object
         Dim pos As Integer = 0
-        Dim node As Node = ParseNode(s, pos)
-        Return Build(node)
+        Return Build(ParseNode(s, pos))
     End Function
 
     Private Shared Sub SkipBlanks(ByVal s As String, ByRef pos As Integer)

@@ -42,7 +42,7 @@ Friend Class ChartRun
                                               Dim text As String = CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
                                               Messages.Add(text)
                                               f.DialogResult = Answer(text)
-                                          ElseIf TypeOf f Is Form AndAlso f.GetType().Name = "DialogForm" AndAlso FileToOpen IsNot Nothing Then
+                                          ElseIf f.GetType().Name = "DialogForm" AndAlso FileToOpen IsNot Nothing Then
                                               AnswerFileDialog(f)
                                           End If
                                       Next

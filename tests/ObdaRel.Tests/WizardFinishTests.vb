@@ -221,10 +221,10 @@ Public Class WizardFinishTests
     Public Sub EditKeepsTheListenerMask()
         Dim root As String = CreateInstalledListener("maskproj", "maskcmd")
         Dim bin As String = Path.Combine(root, "maskproj", "bin")
-        Assert.Contains("ListenerMask=2", File.ReadAllLines(Path.Combine(bin, "maskcmd.ini")))
+        Assert.Contains("ListenerMask=" & cwConsts.mwListenToActiveMapView, File.ReadAllLines(Path.Combine(bin, "maskcmd.ini")))
         EditListenerUnchanged("maskcmd")
-        Assert.Contains("ListenerMask=2", File.ReadAllLines(Path.Combine(bin, "maskcmd.ini")))
-        Assert.Contains("<ModelessListenerMask>2</ModelessListenerMask>", File.ReadAllText(Path.Combine(bin, "maskcmd.xml")))
+        Assert.Contains("ListenerMask=" & cwConsts.mwListenToActiveMapView, File.ReadAllLines(Path.Combine(bin, "maskcmd.ini")))
+        Assert.Contains("<ModelessListenerMask>" & cwConsts.mwListenToActiveMapView & "</ModelessListenerMask>", File.ReadAllText(Path.Combine(bin, "maskcmd.xml")))
         Registry.LocalMachine.DeleteSubKey(Commands & "maskcmd")
     End Sub
 End Class

@@ -78,6 +78,6 @@ Public Class WizardSlipTests
                 End Sub)
         Registry.LocalMachine.DeleteSubKey("SOFTWARE\Pelrenor\GeoMedia\06.01\ApplicationCommands\lstcmd")
         Assert.Empty(run.Messages)
-        Assert.Equal(2, CInt(run.Connect.GenMgr.ViewListenerCommandType))
+        Assert.Equal(CInt(cwConsts.mwSelectionCommand), CInt(run.Connect.GenMgr.ViewListenerCommandType))
     End Sub
 End Class
