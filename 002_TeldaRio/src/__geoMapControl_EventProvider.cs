@@ -242,11 +242,30 @@ namespace TeldaRio
         }
 
         /// <summary>
-        /// Only suppresses finalization. Advised sinks and the connection point stay connected
-        /// until each handler is removed.
+        /// Unadvises every sink, releases the connection point and suppresses finalization.
         /// </summary>
         public void Dispose()
         {
+            Monitor.Enter(this);
+            try
+            {
+                if (this.m_ConnectionPoint != null)
+                {
+                    IConnectionPoint connectionPoint = this.m_ConnectionPoint;
+                    ArrayList sinks = this.m_aEventSinkHelpers;
+                    this.m_ConnectionPoint = null;
+                    this.m_aEventSinkHelpers = null;
+                    foreach (__geoMapControl_SinkHelper helper in sinks)
+                    {
+                        connectionPoint.Unadvise(helper.m_dwCookie);
+                    }
+                    Marshal.ReleaseComObject(connectionPoint);
+                }
+            }
+            finally
+            {
+                Monitor.Exit(this);
+            }
             GC.SuppressFinalize(this);
         }
     }
