@@ -113,6 +113,50 @@ namespace Pelrenor.GeoMedia.PClient
 
         [MethodImpl(MethodImplOptions.InternalCall)]
         extern void DGMMeasurementService.PointFromDistanceAndAzimuth([In] double Distance, [In] double Azimuth, [MarshalAs(UnmanagedType.Interface)] out Pelrenor.GeoMedia.PBasic.point GeneratedPoint);
+
+        /// <summary>
+        /// DGMMeasurementService2 redeclares the base members in its own vtable; these fill those slots.
+        /// </summary>
+        extern Pelrenor.GeoMedia.PCSS.CoordSystem DGMMeasurementService2.CoordSystem
+        {
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.Interface)]
+            get;
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [param: In]
+            [param: MarshalAs(UnmanagedType.Interface)]
+            set;
+        }
+
+        extern object DGMMeasurementService2.Geometry
+        {
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.IDispatch)]
+            get;
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [param: In]
+            [param: MarshalAs(UnmanagedType.IDispatch)]
+            set;
+        }
+
+        extern Pelrenor.GeoMedia.PCSS.CSSReferenceSpaceConstants DGMMeasurementService2.ReferenceSpace
+        {
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            get;
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [param: In]
+            set;
+        }
+
+        extern double DGMMeasurementService2.Length { [MethodImpl(MethodImplOptions.InternalCall)] get; }
+
+        extern double DGMMeasurementService2.Area { [MethodImpl(MethodImplOptions.InternalCall)] get; }
+
+        extern double DGMMeasurementService2.Perimeter { [MethodImpl(MethodImplOptions.InternalCall)] get; }
+
+        extern double DGMMeasurementService2.ForwardAzimuth { [MethodImpl(MethodImplOptions.InternalCall)] get; }
+
+        extern double DGMMeasurementService2.BackAzimuth { [MethodImpl(MethodImplOptions.InternalCall)] get; }
     }
 
     /// <summary>

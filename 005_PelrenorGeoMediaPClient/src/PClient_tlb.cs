@@ -306,6 +306,56 @@ namespace Pelrenor.GeoMedia.PClient
 	[System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden | System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FNonExtensible | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
 	public interface DGMMeasurementService2 : DGMMeasurementService
 	{
+		[System.Runtime.InteropServices.DispIdAttribute(1610743808)]
+		new Pelrenor.GeoMedia.PCSS.CoordSystem CoordSystem
+		{
+			[System.Runtime.InteropServices.DispIdAttribute(1610743808)]
+			[return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
+			get;
+			[System.Runtime.InteropServices.DispIdAttribute(1610743808)]
+			[param: System.Runtime.InteropServices.In]
+			[param: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
+			set;
+		}
+		[System.Runtime.InteropServices.DispIdAttribute(1610743810)]
+		new object Geometry
+		{
+			[System.Runtime.InteropServices.DispIdAttribute(1610743810)]
+			[return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)]
+			get;
+			[System.Runtime.InteropServices.DispIdAttribute(1610743810)]
+			[param: System.Runtime.InteropServices.In]
+			[param: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)]
+			set;
+		}
+		[System.Runtime.InteropServices.DispIdAttribute(1610743812)]
+		new Pelrenor.GeoMedia.PCSS.CSSReferenceSpaceConstants ReferenceSpace
+		{
+			[System.Runtime.InteropServices.DispIdAttribute(1610743812)]
+			get;
+			[System.Runtime.InteropServices.DispIdAttribute(1610743812)]
+			[param: System.Runtime.InteropServices.In]
+			set;
+		}
+		[System.Runtime.InteropServices.DispIdAttribute(1610743814)]
+		new double Length
+		{
+			[System.Runtime.InteropServices.DispIdAttribute(1610743814)]
+			get;
+		}
+		[System.Runtime.InteropServices.DispIdAttribute(1610743815)]
+		new double Area
+		{
+			[System.Runtime.InteropServices.DispIdAttribute(1610743815)]
+			get;
+		}
+		[System.Runtime.InteropServices.DispIdAttribute(1610743816)]
+		new double Perimeter
+		{
+			[System.Runtime.InteropServices.DispIdAttribute(1610743816)]
+			get;
+		}
+
 		/// <summary>
 		/// The new modifier hides the base declaration of the same name; the DispId equals the
 		/// base's, so a late-bound call reaches the same engine member through either interface.
@@ -316,6 +366,19 @@ namespace Pelrenor.GeoMedia.PClient
 											 [System.Runtime.InteropServices.In] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] Pelrenor.GeoMedia.PBasic.point Point2,
 											 out double PartialLength);
 		
+		[System.Runtime.InteropServices.DispIdAttribute(1610743818)]
+		new double ForwardAzimuth
+		{
+			[System.Runtime.InteropServices.DispIdAttribute(1610743818)]
+			get;
+		}
+		[System.Runtime.InteropServices.DispIdAttribute(1610743819)]
+		new double BackAzimuth
+		{
+			[System.Runtime.InteropServices.DispIdAttribute(1610743819)]
+			get;
+		}
+
 		/// <summary>
 		/// The DispId matches the base PointFromDistanceAndAzimuth, so both declarations dispatch
 		/// to one engine member.
