@@ -182,7 +182,7 @@ namespace Pelrenor.GeoMedia.PClient
                 {
                     // The count is taken before any removal. The check further down uses this
                     // value, not the count after RemoveAt.
-                    int tempCount = this.m_aEventSinkHelpers.Count;
+                    int tempCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                     int tempIndex = 0;
                     // An empty list means no handlers are attached, so nothing is removed and
                     // nothing is released.
@@ -262,7 +262,7 @@ namespace Pelrenor.GeoMedia.PClient
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int tempCount = this.m_aEventSinkHelpers.Count;
+                    int tempCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                     int tempIndex = 0;
                     if ((0 < tempCount))
                     {
@@ -328,7 +328,7 @@ namespace Pelrenor.GeoMedia.PClient
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int tempCount = this.m_aEventSinkHelpers.Count;
+                    int tempCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                     int tempIndex = 0;
                     if ((0 < tempCount))
                     {
@@ -394,7 +394,7 @@ namespace Pelrenor.GeoMedia.PClient
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int tempCount = this.m_aEventSinkHelpers.Count;
+                    int tempCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                     int tempIndex = 0;
                     if ((0 < tempCount))
                     {
@@ -584,7 +584,7 @@ namespace Pelrenor.GeoMedia.PClient
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int tempCount = this.m_aEventSinkHelpers.Count;
+                    int tempCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                     int tempIndex = 0;
                     if ((0 < tempCount))
                     {
@@ -652,7 +652,7 @@ namespace Pelrenor.GeoMedia.PClient
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int tempCount = this.m_aEventSinkHelpers.Count;
+                    int tempCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                     int tempIndex = 0;
                     if ((0 < tempCount))
                     {
@@ -718,7 +718,7 @@ namespace Pelrenor.GeoMedia.PClient
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int tempCount = this.m_aEventSinkHelpers.Count;
+                    int tempCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                     int tempIndex = 0;
                     if ((0 < tempCount))
                     {
@@ -880,7 +880,7 @@ namespace Pelrenor.GeoMedia.PClient
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int tempCount = this.m_aEventSinkHelpers.Count;
+                    int tempCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                     int tempIndex = 0;
                     if ((0 < tempCount))
                     {
