@@ -59,6 +59,10 @@ namespace Pelrenor.GeoMedia.PCSS
             {
                 // Count is read before removal. A value of 1 means the list held only the matching
                 // sink and is now empty.
+                if (m_aEventSinkHelpers == null)
+                {
+                    return;
+                }
                 int count = m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
