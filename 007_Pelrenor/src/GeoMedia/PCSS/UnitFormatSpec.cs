@@ -23,7 +23,7 @@ namespace Pelrenor.GeoMedia.PCSS
         /// </summary>
         [DispId(100)]
         [PreserveSig]
-        void ParseValueString([In()] CSValueStringConstants ValueStringType, [In()] [MarshalAs(UnmanagedType.BStr)] string ValueString, out double Value);
+        int ParseValueString([In()] CSValueStringConstants ValueStringType, [In()] [MarshalAs(UnmanagedType.BStr)] string ValueString, out double Value);
 
         /// <summary>
         /// Parses all three coordinates from one string; PointStringType selects the expected
@@ -31,7 +31,7 @@ namespace Pelrenor.GeoMedia.PCSS
         /// </summary>
         [DispId(101)]
         [PreserveSig]
-        void ParsePointString([In()] CSPointStringConstants PointStringType, [In()] [MarshalAs(UnmanagedType.BStr)] string PointString, out double X, out double Y, out double Z);
+        int ParsePointString([In()] CSPointStringConstants PointStringType, [In()] [MarshalAs(UnmanagedType.BStr)] string PointString, out double X, out double Y, out double Z);
 
         /// <summary>
         /// Inverse of ParseValueString for the same ValueStringType.
