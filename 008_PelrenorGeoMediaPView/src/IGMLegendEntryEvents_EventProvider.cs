@@ -63,6 +63,7 @@ namespace Pelrenor.GeoMedia.PView
         System.Threading.Monitor.Enter(this);
         try
         {
+          if (null == m_aEventSinkHelpers) return;
           int Count = m_aEventSinkHelpers.Count;
           // Count is read once. The break after RemoveAt keeps the loop from reading past the
           // shortened list.
@@ -127,6 +128,7 @@ namespace Pelrenor.GeoMedia.PView
         System.Threading.Monitor.Enter(this);
         try
         {
+          if (null == m_aEventSinkHelpers) return;
           int Count = m_aEventSinkHelpers.Count;
           for (int i = 0; i < Count; i++)
           {
@@ -184,6 +186,7 @@ namespace Pelrenor.GeoMedia.PView
         System.Threading.Monitor.Enter(this);
         try
         {
+          if (null == m_aEventSinkHelpers) return;
           int Count = m_aEventSinkHelpers.Count;
           for (int i = 0; i < Count; i++)
           {
@@ -241,6 +244,7 @@ namespace Pelrenor.GeoMedia.PView
         System.Threading.Monitor.Enter(this);
         try
         {
+          if (null == m_aEventSinkHelpers) return;
           int Count = m_aEventSinkHelpers.Count;
           for (int i = 0; i < Count; i++)
           {
@@ -298,6 +302,7 @@ namespace Pelrenor.GeoMedia.PView
         System.Threading.Monitor.Enter(this);
         try
         {
+          if (null == m_aEventSinkHelpers) return;
           int Count = m_aEventSinkHelpers.Count;
           for (int i = 0; i < Count; i++)
           {
@@ -354,6 +359,7 @@ namespace Pelrenor.GeoMedia.PView
         System.Threading.Monitor.Enter(this);
         try
         {
+          if (null == m_aEventSinkHelpers) return;
           int Count = m_aEventSinkHelpers.Count;
           for (int i = 0; i < Count; i++)
           {
@@ -410,6 +416,7 @@ namespace Pelrenor.GeoMedia.PView
         System.Threading.Monitor.Enter(this);
         try
         {
+          if (null == m_aEventSinkHelpers) return;
           int Count = m_aEventSinkHelpers.Count;
           for (int i = 0; i < Count; i++)
           {
@@ -466,6 +473,7 @@ namespace Pelrenor.GeoMedia.PView
         System.Threading.Monitor.Enter(this);
         try
         {
+          if (null == m_aEventSinkHelpers) return;
           int Count = m_aEventSinkHelpers.Count;
           for (int i = 0; i < Count; i++)
           {
