@@ -52,7 +52,7 @@ namespace Pelrenor.GeoMedia.PView
         System.Threading.Monitor.Enter(this);
         try
         {
-          int Count = m_aEventSinkHelpers.Count;
+          int Count = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
           // Only the first matching sink is removed. The loop breaks right after RemoveAt, so the
           // Count read before the removal never indexes past the shortened list.
           for (int i = 0; i < Count; i++)
