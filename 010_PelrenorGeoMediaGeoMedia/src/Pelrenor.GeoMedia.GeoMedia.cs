@@ -92,6 +92,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				// The count is taken before any removal. It bounds the loop and also serves as the
 				// "this was the last helper" test below.
 				int eventCount = m_aEventSinkHelpers.Count;
@@ -175,6 +179,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				int eventCount = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < eventCount; index++)
 				{
@@ -236,6 +244,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				int eventCount = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < eventCount; index++)
 				{
@@ -297,6 +309,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				int eventCount = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < eventCount; index++)
 				{
@@ -358,6 +374,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				int eventCount = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < eventCount; index++)
 				{
@@ -419,6 +439,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				int eventCount = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < eventCount; index++)
 				{
@@ -479,6 +503,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				int eventCount = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < eventCount; index++)
 				{
@@ -539,6 +567,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				int eventCount = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < eventCount; index++)
 				{
@@ -599,6 +631,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				int eventCount = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < eventCount; index++)
 				{
@@ -659,6 +695,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				int eventCount = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < eventCount; index++)
 				{
@@ -719,6 +759,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				int eventCount = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < eventCount; index++)
 				{
@@ -779,6 +823,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				int eventCount = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < eventCount; index++)
 				{
@@ -839,6 +887,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				int eventCount = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < eventCount; index++)
 				{
@@ -899,6 +951,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				int eventCount = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < eventCount; index++)
 				{
@@ -959,6 +1015,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				int eventCount = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < eventCount; index++)
 				{
@@ -1019,6 +1079,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				int eventCount = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < eventCount; index++)
 				{
@@ -1079,6 +1143,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				int eventCount = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < eventCount; index++)
 				{
@@ -1139,6 +1207,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				int eventCount = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < eventCount; index++)
 				{
@@ -1200,6 +1272,10 @@ namespace Pelrenor.GeoMedia.GeoMedia
 			System.Threading.Monitor.Enter(this);
 			try
 			{
+				if (m_aEventSinkHelpers == null)
+				{
+					return;
+				}
 				int eventCount = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < eventCount; index++)
 				{
