@@ -90,6 +90,7 @@ namespace Pelrenor.GeoMedia.PAFM
 		{
 			lock(this)
 			{
+				if (null == m_aEventSinkHelpers) return;
 	
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++)
@@ -143,6 +144,7 @@ namespace Pelrenor.GeoMedia.PAFM
 		{
 			lock(this)
 			{
+				if (null == m_aEventSinkHelpers) return;
 	
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++)
@@ -328,6 +330,7 @@ namespace Pelrenor.GeoMedia.PAFM
 		{
 			lock(this)
 			{
+				if (null == m_aEventSinkHelpers) return;
 	
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++)
@@ -375,6 +378,7 @@ namespace Pelrenor.GeoMedia.PAFM
 		{
 			lock(this)
 			{
+				if (null == m_aEventSinkHelpers) return;
 	
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++)
@@ -417,6 +421,7 @@ namespace Pelrenor.GeoMedia.PAFM
 		{
 			lock(this)
 			{
+				if (null == m_aEventSinkHelpers) return;
 	
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++)
@@ -459,6 +464,7 @@ namespace Pelrenor.GeoMedia.PAFM
 		{
 			lock(this)
 			{
+				if (null == m_aEventSinkHelpers) return;
 	
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++)
@@ -501,6 +507,7 @@ namespace Pelrenor.GeoMedia.PAFM
 		{
 			lock(this)
 			{
+				if (null == m_aEventSinkHelpers) return;
 	
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++)
@@ -543,6 +550,7 @@ namespace Pelrenor.GeoMedia.PAFM
 		{
 			lock(this)
 			{
+				if (null == m_aEventSinkHelpers) return;
 	
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++)
@@ -585,6 +593,7 @@ namespace Pelrenor.GeoMedia.PAFM
 		{
 			lock(this)
 			{
+				if (null == m_aEventSinkHelpers) return;
 	
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++)
@@ -627,6 +636,7 @@ namespace Pelrenor.GeoMedia.PAFM
 		{
 			lock(this)
 			{
+				if (null == m_aEventSinkHelpers) return;
 	
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++)
@@ -669,6 +679,7 @@ namespace Pelrenor.GeoMedia.PAFM
 		{
 			lock(this)
 			{
+				if (null == m_aEventSinkHelpers) return;
 	
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++)
@@ -711,6 +722,7 @@ namespace Pelrenor.GeoMedia.PAFM
 		{
 			lock(this)
 			{
+				if (null == m_aEventSinkHelpers) return;
 	
 				int count = m_aEventSinkHelpers.Count;
 				for (int index = 0; index < count; index++)
