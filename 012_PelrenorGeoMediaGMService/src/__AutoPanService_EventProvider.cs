@@ -59,6 +59,10 @@ namespace Pelrenor.GeoMedia.GMService
             {
                 // Only the first sink whose delegate equals the argument is removed; a delegate
                 // added twice needs two removals.
+                if (this.m_aEventSinkHelpers == null)
+                {
+                    return;
+                }
                 int count = this.m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
