@@ -54,7 +54,7 @@ namespace Pelrenor.GeoMedia.GMService
             try
             {
                 // Removing a delegate that was never added leaves everything unchanged.
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = (this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     __GeocodingDirectoryService_SinkHelper helper = (__GeocodingDirectoryService_SinkHelper) this.m_aEventSinkHelpers[i];
