@@ -54,7 +54,7 @@ namespace Pelrenor.GeoMedia.GMService
             try
             {
                 // Only one sink, the first equal delegate, is detached per call.
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = (this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     __PreferenceSet_SinkHelper helper = (__PreferenceSet_SinkHelper) this.m_aEventSinkHelpers[i];
