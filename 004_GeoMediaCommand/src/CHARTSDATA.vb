@@ -93,7 +93,6 @@ ErrBlock:
             If gobjGeoApp.Document.Connections.Count > 0 Then
                 
 
-                MsgBox(gobjGeoApp.Document.NAME)
                 If gobjGeoApp.Document.NAME = "ComarquesCat.gws" Then
                     CanEnable = True
                 Else
