@@ -95,18 +95,18 @@ Partial Public NotInheritable Class GraphicFunctions
             .Origin.X = pOrigen.X
             .Origin.Y = pOrigen.Y
             .Origin.Z = 0
-            .Start.X = pXPostPetit
-            .Start.Y = pYPostPetit
+            .Start.X = pXPrePetit
+            .Start.Y = pYPrePetit
             .Start.Z = 0
 
-            .End.X = pXPrePetit
-            .End.Y = pYPrePetit
+            .End.X = pXPostPetit
+            .End.Y = pYPostPetit
             .End.Z = 0
 
             .Radius = 7000
             .Normal.I = 0
             .Normal.J = 0
-            .Normal.K = 1
+            .Normal.K = -1
             .GreaterThanPi = False
 
         End With
