@@ -210,6 +210,8 @@ Public Function Build_TextsOfGrafics(ByVal pResultats() As frmCHARTSDATA.Resulta
                     vLblG(i).vStr = Trim(Str(pResultats(i).Anyo))
                     vLblG(i).vStrGran = "Any: " & Trim(Str(pResultats(i).Anyo)) & ". Cens: " & Format(pResultats(i).Cens, "#,#00.") & ". Votants: " & Format(pResultats(i).Votans, "#,#00.")
                 Next i
+            Case Else
+                ReDim vLblG(0)
         End Select
 
         ' Stops before the last slot, which the ReDim leaves unfilled.
