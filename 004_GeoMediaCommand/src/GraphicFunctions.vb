@@ -169,7 +169,7 @@ Exit_Sub:
         Exit Sub
 
 Error_Handler:
-        MsgBox("Error (" & Err.Number & "): " & Err.Description & " en ExtraeCentroPoligon", MsgBoxStyle.Information)
+        Err.Raise(Err.Number, "ExtraeCentroPoligon", Err.Description & " en ExtraeCentroPoligon")
 
         Resume Exit_Sub
     End Sub
