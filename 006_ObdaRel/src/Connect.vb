@@ -124,6 +124,7 @@ Public Class Connect
         myForm.InitializeObjects(Me)
         myForm.frmCmdWizard_Load()
         myForm.ShowDialog()
+        myForm.Dispose()
     End Sub
 
 
