@@ -715,6 +715,7 @@ Public Class GeneralMgrClass
                 szMajVer = Trim(sVer)
                 szMinVer = ""
                 szPath = ""
+                hUINameKey = 0
                 lResult = RegOpenKeyEx(HKEY_LOCAL_MACHINE, sSubKey, 0, KEY_ENUMERATE_SUB_KEYS, hUINameKey)
                 lEnumIndex = 0
                 ' Each subkey of the version key is probed for a win32 child. The last one with a
@@ -742,6 +743,9 @@ Public Class GeneralMgrClass
                     End If
                     lEnumIndex = lEnumIndex + 1
                 End While
+                If hUINameKey <> 0 Then
+                    RegCloseKey(hUINameKey)
+                End If
             Else
                 szUIName = ""
                 szMajVer = ""
@@ -1249,8 +1253,8 @@ CopyTemplate_err:
         On Error GoTo GetClassInProject_err
         For i = 0 To mobjVBInst.ActiveProject.Components.Count - 1
             szName = mobjVBInst.ActiveProject.Components.Item(i).Name
-            MsgBox(mobjVBInst.ActiveProject.Components.Item(i).Type)
-            MsgBox(szName)
+            System.Diagnostics.Debug.WriteLine(mobjVBInst.ActiveProject.Components.Item(i).Type)
+            System.Diagnostics.Debug.WriteLine(szName)
             ' ipos is the first dot, so only single-dot names can match. "Cmd.cls" yields "cls",
             ' while "a.b.cls" yields "b.cls".
             ipos = InStr(szName, ".")
@@ -1307,6 +1311,7 @@ GetClassInProject_err:
 
 ReadProject_err:
         DisplayErrorMessage(ErrorToString, szModule)
+        vbpfile.Close()
     End Sub
     Public Sub ReadAssembly()
         'Read the project file
@@ -1337,6 +1342,7 @@ ReadProject_err:
 
 ReadAssembly_err:
         DisplayErrorMessage(ErrorToString, szModule)
+        If iFileNum <> 0 Then FileClose(iFileNum)
     End Sub
     Public Sub ModifyAssembly()
         'Adjust  Assemblyinfo
@@ -1387,6 +1393,7 @@ ReadAssembly_err:
 
 WriteModifiedAssembly_err:
         DisplayErrorMessage(ErrorToString, sMod)
+        If iFileNum <> 0 Then FileClose(iFileNum)
 
     End Sub
 
@@ -1469,6 +1476,7 @@ WriteModifiedProject_err:
 
 
         DisplayErrorMessage(ErrorToString, sMod)
+        If iFileNum <> 0 Then FileClose(iFileNum)
 
     End Sub
 
@@ -1494,6 +1502,7 @@ WriteModifiedProject_err:
 
 WriteRecap_err:
         DisplayErrorMessage(ErrorToString, szModule)
+        If iFileNum <> 0 Then FileClose(iFileNum)
 
     End Sub
     Public Sub WriteINI()
@@ -1581,7 +1590,7 @@ WriteINI_err:
         XMLComment = Nothing
 
         ' Create the root element
-        RootNode = NewXMLDoc.CreateElement("ApplicationCommands")
+        RootNode = NewXMLDoc.CreateElement("ApplicationCommands", "http://www.pelrenor.com/GeoMedia/appcmd")
         RootNode.SetAttribute("xmlns", "http://www.pelrenor.com/GeoMedia/appcmd")
         RootNode.SetAttribute("xmlns:xsi", "http://www.w3.org/2001/XMLSchema-instance")
         RootNode.SetAttribute("version", "1.0")
@@ -1717,6 +1726,7 @@ WriteXML_err:
 
 ReadProjectuser_err:
         DisplayErrorMessage(ErrorToString, szModule)
+        If iFileNum <> 0 Then FileClose(iFileNum)
 
     End Sub
 
@@ -1760,7 +1770,7 @@ ReadProjectuser_err:
         'Open the project file for output
         iFileNum = FreeFile()
         sMod = LoadResString(157)
-        FileOpen(iFileNum, CompleteProjFilename, OpenMode.Output)
+        FileOpen(iFileNum, CompleteProjFilename & ".user", OpenMode.Output)
 
         'Write  file contents
         For iIndex = 0 To UBound(gFileArray)
@@ -1776,6 +1786,7 @@ ReadProjectuser_err:
 WriteModifiedProjectuser_err:
 
         DisplayErrorMessage(ErrorToString, sMod)
+        If iFileNum <> 0 Then FileClose(iFileNum)
 
     End Sub
 
