@@ -171,9 +171,9 @@ Module I18UTIL
             ' form's direct children are visited, so controls inside containers are not moved.
             Select Case TypeName(ThisForm.Controls(I))
                 Case "DriveListBox"
-                    ' Top is reapplied unscaled. Height is outside the specified bounds, so the 0
+                    ' Left, top and width are scaled. Height is outside the specified bounds, so the 0
                     ' is ignored and the height stays unchanged.
-                    ThisForm.Controls(I).SetBounds(VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(ThisForm.Controls(I).Left) * X_Scale), VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(ThisForm.Controls(I).Top)), VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(ThisForm.Controls(I).Width) * X_Scale), 0, Windows.Forms.BoundsSpecified.Y Or Windows.Forms.BoundsSpecified.X Or Windows.Forms.BoundsSpecified.Width)
+                    ThisForm.Controls(I).SetBounds(VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(ThisForm.Controls(I).Left) * X_Scale), VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(ThisForm.Controls(I).Top) * Y_Scale), VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(ThisForm.Controls(I).Width) * X_Scale), 0, Windows.Forms.BoundsSpecified.Y Or Windows.Forms.BoundsSpecified.X Or Windows.Forms.BoundsSpecified.Width)
                 Case "ComboBox"
                     ' Left, top and width are scaled, but the 0 height is ignored because Height
                     ' is not in the specified bounds.
