@@ -98,6 +98,7 @@ ERR_HANDLER:
 		Exit Sub
 ERR_HANDLER: 
 		DisplayErrorMessage(ErrorToString(), szTemp, Nothing, Nothing)
+		If filenum <> 0 Then FileClose(filenum)
 		
 	End Sub
 	
@@ -137,6 +138,7 @@ ERR_HANDLER:
 		Exit Sub
 ERR_HANDLER: 
 		DisplayErrorMessage(ErrorToString(), szTemp, Nothing, Nothing)
+		If filenum <> 0 Then FileClose(filenum)
 		
 	End Sub
 	
