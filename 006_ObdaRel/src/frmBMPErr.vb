@@ -80,6 +80,7 @@ Friend Class frmBMPErr
 
     End Sub
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
+        mszRCFile = ""
         txtBMPErrName.Text = ""
         Me.Hide()
     End Sub
