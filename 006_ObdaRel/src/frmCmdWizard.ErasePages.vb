@@ -221,8 +221,9 @@ Partial Friend Class frmCmdWizard
 		If mobjBitmapMgr.ResourceType = BitmapResourceTypeConstants.wizStandardCommandButtonBitmap Then 
 			mobjGenMgr.BitmapRecapString = VB6.LoadResString(99) + vbCrLf
 		Else
-			' Lines are appended to the existing BitmapRecapString, one per bitmap that has a
+			' BitmapRecapString is rebuilt with one line per bitmap that has a
 			' filename. Bitmaps with an empty filename are left out.
+			mobjGenMgr.BitmapRecapString = ""
 			If Not mobjBitmapMgr.LCBMPFilename = "" Then mobjGenMgr.BitmapRecapString = mobjGenMgr.BitmapRecapString + "     + " + mobjBitmapMgr.LCBitmapLocation + mobjBitmapMgr.LCBMPFilename + vbCrLf
 			If Not mobjBitmapMgr.LMBMPFilename = "" Then mobjGenMgr.BitmapRecapString = mobjGenMgr.BitmapRecapString + "     + " + mobjBitmapMgr.LMBitmapLocation + mobjBitmapMgr.LMBMPFilename + vbCrLf
 			If Not mobjBitmapMgr.SCBMPFilename = "" Then mobjGenMgr.BitmapRecapString = mobjGenMgr.BitmapRecapString + "     + " + mobjBitmapMgr.SCBitmapLocation + mobjBitmapMgr.SCBMPFilename + vbCrLf
