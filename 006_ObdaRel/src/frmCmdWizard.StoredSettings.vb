@@ -396,6 +396,7 @@ Partial Friend Class frmCmdWizard
 ErrorHandler: 
 		
 		DisplayErrorMessage(ErrorToString, sErrorMessage, Nothing, Nothing)
+		If tNumber <> 0 Then FileClose(tNumber)
 
 	End Function
 	
@@ -461,6 +462,7 @@ ErrorHandler:
 			lResult = RegOpenKeyEx(&H80000002, keyString, 0, 1, lKey)
 			If lResult = 0 Then cboappname.Items.Add(appN(entry))
 		Next entry
+		If lResult = 0 Then RegCloseKey(lKey)
 	End Sub
 	
 	
