@@ -59,9 +59,10 @@ Partial Friend Class frmCmdWizard
 
         regKey = Microsoft.Win32.Registry.LocalMachine
         ' OpenSubKey with only a name opens the key read-only and returns Nothing when it is
-        ' absent, so the ApplicationCommands key must exist before the list can be filled.
+        ' absent, in which case only catalogue commands are listed.
         regKey = regKey.OpenSubKey(strAppRegKey)
 
+        If regKey IsNot Nothing Then
         subKeyNames = regKey.GetSubKeyNames
 
         'look for handler entry
@@ -140,6 +141,7 @@ Partial Friend Class frmCmdWizard
         ' The key is only used to enumerate names; the values were read by RegRead using the full
         ' key path.
         regKey.Close()
+        End If
 
 
         cboCmdName.Text = cboCmdName.SelectedText
@@ -208,7 +210,7 @@ Partial Friend Class frmCmdWizard
 
                 'original position of backslash ops
                 cboCmdName.Items.Add(strTemp)
-                cmdnamearray(cboindex) = subKeyNames(ndx) 'should do double duty as handler
+                cmdnamearray(cboindex) = strTemp 'should do double duty as handler
                 ' Type 0 marks an entry taken from the command catalogue.
                 cmdtypearray(cboindex) = 0 'this is an original geomedia entry
 
