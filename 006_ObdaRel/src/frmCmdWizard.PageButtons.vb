@@ -184,7 +184,8 @@ Partial Friend Class frmCmdWizard
 					cmdCmdNameFinish.Enabled = False
 				Else
 					'UPGRADE_WARNING: Couldn't resolve default property of object RegDelete(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-					GoTo ErrHandler
+					MsgBox(Resp, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "GeoMedia Command Wizard")
+					Exit Sub
 				End If
 				
 			End If
@@ -193,9 +194,9 @@ Partial Friend Class frmCmdWizard
 		
 		System.GC.Collect()
 		
-' Reached by falling through as well as by the GoTo, so the name box and list are cleared after
-' every Finish that passes the empty-name check: after a successful delete, a failed delete, a
-' declined prompt, or any purpose other than 2.
+' Reached by falling through, so the name box and list are cleared after every Finish that
+' passes the empty-name check, except a failed delete: after a successful delete, a declined
+' prompt, or any purpose other than 2.
 ErrHandler: 
 		txtCmdName.Text = ""
 		cboCmdName.Items.Clear()
@@ -451,9 +452,9 @@ ErrHandler:
 		
 		If txtLCCustomBMPName.Text <> "" Then
 			' InStr returns the 1-based position of the first dot, or 0 when there is none, and
-			' any non-zero value counts as True. A dot anywhere in the path counts, so
-			' "C:\a.b\icon" takes the extension branch and is rejected.
-			iDotPos = InStr(1, txtLCCustomBMPName.Text, ".")
+			' any non-zero value counts as True. Only a dot after the last backslash counts, so
+			' "C:\a.b\icon" gets the extension appended.
+			iDotPos = InStr(InStrRev(txtLCCustomBMPName.Text, "\") + 1, txtLCCustomBMPName.Text, ".")
 			
 			If iDotPos Then
 				' Only the last four characters are compared, case-insensitively, so "icon.bmp"
@@ -500,7 +501,7 @@ ErrHandler:
 		End If
 		
 		If txtLMCustomBMPName.Text <> "" Then
-			iDotPos = InStr(1, txtLMCustomBMPName.Text, ".")
+			iDotPos = InStr(InStrRev(txtLMCustomBMPName.Text, "\") + 1, txtLMCustomBMPName.Text, ".")
 			
 			If iDotPos Then
 				sExtension = VB.Right(txtLMCustomBMPName.Text, 4)
@@ -541,7 +542,7 @@ ErrHandler:
 		End If
 		
 		If txtSCCustomBMPName.Text <> "" Then
-			iDotPos = InStr(1, txtSCCustomBMPName.Text, ".")
+			iDotPos = InStr(InStrRev(txtSCCustomBMPName.Text, "\") + 1, txtSCCustomBMPName.Text, ".")
 			
 			If iDotPos Then
 				sExtension = VB.Right(txtSCCustomBMPName.Text, 4)
@@ -581,7 +582,7 @@ ErrHandler:
 		End If
 		
 		If txtSMCustomBMPName.Text <> "" Then
-			iDotPos = InStr(1, txtSMCustomBMPName.Text, ".")
+			iDotPos = InStr(InStrRev(txtSMCustomBMPName.Text, "\") + 1, txtSMCustomBMPName.Text, ".")
 			
 			If iDotPos Then
 				sExtension = VB.Right(txtSMCustomBMPName.Text, 4)
