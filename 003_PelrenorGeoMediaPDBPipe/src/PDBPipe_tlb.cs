@@ -267,7 +267,7 @@ namespace Pelrenor.GeoMedia.PDBPipe
 				{
 					// Count is read before RemoveAt, so count <= 1 below means the list held only
 					// the sink just removed.
-					int count = m_aEventSinkHelpers.Count;
+					int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 					int index = 0;
 					if (index < count)
 					{
@@ -400,7 +400,7 @@ namespace Pelrenor.GeoMedia.PDBPipe
 				{
 					// Count is taken before RemoveAt, so count <= 1 means the removed sink was the
 					// only one.
-					int count = m_aEventSinkHelpers.Count;
+					int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 					int index = 0;
 					if (index < count)
 					{
@@ -563,7 +563,7 @@ namespace Pelrenor.GeoMedia.PDBPipe
 				{
 					// The list holds sinks of all four events, so the connection point is released
 					// only when the last sink of any kind is removed.
-					int count = m_aEventSinkHelpers.Count;
+					int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 					int index = 0;
 					if (index < count)
 					{
@@ -626,7 +626,7 @@ namespace Pelrenor.GeoMedia.PDBPipe
 				Monitor.Enter(this);
 				try
 				{
-					int count = m_aEventSinkHelpers.Count;
+					int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 					int index = 0;
 					if (index < count)
 					{
@@ -689,7 +689,7 @@ namespace Pelrenor.GeoMedia.PDBPipe
 				Monitor.Enter(this);
 				try
 				{
-					int count = m_aEventSinkHelpers.Count;
+					int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 					int index = 0;
 					if (index < count)
 					{
@@ -752,7 +752,7 @@ namespace Pelrenor.GeoMedia.PDBPipe
 				Monitor.Enter(this);
 				try
 				{
-					int count = m_aEventSinkHelpers.Count;
+					int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 					int index = 0;
 					if (index < count)
 					{
