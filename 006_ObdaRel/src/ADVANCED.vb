@@ -467,6 +467,7 @@ errExit:
 
 err_sub:
         cwMain.DisplayErrorMessage(ErrorToString(), szErrLoc, Nothing, Nothing)
+        If iFHandle <> 0 Then FileClose(iFHandle)
     End Sub
 
     Public Sub ReadClass()
@@ -506,6 +507,7 @@ err_sub:
         Exit Sub
 err_sub:
         cwMain.DisplayErrorMessage(ErrorToString(), szErrLoc, Nothing, Nothing)
+        If iFHandle <> 0 Then FileClose(iFHandle)
     End Sub
 
     'Modify the class file being used for this command

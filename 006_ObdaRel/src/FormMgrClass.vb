@@ -307,6 +307,7 @@ Friend Class FormMgrClass
         Exit Sub
 
 ErrorHandler: DisplayErrorMessage(ErrorToString, szCaption)
+        If iFile <> 0 Then FileClose(iFile)
     End Sub
 
     ''' <summary>
@@ -343,6 +344,7 @@ ErrorHandler: DisplayErrorMessage(ErrorToString, szCaption)
         Exit Sub
 
 ErrorHandler: DisplayErrorMessage(ErrorToString, szCaption)
+        If iFile <> 0 Then FileClose(iFile)
     End Sub
 
     ''' <summary>
@@ -386,6 +388,7 @@ ErrorHandler: DisplayErrorMessage(ErrorToString, szCaption)
         Exit Sub
 
 ErrorHandler: DisplayErrorMessage(ErrorToString, szCaption)
+        If iFile <> 0 Then FileClose(iFile)
     End Sub
 
     ''' <summary>
@@ -429,6 +432,7 @@ ErrorHandler: DisplayErrorMessage(ErrorToString, szCaption)
         Exit Sub
 
 ErrorHandler: DisplayErrorMessage(ErrorToString, szCaption)
+        If iFile <> 0 Then FileClose(iFile)
     End Sub
 
     Public Sub ModifyForm()

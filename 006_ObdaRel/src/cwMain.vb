@@ -1354,6 +1354,7 @@ Public Function GetProjectName(ByRef sVBPFile As String) As String
 
 GetProjectName_Error: 
     DisplayErrorMessage(ErrorToString(), szTempString)
+    If nPropertyIndex <> 0 Then FileClose(nPropertyIndex)
     GetProjectName = ""
 End Function
 ''' <summary>
