@@ -12,10 +12,10 @@ Partial Friend Class frmCmdWizard
 		Dim tmplen, DotPosit As Short
 		Dim BMPExt As String
 		If txtLCCustomBMPName.Text <> "" Then
-			' A dot anywhere in the name triggers the extension check, so only the last four
+			' A dot after the last backslash triggers the extension check, so only the last four
 			' characters are compared, in any case. For example "tool.bmp" passes, while "my.tool"
 			' is rejected because its last four characters are "tool".
-			DotPosit = InStr(1, txtLCCustomBMPName.Text, ".")
+			DotPosit = InStr(InStrRev(txtLCCustomBMPName.Text, "\") + 1, txtLCCustomBMPName.Text, ".")
 			If DotPosit <> 0 Then
 				BMPExt = VB.Right(txtLCCustomBMPName.Text, 4)
 				If UCase(BMPExt) <> ".BMP" Then
@@ -67,7 +67,7 @@ Partial Friend Class frmCmdWizard
 		Dim tmplen, DotPosit As Short
 		Dim BMPExt As String
 		If txtLMCustomBMPName.Text <> "" Then
-			DotPosit = InStr(1, txtLMCustomBMPName.Text, ".")
+			DotPosit = InStr(InStrRev(txtLMCustomBMPName.Text, "\") + 1, txtLMCustomBMPName.Text, ".")
 			If DotPosit <> 0 Then
 				BMPExt = VB.Right(txtLMCustomBMPName.Text, 4)
 				If UCase(BMPExt) <> ".BMP" Then
@@ -110,7 +110,7 @@ Partial Friend Class frmCmdWizard
 		Dim tmplen, DotPosit As Short
 		Dim BMPExt As String
 		If txtSCCustomBMPName.Text <> "" Then
-			DotPosit = InStr(1, txtSCCustomBMPName.Text, ".")
+			DotPosit = InStr(InStrRev(txtSCCustomBMPName.Text, "\") + 1, txtSCCustomBMPName.Text, ".")
 			If DotPosit <> 0 Then
 				BMPExt = VB.Right(txtSCCustomBMPName.Text, 4)
 				If UCase(BMPExt) <> ".BMP" Then
@@ -153,7 +153,7 @@ Partial Friend Class frmCmdWizard
 		Dim tmplen, DotPosit As Short
 		Dim BMPExt As String
 		If txtSMCustomBMPName.Text <> "" Then
-			DotPosit = InStr(1, txtSMCustomBMPName.Text, ".")
+			DotPosit = InStr(InStrRev(txtSMCustomBMPName.Text, "\") + 1, txtSMCustomBMPName.Text, ".")
 			If DotPosit <> 0 Then
 				BMPExt = VB.Right(txtSMCustomBMPName.Text, 4)
 				If UCase(BMPExt) <> ".BMP" Then
