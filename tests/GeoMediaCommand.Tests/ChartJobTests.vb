@@ -29,6 +29,7 @@ Public Class ChartJobTests
                     End Sub)
             Assert.True(run.CanEnable)
             Assert.True(run.FormWasOpen)
+            Assert.DoesNotContain("ComarquesCat.gws", run.Messages)
             Assert.Equal(41, comarques.Count)
             Assert.Equal("Alt Camp", comarques(0))
             Assert.Equal({"ALTRES", "CIU", "ERC", "IC_V", "PP", "PSC"}, partits)
@@ -81,6 +82,13 @@ Public Class ChartJobTests
             Assert.Contains("PARTIT: ERC", names)
             Assert.Contains("Rètol Sectors", names)
             Assert.Empty(run.Messages.Where(Function(m) m.StartsWith("Error")))
+            ' Each piece of a party's sector boundary starts where the piece before it ends.
+            Dim stored As String = CStr(run.App.Document.ConnectionList(0).Db.Scalar("SELECT Geometry FROM SECTORPSC WHERE COMARCA='24'"))
+            Dim pieces = Text.RegularExpressions.Regex.Matches(stored, "LINE\(([^,]+), ([^)]+)\)|ARC\(\([^)]+\), \(([^)]+)\), \(([^)]+)\)").Cast(Of Text.RegularExpressions.Match)().Select(Function(m) If(m.Groups(1).Success, {m.Groups(1).Value, m.Groups(2).Value}, {m.Groups(3).Value, m.Groups(4).Value})).ToList()
+            Assert.Equal(4, pieces.Count)
+            For i As Integer = 0 To 3
+                Assert.Equal(pieces(i)(1), pieces((i + 1) Mod 4)(0))
+            Next
         End Using
     End Sub
 

@@ -94,4 +94,22 @@ Public Class ChartRuleTests
             Assert.Contains(run.Messages, Function(m) m.StartsWith("Error (") AndAlso m.EndsWith(" en Dibuixar gràfic"))
         End Using
     End Sub
+
+    ' A line chart over five years, a count that has no year captions, is drawn without an error.
+    <Fact>
+    Public Sub LineChartOverFiveYearsIsDrawnWithoutAnError()
+        Using run As New ChartRun()
+            For year As Integer = 2004 To 2012 Step 2
+                run.SeedYear(year)
+            Next
+            run.Run(Sub(f)
+                        f.cmbComarca.Text = "Bages"
+                        f.cmbConvocatoria1.Text = "2004"
+                        f.cmbConvocatoria2.Text = "2012"
+                        f.btnDibuixarGrafic.PerformClick()
+                    End Sub)
+            Assert.Empty(run.Messages.Where(Function(m) m.StartsWith("Error")))
+            Assert.Contains("Rètols Linies", run.App.MapView.Entries.Select(Function(e) e.Name))
+        End Using
+    End Sub
 End Class
