@@ -133,4 +133,38 @@ Public Class WizardPageTests
         Assert.Equal({WizardRun.Text(19)}, run.Messages)
         Assert.Null(Registry.LocalMachine.OpenSubKey(keyName))
     End Sub
+
+    <Fact>
+    Public Sub DeletePageListsCatalogueCommandsWhenNoneIsRegistered()
+        ' A product with no ApplicationCommands key yet, whose catalogue holds one user command with
+        ' its class registered.
+        Dim productKey As String = "SOFTWARE\Pelrenor\GeoMedia Professional"
+        Dim classKey As String = "CLSID\{6D1C1E52-0B8E-4C43-9D5C-2F54B0D8A001}"
+        Registry.LocalMachine.CreateSubKey(productKey).Close()
+        Using key As RegistryKey = Registry.ClassesRoot.CreateSubKey("catcmd\CLSID")
+            key.SetValue("", "{6D1C1E52-0B8E-4C43-9D5C-2F54B0D8A001}")
+        End Using
+        Using key As RegistryKey = Registry.ClassesRoot.CreateSubKey(classKey & "\InprocServer32")
+            key.SetValue("CodeBase", "file:///catproj.dll")
+        End Using
+        Pelrenor.GeoMedia.PCmdMgr.CommandManagerClass.Catalogs("Pelrenor\GeoMedia Professional") = New List(Of Pelrenor.GeoMedia.PCmdMgr.CatalogCommand) From {New Pelrenor.GeoMedia.PCmdMgr.CatalogCommand With {.CommandID = 41001, .ProgID = "catproj.catcmd"}}
+        Dim listed As String() = Nothing
+        Dim run As New WizardRun()
+        Try
+            run.Run(Sub(w)
+                        w.optVBProject.PerformClick()
+                        w.optDeleteCommand.PerformClick()
+                        w.cboappname.Text = "GeoMedia Professional"
+                        w.cmdIntroNext.PerformClick()
+                        GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w.cboCmdName, New Object() {EventArgs.Empty})
+                        listed = w.cboCmdName.Items.Cast(Of Object)().Select(Function(i) CStr(i)).ToArray()
+                    End Sub)
+        Finally
+            Registry.LocalMachine.DeleteSubKeyTree(productKey)
+            Registry.ClassesRoot.DeleteSubKeyTree("catcmd")
+            Registry.ClassesRoot.DeleteSubKeyTree(classKey)
+            Pelrenor.GeoMedia.PCmdMgr.CommandManagerClass.Catalogs.Remove("Pelrenor\GeoMedia Professional")
+        End Try
+        Assert.Equal({"catcmd"}, listed)
+    End Sub
 End Class
