@@ -506,8 +506,8 @@ namespace Pelrenor.GeoMedia.PClient
 	}
 
 	/// <summary>
-	/// As with the edit service, the declaration order here sets the vtable slots and has to stay
-	/// as it is, even though it does not follow the DispId sequence. GetGeometry, GeometryToStorage
+	/// As with the edit service, the declaration order here sets the vtable slots, which the DispId
+	/// sequence gives (0x60020000 plus the slot). GetGeometry, GeometryToStorage
 	/// and StorageToGeometry hand back their result through an out parameter rather than a return
 	/// value. When the call fails, a COMException is thrown and the out value must not be used. A
 	/// chunk is passed as a VARIANT, so the object that GeometryToStorage produces should be given
@@ -536,15 +536,6 @@ namespace Pelrenor.GeoMedia.PClient
 		 void GetGeometry([In, MarshalAs(UnmanagedType.Interface)]  GField field, [MarshalAs(UnmanagedType.IDispatch)] out object Geometry);
 		#endregion
 
-		#region GeometryToStorage Method 
-
-		/// <summary>
-		/// The GeometryToStorage method is used to turn a geometry object into a storage chunk.  
-		/// </summary>
-		[DispId(1610743811)]
-		void GeometryToStorage([In, MarshalAs(UnmanagedType.IDispatch)]  object Geometry, [MarshalAs(UnmanagedType.Struct)] out  object chunk);
-		#endregion
-
 		#region StorageToGeometry Method 
 
 		/// <summary>
@@ -553,6 +544,15 @@ namespace Pelrenor.GeoMedia.PClient
 		[DispId(1610743810)]
 		void StorageToGeometry([In, MarshalAs(UnmanagedType.Struct)]  object chunk, [MarshalAs(UnmanagedType.IDispatch)]  out object Geometry);
 
+		#endregion
+
+		#region GeometryToStorage Method 
+
+		/// <summary>
+		/// The GeometryToStorage method is used to turn a geometry object into a storage chunk.  
+		/// </summary>
+		[DispId(1610743811)]
+		void GeometryToStorage([In, MarshalAs(UnmanagedType.IDispatch)]  object Geometry, [MarshalAs(UnmanagedType.Struct)] out  object chunk);
 		#endregion
 
 		#endregion
