@@ -14,7 +14,8 @@ namespace Pelrenor.GeoMedia.PClient
 	}
 
 	/// <summary>
-	/// Methods are declared in the vtable order of the dual interface, not in DispId order.
+	/// Methods are declared in the vtable order of the dual interface, which the DispIds give
+	/// (0x60020000 plus the slot).
 	/// Early-bound callers reach each method by its slot in this declaration order, so moving,
 	/// adding or removing a member shifts every later slot. Late-bound callers go by the DispId, so
 	/// each DispId must also stay as it is. Because this interface is not marked PreserveSig, a
@@ -38,56 +39,32 @@ namespace Pelrenor.GeoMedia.PClient
 
 		#endregion
 
-		#region SelectAllKeypoints Method 
+		#region GetGeometry Method 
 
 		/// <summary>
-		/// Specifies that all keypoints will be selected when calling SelectAllKeypoints. If keyPointStyle is
-		/// specified in the SelectAllKeypoints method, the style of the keypoints is also updated.
+		/// The GetGeometry method gets the geometry object corresponding to the key.
 		/// </summary>
-		[DispId(1610743820)]
-		void SelectAllKeypoints([In, MarshalAs(UnmanagedType.Struct)]  object Item, [In, Optional, MarshalAs(UnmanagedType.Struct)]  object keyPointStyle);
+		[DispId(1610743812)]
+		[return: MarshalAs(UnmanagedType.IDispatch)]
+		object GetGeometry([In] int index);
 		#endregion
 
-		#region SelectKeypoint Method 
+		#region RemoveGeometry Method 
 
 		/// <summary>
-		/// This optionally lets you set the style of the keypoint.  The keypoint style has a type, size, color, width, 
-		/// fill flag and fill color.  The style type can be "Small Box", "Medium Box", "Large Box", "Diamond", 
-		/// "X - Cross", "Crosshair", "Cross" or "Dot"  
+		/// The RemoveGeometry method removes a geometry from a GeometryEditService.
 		/// </summary>
-		[DispId(1610743819)]
-		void SelectKeypoint([In, MarshalAs(UnmanagedType.Struct)]  object Item, [In] int keypoint, [In, Optional, MarshalAs(UnmanagedType.Struct)]  object keyPointStyle);
+		[DispId(1610743813)]
+		void RemoveGeometry([In, MarshalAs(UnmanagedType.Struct)]  object Item);
 		#endregion
 
-		#region SetKeypointStyle Method 
+		#region RemoveAllGeometries Method 
 
 		/// <summary>
-		/// This sets the style of the keypoint.  The keypoint style has a type, size, color, width, 
-		/// fill flag and fill color.  The style type can be "Small Box", "Medium Box", "Large Box", "Diamond", 
-		/// "X - Cross", "Crosshair", "Cross" or "Dot" 
+		/// Removes all geometries (items) from the service.
 		/// </summary>
-		[DispId(1610743823)]
-		void SetKeypointStyle([In, MarshalAs(UnmanagedType.Struct)]  object Item, [In] int keypointType, [In, MarshalAs(UnmanagedType.Struct)]  object style);
-		#endregion
-
-		#region UnSelectAllKeypoints Method 
-
-		/// <summary>
-		/// Unselects all keypoints
-		/// </summary>
-		[DispId(1610743822)]
-		void UnSelectAllKeypoints([In, MarshalAs(UnmanagedType.Struct)]  object Item);
-
-		#endregion
-
-		#region UnSelectKeypoint Method 
-
-		/// <summary>
-		/// Use this method to unselect the nth keypoint.
-		/// </summary>
-		[DispId(1610743821)]
-		void UnSelectKeypoint([In, MarshalAs(UnmanagedType.Struct)]  object Item, [In] int keypoint);
-
+		[DispId(1610743814)]
+		void RemoveAllGeometries();
 		#endregion
 
 		#region BeginMove Method 
@@ -123,24 +100,85 @@ namespace Pelrenor.GeoMedia.PClient
 
 		#endregion
 
-		#region DeleteVertex Method 
+		#region CancelMove Method 
 
 		/// <summary>
-		/// This will remove a vertex.  A view indication of the geometry is updated.
-		/// The geometry itself is not updated until SetGeometry is called.
+		/// This method cancels the "move geometry" operation. The originally
+		/// cached geometry is now shown in the view indications.
 		/// </summary>
-		[DispId(1610743828)]
-		void DeleteVertex([In, MarshalAs(UnmanagedType.Struct)]  object Item, [In] int vertex);
+		[DispId(1610743818)]
+		void CancelMove();
 		#endregion
 
-		#region DeleteSelectedVertices Method 
+		#region SelectKeypoint Method 
 
 		/// <summary>
-		/// This will remove all selected vertices.  A view indication of the geometry is updated.
-		/// The geometry itself is not updated until SetGeometry is called.
+		/// This optionally lets you set the style of the keypoint.  The keypoint style has a type, size, color, width, 
+		/// fill flag and fill color.  The style type can be "Small Box", "Medium Box", "Large Box", "Diamond", 
+		/// "X - Cross", "Crosshair", "Cross" or "Dot"  
 		/// </summary>
-		[DispId(1610743829)]
-		void DeleteSelectedVertices([In, MarshalAs(UnmanagedType.Struct)]  object Item);
+		[DispId(1610743819)]
+		void SelectKeypoint([In, MarshalAs(UnmanagedType.Struct)]  object Item, [In] int keypoint, [In, Optional, MarshalAs(UnmanagedType.Struct)]  object keyPointStyle);
+		#endregion
+
+		#region SelectAllKeypoints Method 
+
+		/// <summary>
+		/// Specifies that all keypoints will be selected when calling SelectAllKeypoints. If keyPointStyle is
+		/// specified in the SelectAllKeypoints method, the style of the keypoints is also updated.
+		/// </summary>
+		[DispId(1610743820)]
+		void SelectAllKeypoints([In, MarshalAs(UnmanagedType.Struct)]  object Item, [In, Optional, MarshalAs(UnmanagedType.Struct)]  object keyPointStyle);
+		#endregion
+
+		#region UnSelectKeypoint Method 
+
+		/// <summary>
+		/// Use this method to unselect the nth keypoint.
+		/// </summary>
+		[DispId(1610743821)]
+		void UnSelectKeypoint([In, MarshalAs(UnmanagedType.Struct)]  object Item, [In] int keypoint);
+
+		#endregion
+
+		#region UnSelectAllKeypoints Method 
+
+		/// <summary>
+		/// Unselects all keypoints
+		/// </summary>
+		[DispId(1610743822)]
+		void UnSelectAllKeypoints([In, MarshalAs(UnmanagedType.Struct)]  object Item);
+
+		#endregion
+
+		#region SetKeypointStyle Method 
+
+		/// <summary>
+		/// This sets the style of the keypoint.  The keypoint style has a type, size, color, width, 
+		/// fill flag and fill color.  The style type can be "Small Box", "Medium Box", "Large Box", "Diamond", 
+		/// "X - Cross", "Crosshair", "Cross" or "Dot" 
+		/// </summary>
+		[DispId(1610743823)]
+		void SetKeypointStyle([In, MarshalAs(UnmanagedType.Struct)]  object Item, [In] int keypointType, [In, MarshalAs(UnmanagedType.Struct)]  object style);
+		#endregion
+
+		#region IsKeypointSelected Method 
+
+		/// <summary>
+		/// Returns True if the keypoint is selected
+		/// </summary>
+		[DispId(1610743824)]
+		bool IsKeypointSelected([In, MarshalAs(UnmanagedType.Struct)]  object Item, [In] int keypoint);
+		#endregion
+
+		#region IsEditable Method 
+
+		/// <summary>
+		/// The IsEditable method is used to determine if a particular item
+		/// can be edited.
+		/// </summary>
+		[DispId(1610743825)]
+		bool IsEditable([In, MarshalAs(UnmanagedType.Struct)]  object Item, [In] short action);
 		#endregion
 
 		#region InsertVertexBefore Method 
@@ -163,13 +201,24 @@ namespace Pelrenor.GeoMedia.PClient
 		void InsertVertexAfter([In, MarshalAs(UnmanagedType.Struct)]  object Item, [In] int vertex, [In, MarshalAs(UnmanagedType.Interface)]  Pelrenor.GeoMedia.PBasic.point point);
 		#endregion
 
-		#region RemoveGeometry Method 
+		#region DeleteVertex Method 
 
 		/// <summary>
-		/// The RemoveGeometry method removes a geometry from a GeometryEditService.
+		/// This will remove a vertex.  A view indication of the geometry is updated.
+		/// The geometry itself is not updated until SetGeometry is called.
 		/// </summary>
-		[DispId(1610743813)]
-		void RemoveGeometry([In, MarshalAs(UnmanagedType.Struct)]  object Item);
+		[DispId(1610743828)]
+		void DeleteVertex([In, MarshalAs(UnmanagedType.Struct)]  object Item, [In] int vertex);
+		#endregion
+
+		#region DeleteSelectedVertices Method 
+
+		/// <summary>
+		/// This will remove all selected vertices.  A view indication of the geometry is updated.
+		/// The geometry itself is not updated until SetGeometry is called.
+		/// </summary>
+		[DispId(1610743829)]
+		void DeleteSelectedVertices([In, MarshalAs(UnmanagedType.Struct)]  object Item);
 		#endregion
 
 		#region BeginRotate Method 
@@ -203,6 +252,17 @@ namespace Pelrenor.GeoMedia.PClient
 		void EndRotate([In, MarshalAs(UnmanagedType.Interface)]  Pelrenor.GeoMedia.PBasic.point point);
 		#endregion
 
+		#region CancelRotate Method 
+        
+		/// <summary>
+		/// This method cancels the "rotate geometry" operation and the originally
+		/// cached geometry is now shown in the view indications.
+		/// </summary>
+		[DispId(1610743833)]
+		void CancelRotate();
+
+		#endregion
+
 		#region keypointType Method 
 
 		/// <summary>
@@ -234,65 +294,6 @@ namespace Pelrenor.GeoMedia.PClient
 		[DispId(1610743836)]
 		void RemoveMapView([In, MarshalAs(UnmanagedType.IDispatch)]  object newValue);
 
-		#endregion
-
-		#region IsKeypointSelected Method 
-
-		/// <summary>
-		/// Returns True if the keypoint is selected
-		/// </summary>
-		[DispId(1610743824)]
-		bool IsKeypointSelected([In, MarshalAs(UnmanagedType.Struct)]  object Item, [In] int keypoint);
-		#endregion
-
-		#region RemoveAllGeometries Method 
-
-		/// <summary>
-		/// Removes all geometries (items) from the service.
-		/// </summary>
-		[DispId(1610743814)]
-		void RemoveAllGeometries();
-		#endregion
-
-		#region CancelMove Method 
-
-		/// <summary>
-		/// This method cancels the "move geometry" operation. The originally
-		/// cached geometry is now shown in the view indications.
-		/// </summary>
-		[DispId(1610743818)]
-		void CancelMove();
-		#endregion
-
-		#region CancelRotate Method 
-        
-		/// <summary>
-		/// This method cancels the "rotate geometry" operation and the originally
-		/// cached geometry is now shown in the view indications.
-		/// </summary>
-		[DispId(1610743833)]
-		void CancelRotate();
-
-		#endregion
-
-		#region GetGeometry Method 
-
-		/// <summary>
-		/// The GetGeometry method gets the geometry object corresponding to the key.
-		/// </summary>
-		[DispId(1610743812)]
-		[return: MarshalAs(UnmanagedType.IDispatch)]
-		object GetGeometry([In] int index);
-		#endregion
-
-		#region IsEditable Method 
-
-		/// <summary>
-		/// The IsEditable method is used to determine if a particular item
-		/// can be edited.
-		/// </summary>
-		[DispId(1610743825)]
-		bool IsEditable([In, MarshalAs(UnmanagedType.Struct)]  object Item, [In] short action);
 		#endregion
 
 		#endregion
