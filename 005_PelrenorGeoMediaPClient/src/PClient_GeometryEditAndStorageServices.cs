@@ -729,6 +729,37 @@ namespace Pelrenor.GeoMedia.PClient
 	{
 		#region Methods.
 
+		#region OnRowChanges Method 
+
+		/// <summary>
+		/// Informs the client that a change call was received from another session and that there
+		/// are no membership changes in this changeset.  This does not mean that there are no database
+		/// changes in this notification, just no membership changes.  For instance user data may have changed.
+		/// </summary>
+		[DispId(1610678272), TypeLibFunc(64)]
+		void OnRowChanges();
+		#endregion
+
+		#region OnMembershipChanges Method 
+
+		/// <summary>
+		/// Informs the client that a change call was received from another session and this changeset
+		/// involves membership changes (i.e. added/removed rows from a geographic tables).  This call
+		/// will also be called if membership changes occur due to spatial updates (ex: features moved).
+		/// </summary>
+		[TypeLibFunc(64), DispId(1610678273)]
+		void OnMembershipChanges();
+		#endregion
+
+		#region OnDatabaseClose Method 
+
+		/// <summary>
+		/// Informs the client that at it should shut down because the database is going away.
+		/// </summary>
+		[TypeLibFunc(64), DispId(1610678274)]
+		void OnDatabaseClose();
+		#endregion
+
 		#region OnBeginTrans Method 
 
 		/// <summary>
@@ -747,26 +778,6 @@ namespace Pelrenor.GeoMedia.PClient
 		void OnCommitTrans();
 		#endregion
 
-		#region OnDatabaseClose Method 
-
-		/// <summary>
-		/// Informs the client that at it should shut down because the database is going away.
-		/// </summary>
-		[TypeLibFunc(64), DispId(1610678274)]
-		void OnDatabaseClose();
-		#endregion
-
-		#region OnMembershipChanges Method 
-
-		/// <summary>
-		/// Informs the client that a change call was received from another session and this changeset
-		/// involves membership changes (i.e. added/removed rows from a geographic tables).  This call
-		/// will also be called if membership changes occur due to spatial updates (ex: features moved).
-		/// </summary>
-		[TypeLibFunc(64), DispId(1610678273)]
-		void OnMembershipChanges();
-		#endregion
-
 		#region OnRollback Method 
 
 		/// <summary>
@@ -774,17 +785,6 @@ namespace Pelrenor.GeoMedia.PClient
 		/// </summary>
 		[TypeLibFunc(64), DispId(1610678277)]
 		void OnRollback();
-		#endregion
-
-		#region OnRowChanges Method 
-
-		/// <summary>
-		/// Informs the client that a change call was received from another session and that there
-		/// are no membership changes in this changeset.  This does not mean that there are no database
-		/// changes in this notification, just no membership changes.  For instance user data may have changed.
-		/// </summary>
-		[DispId(1610678272), TypeLibFunc(64)]
-		void OnRowChanges();
 		#endregion
 
 		#endregion
