@@ -150,7 +150,7 @@ namespace Pelrenor.GeoMedia.PCSS
 
     /// <summary>
     /// An interop interface does not inherit its base's vtable slots. The base members are
-    /// redeclared here ahead of _Filter, and this order, not the base's, fixes the slots.
+    /// redeclared here ahead of _Filter, in the base's order, because this order fixes the slots.
     /// </summary>
     [ComImport, TypeLibType((short)0x110), Guid("10336D08-1C3F-4415-B6A9-D523C90C2474"), DefaultMember("Item"), InterfaceType(ComInterfaceType.InterfaceIsDual)]
     public interface IGMUnitIDs2 : PCSS.IGMUnitIDs
@@ -171,17 +171,13 @@ namespace Pelrenor.GeoMedia.PCSS
             set;
         }
 
-        /// <summary>
-        /// GetEnumerator comes before Item here, the reverse of the base declaration. The order
-        /// follows this interface's slots, so do not align it with the base.
-        /// </summary>
+        [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        int Item([In] int index);
+
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=1.0.5000.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [TypeLibFunc((short)64)]
         System.Collections.IEnumerator GetEnumerator();
-
-        [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        int Item([In] int index);
 
         /// <summary>
         /// Write-only filter marshalled as a VARIANT, so any automation-compatible value can be
