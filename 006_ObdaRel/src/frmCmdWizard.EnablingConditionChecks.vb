@@ -16,7 +16,7 @@ Partial Friend Class frmCmdWizard
 
         Dim subKeyNames As System.Array
 
-        Dim strTemp, xml_file, xml_dir, xml_dlldir, xml_dllname, currelement As String, nodeCnt As Short
+        Dim strTemp, strProgID, xml_file, xml_dir, xml_dlldir, xml_dllname, currelement As String, nodeCnt As Short
         Dim txtReader As System.Xml.XmlTextReader
         Dim slashPos As Integer
         Dim intCommandID As Integer
@@ -181,6 +181,7 @@ Partial Friend Class frmCmdWizard
             ' Right of 14 - 7 = 7 characters, "Handler". With no dot nodeCnt is 0 and the whole
             ' name is kept.
             nodeCnt = InStr(strTemp, ".")
+            strProgID = strTemp
             strTemp = Microsoft.VisualBasic.Right(strTemp, Len(strTemp) - nodeCnt)
 
             'match strings against cmdhandler array
@@ -199,8 +200,8 @@ Partial Friend Class frmCmdWizard
             Next ndx3
 
             If bAlreadyListed = False Then
-                'check codebase
-                If cwMain.GetRegisteredPath(strTemp, "CodeBase") = "Error" Then
+                'check codebase, under the full ProgID that the class is registered with
+                If cwMain.GetRegisteredPath(strProgID, "CodeBase") = "Error" Then
                     ' Leaves the whole catalogue loop at the first command whose CodeBase lookup
                     ' returns "Error", so later catalogue commands are not listed, while entries
                     ' already added stay in the combo and the arrays.
