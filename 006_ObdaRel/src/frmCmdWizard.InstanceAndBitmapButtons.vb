@@ -232,6 +232,9 @@ ErrorHandler:
                 If CmdFilePath = "Error" Then
                     GoTo ErrHandler
                 End If
+                ' The command's location is the folder of its registered DLL.
+                CmdLocation = Replace(CmdFilePath, "/", "\")
+                CmdLocation = VB.Left(CmdLocation, InStrRev(CmdLocation, "\") - 1)
                
                 On Error GoTo 0
             ElseIf cmdtypearray(cboCmdName.SelectedIndex) = 1 Then
