@@ -699,10 +699,9 @@ Public Sub Uncomment(ByRef sKey As String, ByRef sFileName As String)
                         If (NestedString(nIndex).bUncommentNestedString) Then
                             nIndex2 = InStr(gFileArray(nMainIndex), "/")
                             If (nIndex2) Then
-                                ' Drops the character just before the first slash together with
-                                ' both slashes. "    //x = 1;" (slash at 5) keeps "   " plus "x =
-                                ' 1;", so one indentation character is lost.
-                                sString1 = VB.Left(gFileArray(nMainIndex), nIndex2 - 2)
+                                ' Drops both slashes. "    //x = 1;" (slash at 5) keeps "    " plus
+                                ' "x = 1;".
+                                sString1 = VB.Left(gFileArray(nMainIndex), nIndex2 - 1)
                                 sString2 = VB.Mid(gFileArray(nMainIndex), nIndex2 + 2, Len(gFileArray(nMainIndex)))
                                 gFileArray(nMainIndex) = sString1 & sString2
                             End If
