@@ -918,9 +918,10 @@ Public Function GetRegisteredPath(ByRef sProgId As String, ByVal keyvalue As Str
                     End If
                 End If
 				res = RegCloseKey(hParentKey)
-                ' For CodeBase, the text is taken from index 8 onward instead of index 0.
+                ' For CodeBase, the text is taken from index 8 onward instead of index 0, past its
+                ' "file:///".
                 If keyvalue = "CodeBase" Then
-                    GetRegisteredPath = New String(rep.Value, 8, cbData - 1)
+                    GetRegisteredPath = New String(rep.Value, 8, cbData - 9)
                 Else
                     GetRegisteredPath = New String(rep.Value, 0, cbData - 1)
                 End If
