@@ -173,6 +173,13 @@ Public Class WizardFinishTests
     End Sub
 
     <Fact>
+    Public Sub UncommentDropsOnlyTheMarkerOfACSharpLine()
+        cwMain.gFileArray = {"//WIZARD Modeless", "        //mbIsDone = false;", "//x = 1;", "//ENDWIZARD"}
+        cwMain.Uncomment("Modeless", "CsCmd.cs")
+        Assert.Equal({"//WIZARD Modeless", "        mbIsDone = false;", "x = 1;", "//ENDWIZARD"}, cwMain.gFileArray)
+    End Sub
+
+    <Fact>
     Public Sub EditWritesTheNewDescriptionAndTooltip()
         ' Lower-case names: Mono's registry gives key names back in lower case.
         Dim root As String = NewFolder()

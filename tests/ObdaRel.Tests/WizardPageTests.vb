@@ -134,37 +134,61 @@ Public Class WizardPageTests
         Assert.Null(Registry.LocalMachine.OpenSubKey(keyName))
     End Sub
 
-    <Fact>
-    Public Sub DeletePageListsCatalogueCommandsWhenNoneIsRegistered()
-        ' A product with no ApplicationCommands key yet, whose catalogue holds one user command with
-        ' its class registered.
+    ' A product with no ApplicationCommands key yet, whose catalogue holds one user command with
+    ' its class registered under its ProgID. The script runs on the wizard with that product chosen.
+    Private Shared Sub RunOnCatalogue(ByVal codeBase As String, ByVal script As Action(Of frmCmdWizard))
         Dim productKey As String = "SOFTWARE\Pelrenor\GeoMedia Professional"
         Dim classKey As String = "CLSID\{6D1C1E52-0B8E-4C43-9D5C-2F54B0D8A001}"
         Registry.LocalMachine.CreateSubKey(productKey).Close()
-        Using key As RegistryKey = Registry.ClassesRoot.CreateSubKey("catcmd\CLSID")
+        Using key As RegistryKey = Registry.ClassesRoot.CreateSubKey("catproj.catcmd\CLSID")
             key.SetValue("", "{6D1C1E52-0B8E-4C43-9D5C-2F54B0D8A001}")
         End Using
         Using key As RegistryKey = Registry.ClassesRoot.CreateSubKey(classKey & "\InprocServer32")
-            key.SetValue("CodeBase", "file:///catproj.dll")
+            key.SetValue("CodeBase", codeBase)
         End Using
-        Pelrenor.GeoMedia.PCmdMgr.CommandManagerClass.Catalogs("Pelrenor\GeoMedia Professional") = New List(Of Pelrenor.GeoMedia.PCmdMgr.CatalogCommand) From {New Pelrenor.GeoMedia.PCmdMgr.CatalogCommand With {.CommandID = 41001, .ProgID = "catproj.catcmd"}}
-        Dim listed As String() = Nothing
+        Pelrenor.GeoMedia.PCmdMgr.CommandManagerClass.Catalogs("Pelrenor\GeoMedia Professional") = New List(Of Pelrenor.GeoMedia.PCmdMgr.CatalogCommand) From {New Pelrenor.GeoMedia.PCmdMgr.CatalogCommand With {.CommandID = 41001, .ProgID = "catproj.catcmd", .Description = "Catalogued", .ToolTip = "Cat"}}
         Dim run As New WizardRun()
         Try
             run.Run(Sub(w)
                         w.optVBProject.PerformClick()
-                        w.optDeleteCommand.PerformClick()
                         w.cboappname.Text = "GeoMedia Professional"
-                        w.cmdIntroNext.PerformClick()
-                        GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w.cboCmdName, New Object() {EventArgs.Empty})
-                        listed = w.cboCmdName.Items.Cast(Of Object)().Select(Function(i) CStr(i)).ToArray()
+                        script(w)
                     End Sub)
         Finally
             Registry.LocalMachine.DeleteSubKeyTree(productKey)
-            Registry.ClassesRoot.DeleteSubKeyTree("catcmd")
+            Registry.ClassesRoot.DeleteSubKeyTree("catproj.catcmd")
             Registry.ClassesRoot.DeleteSubKeyTree(classKey)
             Pelrenor.GeoMedia.PCmdMgr.CommandManagerClass.Catalogs.Remove("Pelrenor\GeoMedia Professional")
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub DeletePageListsCatalogueCommandsWhenNoneIsRegistered()
+        Dim listed As String() = Nothing
+        RunOnCatalogue("file:///catproj.dll", Sub(w)
+                                                  w.optDeleteCommand.PerformClick()
+                                                  w.cmdIntroNext.PerformClick()
+                                                  GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w.cboCmdName, New Object() {EventArgs.Empty})
+                                                  listed = w.cboCmdName.Items.Cast(Of Object)().Select(Function(i) CStr(i)).ToArray()
+                                              End Sub)
         Assert.Equal({"catcmd"}, listed)
+    End Sub
+
+    <Fact>
+    Public Sub EditPageFillsTheTextsOfACatalogueCommand()
+        ' The class's CodeBase is the URL of its DLL in the project's bin folder.
+        Dim dll As String = Path.Combine(NewFolder(), "bin", "catproj.dll")
+        Dim registered As String = Nothing
+        Dim description As String = Nothing
+        RunOnCatalogue("file:///" & dll, Sub(w)
+                                             registered = cwMain.GetRegisteredPath("catproj.catcmd", "CodeBase")
+                                             w.optEditCommand.PerformClick()
+                                             w.cmdIntroNext.PerformClick()
+                                             GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w.cboCmdName, New Object() {EventArgs.Empty})
+                                             w.cboCmdName.SelectedIndex = 0
+                                             description = w.txtCmdDescription.Text
+                                         End Sub)
+        Assert.Equal(dll, registered)
+        Assert.Equal("Catalogued", description)
     End Sub
 End Class
